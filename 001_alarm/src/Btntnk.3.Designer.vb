@@ -1,0 +1,4 @@
+Partial Class btntnk
+    Inherits System.Windows.Forms.Form
+
+End Class

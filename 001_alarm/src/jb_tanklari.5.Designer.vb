@@ -1,0 +1,4 @@
+Partial Class jb_tanklari
+    Inherits System.Windows.Forms.Form
+
+End Class
