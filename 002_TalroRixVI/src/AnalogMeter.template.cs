@@ -28,6 +28,7 @@ namespace TalroRix.VI
 	[Editor(typeof(AnalogMeterEditor), typeof(ComponentEditor))]
 	[ToolboxBitmap(typeof(AnalogMeter))]
 	[Obfuscation(Exclude = true, ApplyToMembers = true)]
+	[LicenseProvider(typeof(TalroRix.TalroRixLicenseProvider))]
 	public class AnalogMeter : BaseDisplayControl
 	{
 		/////////////////////////////////////////////////////////////////////////

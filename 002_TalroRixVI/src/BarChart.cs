@@ -23,6 +23,7 @@ namespace TalroRix.VI
     [System.Reflection.Obfuscation(ApplyToMembers = true, Exclude = true)]
     [Editor(typeof(BarChartEditor), typeof(System.ComponentModel.ComponentEditor))]
     [ToolboxBitmap(typeof(BarChart))]
+    [LicenseProvider(typeof(TalroRix.TalroRixLicenseProvider))]
     public class BarChart:BaseGraph
 	{
         /// <summary>

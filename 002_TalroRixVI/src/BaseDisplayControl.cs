@@ -151,8 +151,9 @@ namespace TalroRix.VI
 				m_internalValue = m_value;
 
 				// The value text changes with the value, so its rectangle joins the region to
-				// repaint.
-				if (m_displayValue.Visible)
+				// repaint. Until a paint has set the region (DVM sets none), it is null and the
+				// whole control is repainted.
+				if (m_displayValue.Visible && m_updateRgn != null)
 					m_updateRgn.Union(m_displayValue.Rectangle);
 
 				Invalidate(m_updateRgn);

@@ -1508,7 +1508,7 @@ namespace TalroRix.VI
         /// </summary>
         protected virtual void miTicks_Click(object sender, EventArgs e)
         {
-            TicksForm TheTicksForm = new TicksForm();
+            TicksColorForm TheTicksForm = new TicksColorForm();
             if(m_xAxisRectangle.Contains(m_MouseLocation))
             {
                 TheTicksForm.Axis = m_xAxis;

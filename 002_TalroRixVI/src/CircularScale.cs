@@ -81,8 +81,8 @@ namespace TalroRix.VI
 			m_bDesignMode = false;
 			m_minValue = (decimal)0.0;
 			m_maxValue = (decimal)10.0;
-			m_startPosition = (int)Position.Seven;
-			m_stopPosition = (int)Position.Five;
+			m_startPosition = (int)Position.SevenOClock;
+			m_stopPosition = (int)Position.FiveOClock;
 			// For position values 7 and 5 the angles are 120 and 60, and the range is 360 - |120 -
 			// 60| = 300, a clockwise sweep from lower left over the top to lower right.
 			m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
@@ -118,8 +118,8 @@ namespace TalroRix.VI
 			// Callers pass only the ticks between the ends; the two end ticks are added here.
 			m_majorTickCount = majorTickCount + 2;
 			m_minorTickCount = minorTickCount;
-			m_startPosition = (int)Position.Seven;
-			m_stopPosition = (int)Position.Five;
+			m_startPosition = (int)Position.SevenOClock;
+			m_stopPosition = (int)Position.FiveOClock;
 			m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
 			m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
 			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
@@ -147,8 +147,8 @@ namespace TalroRix.VI
 			// minor ticks.
 			m_majorTickCount = tickCount + 2;
 			m_minorTickCount = 0;
-			m_startPosition = (int)Position.Seven;
-			m_stopPosition = (int)Position.Five;
+			m_startPosition = (int)Position.SevenOClock;
+			m_stopPosition = (int)Position.FiveOClock;
 			m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
 			m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
 			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
@@ -176,8 +176,8 @@ namespace TalroRix.VI
 			m_maxValue = maxValue;
 			m_majorTickCount = majorTickCount + 2;
 			m_minorTickCount = minorTickCount;
-			m_startPosition = (int)Position.Seven;
-			m_stopPosition = (int)Position.Five;
+			m_startPosition = (int)Position.SevenOClock;
+			m_stopPosition = (int)Position.FiveOClock;
 			m_font = labelFont;
 			m_labelPrecision = precision;
 			m_defaultLabels = new System.Collections.ArrayList(m_majorTickCount);
@@ -292,10 +292,10 @@ namespace TalroRix.VI
 			set 
 			{ 
 				m_startPosition = (int)value;
-				// Values outside 1 to 12 fall back to Position.Twelve.
-				if (m_startPosition>(int)Position.Twelve || m_startPosition <= 0)
+				// Values outside 1 to 12 fall back to Position.TwelveOClock.
+				if (m_startPosition>(int)Position.TwelveOClock || m_startPosition <= 0)
 				{
-					m_startPosition = (int)Position.Twelve;
+					m_startPosition = (int)Position.TwelveOClock;
 				}
 				m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
 				// Negative angles (position values 1 and 2 give -60 and -30) are wrapped into 0 to
@@ -328,9 +328,9 @@ namespace TalroRix.VI
 				// Applies the same clamping and range rule as StartPosition, but to the end angle.
 				// Both setters recompute m_range, so either may be set first.
 				m_stopPosition = (int)value;
-				if ( m_stopPosition > (int)Position.Twelve || m_stopPosition <= 0)
+				if ( m_stopPosition > (int)Position.TwelveOClock || m_stopPosition <= 0)
 				{
-					m_stopPosition = (int)Position.Twelve;
+					m_stopPosition = (int)Position.TwelveOClock;
 				}
 				m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
 				if (m_maxAngle < 0.0f) 

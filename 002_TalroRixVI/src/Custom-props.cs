@@ -228,6 +228,44 @@ namespace TalroRix.VI
 		}
 	}
 
+	// This class is the property type for the BarColor property.
+	// It is used to set the color used for the bars.
+	internal class BarColorProperty : ColorProperty
+	{
+		private Color m_color;
+
+		// Constructors.
+		public BarColorProperty(){}
+
+		[Description("The color used for the bars")]
+		public override Color Value
+		{
+			get
+			{
+				return m_color;
+			}
+			set
+			{
+				m_color = value;
+			}
+		}
+	}
+
+	/// <summary>
+	/// The bar meter's bar color, passed straight through to the base.
+	/// </summary>
+	internal class BarMeterColorProperty : ColorProperty
+	{
+		[Description("The color used for the meter's bar")]
+		public override Color Value
+		{
+			get
+			{return base.Value;}
+			set
+			{base.Value = value;}
+		}
+	}
+
 	/// <summary>
 	/// The parameterless form scales both axes.
 	/// </summary>

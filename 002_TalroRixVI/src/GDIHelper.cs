@@ -160,7 +160,7 @@ namespace TalroRix.VI
 	
 		static public void Draw3DEdge (Graphics g, Rectangle rc, Color highlight, Color shadow, int thickness, Shape3D shape, Effect3D effect)
 		{
-			if (shape == Shape3D.Round)
+			if (shape == Shape3D.Circular)
 				Draw3DCircularEdge (g, rc, highlight, shadow, thickness, effect);
 			else
 				Draw3DRectangularEdge (g, rc, highlight, shadow, thickness, effect);

@@ -25,6 +25,7 @@ namespace TalroRix.VI
 	[ObfuscationAttribute(Exclude = true, ApplyToMembers = true)]
 	[System.Drawing.ToolboxBitmap (typeof(Knob))]
 	[Editor(typeof(KnobEditor), typeof(ComponentEditor))]
+	[LicenseProvider(typeof(TalroRix.TalroRixLicenseProvider))]
 	public class Knob : BaseOutputControl
 	{
 		/// <summary>
@@ -216,10 +217,10 @@ namespace TalroRix.VI
 				{
 					m_caption.Rectangle = this.CalculateCaptionRectangle (clientRect);
 					m_caption.Draw (g, m_caption.Rectangle);
-					// The caption band is taken off the knob's area; when Placement is Yes the
+					// The caption band is taken off the knob's area; when Placement is Top the
 					// caption sits above, so the area also moves down by the caption's height.
 					plottingRect.Height -= m_caption.Rectangle.Height;
-					if (m_caption.Placement == CaptionPlacement.Yes)
+					if (m_caption.Placement == CaptionPlacement.Top)
 						plottingRect.Offset (0, m_caption.Rectangle.Height);
 				}
 

@@ -16,7 +16,6 @@ using System.Design;
 using System.Drawing;
 using System.Reflection;
 using System.ComponentModel.Design;
-using TalroRix.Core;
 
 namespace TalroRix.VI
 {
@@ -26,6 +25,7 @@ namespace TalroRix.VI
     [ToolboxBitmap(typeof(Slider))]
     [Obfuscation(Exclude = true, ApplyToMembers = true)]
     [Editor(typeof(SliderEditor), typeof(System.ComponentModel.ComponentEditor))]
+    [LicenseProvider(typeof(TalroRix.TalroRixLicenseProvider))]
     public class Slider : BaseOutputControl
     {
         private System.ComponentModel.Container components;
@@ -227,7 +227,7 @@ namespace TalroRix.VI
 					// The caption takes its height from the control area, and a top caption also
 					// pushes that area down by the same height.
 					controlRectangle.Height -= m_caption.Rectangle.Height;
-					if (m_caption.Placement == ValueCaption.CaptionPlacement.Top)
+					if (m_caption.Placement == CaptionPlacement.Top)
 						controlRectangle.Offset(0,m_caption.Rectangle.Height);
 				}
 				string displayValue = GetDisplayValue(m_internalValue);

@@ -13,7 +13,6 @@ using System.Drawing;
 using System.Reflection;
 using System.Windows.Forms;
 using System.Windows.Forms.Design;
-using TalroRix.PropertyObjects;
 
 namespace TalroRix.VI
 {

@@ -7,7 +7,6 @@
  */
 using System.Drawing;
 using System.ComponentModel;
-using TalroRix.PropertyObjects;
 using System.Reflection;
 
 namespace TalroRix.VI
@@ -117,4 +116,60 @@ namespace TalroRix.VI
             set { base.Value = value; }
         }
     }
+
+	/// <summary>
+	/// Helper class for 'StepSize' property in Knob
+	/// </summary>
+	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
+	internal class KnobStepSizeProperty : DecimalProperty
+	{
+		[Description("The minimum change in output value as the Knob is rotated")]
+		public override decimal Value
+		{
+			get { return base.Value; }
+			set { base.Value = value; }
+		}
+	}
+
+	/// <summary>
+	/// Helper class for the 'BackColor' property in Knob control
+	/// </summary>
+	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
+	internal class KnobBackColorProperty : ColorProperty
+	{
+		[Description("The background color of the Knob")]
+		public override Color Value
+		{
+			get { return base.Value; }
+			set { base.Value = value; }
+		}
+	}
+
+	/// <summary>
+	/// Helper class for FaceColor property
+	/// </summary>
+	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
+	internal class KnobFaceColorProperty : ColorProperty
+	{
+		[Description("The Knob's face color")]
+		public override Color Value
+		{
+			get { return base.Value; }
+			set { base.Value = value; }
+		}
+	}
+
+	/// <summary>
+	/// Helper class for 'Value' property in Knob.
+	/// </summary>
+	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
+	internal class InputValueProperty : DecimalProperty
+	{
+		[Description("The control's initial value")]
+		public override decimal Value
+		{
+			get { return base.Value; }
+			set { base.Value = value; }
+		}
+	}
 }

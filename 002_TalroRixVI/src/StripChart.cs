@@ -16,6 +16,7 @@ using System.Drawing.Design;
 using System.Collections;
 using System.Windows.Forms;
 using System.Reflection;
+using TalroRix.Common;
 
 namespace TalroRix.VI
 {
@@ -26,6 +27,7 @@ namespace TalroRix.VI
 	[ToolboxBitmap(typeof(StripChart))]
 	[Obfuscation(Exclude=true, ApplyToMembers=true)]
 	[Editor(typeof(StripChartEditor), typeof(System.ComponentModel.ComponentEditor))]
+	[LicenseProvider(typeof(TalroRix.TalroRixLicenseProvider))]
 	public class StripChart : BaseGraph
 	{
 		private System.ComponentModel.Container components = null;

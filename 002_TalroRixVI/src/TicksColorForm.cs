@@ -1,8 +1,8 @@
 /*
- * Lets the user change an axis's major and minor tick colors, its tick label color and its label
- * font. Setting Axis copies those four values into working fields. The Color and Font buttons edit
- * only those fields through shared dialogs, and OK or Apply write all four back to the axis, while
- * Cancel writes nothing. Axis must be assigned before the form is shown, because Load reads it
+ * Lets the user change an axis's major and minor tick colors, its tick label color, its label
+ * font and its label precision. Setting Axis copies those five values into working fields. The
+ * Color and Font buttons and the precision box edit only those fields, and OK or Apply write all
+ * five back to the axis, while Cancel writes nothing. ShowPrecision hides the precision setting. Axis must be assigned before the form is shown, because Load reads it
  * without a null check. The start position is manual, so the caller places the form.
  */
 using System;
@@ -31,6 +31,8 @@ namespace TalroRix.VI
 		private System.Windows.Forms.Button btnMinorTickColor;
 		private System.Windows.Forms.ColorDialog colorDialog1;
 		private System.Windows.Forms.FontDialog fontDialog1;
+		private System.Windows.Forms.Label lblPrecision;
+		private System.Windows.Forms.NumericUpDown numPrecision;
 		/// <summary>
 		/// Required designer variable.
 		/// </summary>
@@ -78,6 +80,9 @@ namespace TalroRix.VI
 			this.btnMinorTickColor = new System.Windows.Forms.Button();
 			this.colorDialog1 = new System.Windows.Forms.ColorDialog();
 			this.fontDialog1 = new System.Windows.Forms.FontDialog();
+			this.lblPrecision = new System.Windows.Forms.Label();
+			this.numPrecision = new System.Windows.Forms.NumericUpDown();
+			((System.ComponentModel.ISupportInitialize)(this.numPrecision)).BeginInit();
 			this.groupBox1.SuspendLayout();
 			this.SuspendLayout();
 			// 
@@ -173,6 +178,23 @@ namespace TalroRix.VI
 			this.btnMinorTickColor.Text = "Color...";
 			this.btnMinorTickColor.Click += new System.EventHandler(this.btnMinorTickColor_Click);
 			// 
+			// lblPrecision
+			// 
+			this.lblPrecision.Location = new System.Drawing.Point(32, 174);
+			this.lblPrecision.Name = "lblPrecision";
+			this.lblPrecision.Size = new System.Drawing.Size(64, 16);
+			this.lblPrecision.TabIndex = 10;
+			this.lblPrecision.Text = "Precision";
+			// 
+			// numPrecision
+			// 
+			this.numPrecision.Location = new System.Drawing.Point(104, 170);
+			this.numPrecision.Maximum = new decimal(new int[] {5, 0, 0, 0});
+			this.numPrecision.Name = "numPrecision";
+			this.numPrecision.Size = new System.Drawing.Size(72, 20);
+			this.numPrecision.TabIndex = 11;
+			this.numPrecision.ValueChanged += new System.EventHandler(this.numPrecision_ValueChanged);
+			// 
 			// TicksColorForm
 			// 
 			this.AcceptButton = this.btnOK;
@@ -187,13 +209,16 @@ namespace TalroRix.VI
 																		   this.btnOK,
 																		   this.btnCancel,
 																		   this.btnApply,
-																		   this.btnMinorTickColor});
+																		   this.btnMinorTickColor,
+																		   this.lblPrecision,
+																		   this.numPrecision});
 			this.Name = "TicksColorForm";
 			this.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide;
 			this.StartPosition = System.Windows.Forms.FormStartPosition.Manual;
 			this.Text = "Setup Axis Tick Marks";
 			this.Load += new System.EventHandler(this.TicksColorForm_Load);
 			this.groupBox1.ResumeLayout(false);
+			((System.ComponentModel.ISupportInitialize)(this.numPrecision)).EndInit();
 			this.ResumeLayout(false);
 
 		}
@@ -219,6 +244,19 @@ namespace TalroRix.VI
 		private Color m_MinorTickColor;
 		private Color m_MajorTickLabelColor;
 		private Font m_MajorTickFont;
+		private int m_LabelPrecision;
+
+		/// <summary>
+		/// False hides the label precision setting, which then keeps the axis's value.
+		/// </summary>
+		public bool ShowPrecision
+		{
+			set
+			{
+				lblPrecision.Visible = value;
+				numPrecision.Visible = value;
+			}
+		}
 
 		/// <summary>
 		/// Set the Axis Ticks Properties
@@ -231,6 +269,7 @@ namespace TalroRix.VI
 				m_Axis.MajorTickColor			= m_MajorTickColor;
 				m_Axis.MinorTickColor			= m_MinorTickColor;
 				m_Axis.LabelFont				= m_MajorTickFont;
+				m_Axis.LabelPrecision			= m_LabelPrecision;
 			}
 		}
 			
@@ -245,12 +284,14 @@ namespace TalroRix.VI
 				m_MajorTickColor			= m_Axis.MajorTickColor;
 				m_MinorTickColor			= m_Axis.MinorTickColor;
 				m_MajorTickFont				= m_Axis.LabelFont;
+				m_LabelPrecision			= m_Axis.LabelPrecision;
+				numPrecision.Value			= m_LabelPrecision;
 			}
 		}
 
 		/// <summary>
-		/// The label font and label color buttons are disabled when the axis hides tick labels; the
-		/// tick color buttons stay usable.
+		/// The label font, label color and precision settings are disabled when the axis hides tick
+		/// labels; the tick color buttons stay usable.
 		/// </summary>
 		private void TicksColorForm_Load(object sender, System.EventArgs e)
 		{
@@ -258,6 +299,7 @@ namespace TalroRix.VI
 			{
 				btnMajorTickLabelFont.Enabled	= false;
 				btnMajorTickLabelColor.Enabled	= false;
+				numPrecision.Enabled			= false;
 			}
 		}
 
@@ -303,6 +345,11 @@ namespace TalroRix.VI
 			{
 				m_MajorTickLabelColor =  colorDialog1.Color;
 			}
+		}
+
+		private void numPrecision_ValueChanged(object sender, System.EventArgs e)
+		{
+			m_LabelPrecision = (int)numPrecision.Value;
 		}
 
 		private void btnMinorTickColor_Click(object sender, System.EventArgs e)

@@ -15,7 +15,6 @@ namespace TalroRix.VI
 	using System.Drawing;
 	using System.Drawing.Drawing2D;
 	using System.ComponentModel;
-	using TalroRix.Core;
 	using System.Reflection;
     using System.Diagnostics;
 
@@ -27,6 +26,7 @@ namespace TalroRix.VI
     [Editor(typeof(TalroRix.VI.XYGraphCompEditor), typeof(System.ComponentModel.ComponentEditor))]
 	[Obfuscation( Exclude=true, ApplyToMembers=true )]
 	[ToolboxBitmap(typeof(TalroRix.VI.XYGraph))]
+	[LicenseProvider(typeof(TalroRix.TalroRixLicenseProvider))]
 	public class XYGraph : BaseGraph
 	{
 		/// <summary>
