@@ -45,6 +45,8 @@ Partial Class frmAlmOl
         Me.axf.Location = New System.Drawing.Point(1, 1)
         Me.axf.Name = "axf"
         Me.axf.OcxState = CType(resources.GetObject("axf.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axf.Rows = 1001
+        Me.axf.Cols = 12
         Me.axf.Size = New System.Drawing.Size(789, 586)
         Me.axf.TabIndex = 1
         '

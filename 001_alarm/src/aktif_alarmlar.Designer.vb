@@ -43,6 +43,8 @@ Partial Public Class aktif_alarmlar
         Me.Axfaktif.Location = New System.Drawing.Point(10, 8)
         Me.Axfaktif.Name = "Axfaktif"
         Me.Axfaktif.OcxState = CType(resources.GetObject("Axfaktif.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.Axfaktif.Rows = 1001
+        Me.Axfaktif.Cols = 6
         Me.Axfaktif.Size = New System.Drawing.Size(145, 65)
         Me.Axfaktif.TabIndex = 0
         '
@@ -79,6 +81,8 @@ Partial Public Class aktif_alarmlar
         Me.axf.Location = New System.Drawing.Point(69, 95)
         Me.axf.Name = "axf"
         Me.axf.OcxState = CType(resources.GetObject("axf.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axf.Rows = 1001
+        Me.axf.Cols = 13
         Me.axf.Size = New System.Drawing.Size(559, 197)
         Me.axf.TabIndex = 8
         '
@@ -88,6 +92,8 @@ Partial Public Class aktif_alarmlar
         Me.axfaktifkopya.Location = New System.Drawing.Point(0, 0)
         Me.axfaktifkopya.Name = "axfaktifkopya"
         Me.axfaktifkopya.OcxState = CType(resources.GetObject("axfaktifkopya.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axfaktifkopya.Rows = 1001
+        Me.axfaktifkopya.Cols = 6
         Me.axfaktifkopya.Size = New System.Drawing.Size(810, 455)
         Me.axfaktifkopya.TabIndex = 9
         '

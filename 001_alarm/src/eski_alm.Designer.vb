@@ -36,6 +36,8 @@ Partial Class eski_alm
         Me.axfeski.Location = New System.Drawing.Point(0, 0)
         Me.axfeski.Name = "axfeski"
         Me.axfeski.OcxState = CType(resources.GetObject("axfeski.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axfeski.Rows = 1001
+        Me.axfeski.Cols = 10
         Me.axfeski.Size = New System.Drawing.Size(746, 314)
         Me.axfeski.TabIndex = 0
         '

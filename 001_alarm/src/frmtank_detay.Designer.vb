@@ -1,6 +1,11 @@
 Partial Class frmtank_detay
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -2568,6 +2573,8 @@ Partial Class frmtank_detay
         Me.axf.Location = New System.Drawing.Point(205, 568)
         Me.axf.Name = "axf"
         Me.axf.OcxState = CType(resources.GetObject("axf.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axf.Rows = 45
+        Me.axf.Cols = 39
         Me.axf.Size = New System.Drawing.Size(536, 98)
         Me.axf.TabIndex = 35
         '
@@ -2986,6 +2993,8 @@ Partial Class frmtank_detay
         Me.axfkr.Location = New System.Drawing.Point(51, 252)
         Me.axfkr.Name = "axfkr"
         Me.axfkr.OcxState = CType(resources.GetObject("axfkr.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axfkr.Rows = 101
+        Me.axfkr.Cols = 9
         Me.axfkr.Size = New System.Drawing.Size(800, 114)
         Me.axfkr.TabIndex = 21
         '
@@ -3077,4 +3086,273 @@ Partial Class frmtank_detay
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Rd_man As System.Windows.Forms.RadioButton
+    Friend WithEvents Rd_oto As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents P_off As System.Windows.Forms.PictureBox
+    Friend WithEvents P_on As System.Windows.Forms.PictureBox
+    Friend WithEvents chkpt1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkpt2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkpt3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkpt4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents p_acik2 As System.Windows.Forms.PictureBox
+    Friend WithEvents p_kapali2 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents p_acik3 As System.Windows.Forms.PictureBox
+    Friend WithEvents p_kapali3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox142 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox141 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox140 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox139 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox138 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox137 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox136 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox135 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox134 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox133 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox114 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox113 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox112 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox111 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox110 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox109 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox108 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox107 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox106 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox105 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox104 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox103 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox102 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox101 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox100 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox99 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox98 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox97 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox96 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox95 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox94 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox93 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox92 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox91 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox90 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox89 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox88 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox87 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox86 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox85 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox84 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox83 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox80 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox70 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox69 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox68 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox67 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox66 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox65 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox64 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox63 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox79 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox78 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox77 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox76 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox75 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox74 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox73 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox72 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox62 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox71 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox61 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox60 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox59 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox58 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox57 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox56 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox55 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox54 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox53 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox52 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox51 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox50 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox49 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox48 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox47 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox46 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox45 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox44 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox43 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox42 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox41 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox40 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox39 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox38 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox37 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox36 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox35 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox34 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox33 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox32 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox31 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox30 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox29 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox28 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox27 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox26 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox25 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox24 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox23 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox22 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox21 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox20 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox19 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox18 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox17 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox16 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolBar1 As System.Windows.Forms.ToolBar
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton3 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton4 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton5 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton6 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton7 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton8 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton9 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton10 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton11 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton12 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton13 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton14 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton15 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton16 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton17 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton18 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton19 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton20 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton21 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton22 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton23 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton24 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton25 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton26 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton27 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton28 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton29 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton30 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton31 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton32 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton33 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton34 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton35 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton36 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton37 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton38 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton39 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton40 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton41 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton42 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton43 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents D1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents d2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents axf As AxMSFlexGridLib.AxMSFlexGrid
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdbos As System.Windows.Forms.RadioButton
+    Friend WithEvents rddolum As System.Windows.Forms.RadioButton
+    Friend WithEvents rduretim As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox81 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox82 As System.Windows.Forms.PictureBox
+    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox23 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox24 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents axfkr As AxMSFlexGridLib.AxMSFlexGrid
 End Class

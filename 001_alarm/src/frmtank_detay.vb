@@ -176,6 +176,123 @@ Partial Public Class frmtank_detay
         End While
         FileClose(1)
     End Sub
+
+    ''' <summary>
+    ''' One line of tank.txt: columns 0 to 38 of the row, each followed by ";".
+    ''' </summary>
+    Private Function axfeskisatiral(ByVal satir As Integer) As String
+        Dim st As String = ""
+        Dim sutun As Integer
+        axf.Row = satir
+        For sutun = 0 To 38
+            axf.Col = sutun
+            st = st & axf.Text & ";"
+        Next
+        Return st
+    End Function
+
+    ''' <summary>
+    ''' A tank icon acts as its button of ToolBar1: the button shows pushed, the others not, and the
+    ''' tank (index + 1) is loaded.
+    ''' </summary>
+    Friend Sub butongetir(ByVal index As Integer)
+        Dim b As Integer
+        For b = 0 To ToolBar1.Buttons.Count - 1
+            ToolBar1.Buttons(b).Pushed = (b = index)
+        Next
+        tnkayargetir(index + 1)
+    End Sub
+
+    ''' <summary>
+    ''' Logs a mixer start: the tank's entry goes in as row 1 of axfkr and the older rows move down
+    ''' one (row 100 drops out). Columns: 0 tank code (its button text), 1 product, 2 date, 3 start
+    ''' time, 4 stop time (kr_stop_log). Column 7 stays empty for karıştırma.kr_son, which looks for
+    ''' the tank's first row from the top with column 7 empty. axf keeps its current cell.
+    ''' </summary>
+    Friend Sub kr_start_log(ByVal tankno As Integer)
+        Dim satir, sutun As Integer
+        Dim metin As String
+        For satir = 100 To 2 Step -1
+            For sutun = 0 To 8
+                axfkr.Row = satir - 1 : axfkr.Col = sutun
+                metin = axfkr.Text
+                axfkr.Row = satir
+                axfkr.Text = metin
+            Next
+        Next
+        Dim eskisatir As Integer = axf.Row, eskisutun As Integer = axf.Col
+        axf.Row = tankno : axf.Col = 6
+        Dim urun As String = axf.Text
+        axf.Row = eskisatir : axf.Col = eskisutun
+        axfkr.Row = 1
+        For sutun = 0 To 8
+            axfkr.Col = sutun : axfkr.Text = ""
+        Next
+        axfkr.Col = 0 : axfkr.Text = ToolBar1.Buttons(tankno - 1).Text
+        axfkr.Col = 1 : axfkr.Text = urun
+        axfkr.Col = 2 : axfkr.Text = Today.ToShortDateString
+        axfkr.Col = 3 : axfkr.Text = Date.Now.ToShortTimeString
+    End Sub
+
+    ''' <summary>
+    ''' Logs a mixer stop in column 4 of the tank's latest row, if that row has no stop yet.
+    ''' </summary>
+    Friend Sub kr_stop_log(ByVal tankno As Integer)
+        Dim satir As Integer
+        For satir = 1 To 100
+            axfkr.Row = satir : axfkr.Col = 0
+            If axfkr.Text = "" Then Exit Sub
+            If axfkr.Text = ToolBar1.Buttons(tankno - 1).Text Then
+                axfkr.Col = 4
+                If axfkr.Text = "" Then axfkr.Text = Date.Now.ToShortTimeString
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 1 while now lies between the tank's heater on time (date columns 9-11, time 12-14) and off
+    ''' time (date 15-17, time 18-20), else 0. A window without a year is never on. axf keeps its
+    ''' current cell.
+    ''' </summary>
+    Friend Function otoacikmi(ByVal tankno As Integer) As Integer
+        Dim d(11) As Integer
+        Dim k As Integer
+        Dim eskisatir As Integer = axf.Row, eskisutun As Integer = axf.Col
+        axf.Row = tankno
+        For k = 0 To 11
+            axf.Col = 9 + k
+            d(k) = Val(axf.Text)
+        Next
+        axf.Row = eskisatir : axf.Col = eskisutun
+        If d(0) < 1 Or d(6) < 1 Then Return 0
+        Dim acma As Date = DateSerial(d(0), d(1), d(2)).Add(TimeSerial(d(3), d(4), d(5)).TimeOfDay)
+        Dim kapama As Date = DateSerial(d(6), d(7), d(8)).Add(TimeSerial(d(9), d(10), d(11)).TimeOfDay)
+        If Now >= acma And Now < kapama Then Return 1
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' The tank's content from its level reading a (cm): the level above the zero level (column 1),
+    ''' at most the tank height (column 2), times the volume per cm that the calibration gives
+    ''' (column 3, the volume up to the calibration height in column 4), times the product factor k
+    ''' (column 32, the density; 1 by default). b, the raw reading, is not needed. axf keeps its
+    ''' current cell.
+    ''' </summary>
+    Friend Function bt_hacim(ByVal tankno As Integer, ByVal a As Integer, ByVal b As Object, ByVal k As Double) As Double
+        Dim eskisatir As Integer = axf.Row, eskisutun As Integer = axf.Col
+        axf.Row = tankno
+        axf.Col = 1 : Dim sifir As Double = Val(axf.Text)
+        axf.Col = 2 : Dim boy As Double = Val(axf.Text)
+        axf.Col = 3 : Dim kazanc As Double = Val(axf.Text)
+        axf.Col = 4 : Dim kalboy As Double = Val(axf.Text)
+        axf.Row = eskisatir : axf.Col = eskisutun
+        If kalboy <= 0 Then Return 0
+        Dim seviye As Double = Math.Max(0, a - sifir)
+        If boy > 0 Then seviye = Math.Min(seviye, boy)
+        Return seviye * kazanc / kalboy * k
+    End Function
+
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Only a user click sets "click", so SelectedIndex changes made from code leave TextBox20
         ' as it was.

@@ -3,6 +3,11 @@ Partial Class jb_tanklari
 
 #Region "Windows Form Designer generated code "
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents PictureBox180 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox179 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox178 As System.Windows.Forms.PictureBox

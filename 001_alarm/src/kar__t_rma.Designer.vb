@@ -100,6 +100,8 @@ Partial Class karıştırma
         Me.axfkr.Location = New System.Drawing.Point(5, 5)
         Me.axfkr.Name = "axfkr"
         Me.axfkr.OcxState = CType(resources.GetObject("axfkr.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axfkr.Rows = 101
+        Me.axfkr.Cols = 9
         Me.axfkr.Size = New System.Drawing.Size(970, 587)
         Me.axfkr.TabIndex = 1
         '

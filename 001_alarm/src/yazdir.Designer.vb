@@ -34,6 +34,8 @@ Partial Public Class yazdir
         Me.Axfyazdir.Location = New System.Drawing.Point(0, 44)
         Me.Axfyazdir.Name = "Axfyazdir"
         Me.Axfyazdir.OcxState = CType(resources.GetObject("Axfyazdir.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.Axfyazdir.Rows = 44
+        Me.Axfyazdir.Cols = 6
         Me.Axfyazdir.Size = New System.Drawing.Size(800, 591)
         Me.Axfyazdir.TabIndex = 0
         '
