@@ -426,7 +426,7 @@ Public Class Form3
         FAKT.Axfaktif.Col = 0
         If FAKT.Axfaktif.Text = "" Then Exit Sub
         Dim i As Integer = 1
-        Dim dosyayol As String = "C:\scada\alarm\aktif.txt"
+        Dim dosyayol As String = "c:\scada\alarm\aktif.txt"
         Dim silinecek As Integer = satir
 
         ' OpenMode.Output truncates the file before any line is written. File number 1 must not be
@@ -813,7 +813,7 @@ Public Class Form3
             'evettise 
             If MsgBox(FALOL.axf.Text & ". KAYIT SİLİNSİN Mİ?", vbYesNo) = vbYes Then
                 Dim i As Integer = 1
-                Dim dosyayol As String = "C:\scada\alarm\yeni.txt"
+                Dim dosyayol As String = "c:\scada\alarm\yeni.txt"
                 Dim silinecek As Integer = Val(GroupBox12.Text)
                 ' Output mode empties yeni.txt first. Only rows before the first empty column 0
                 ' survive.

@@ -362,7 +362,7 @@ Public Class frmAlmOl
         sil = MsgBox(axf.Text & "." & " KAYIT SİLİNSİN Mİ?", MsgBoxStyle.YesNo)
         If sil = vbYes Then
             Dim satir As Integer = 1
-            Dim Yol As String = "C:\scada\alarm\yeni.txt"
+            Dim Yol As String = "c:\scada\alarm\yeni.txt"
             Dim beksatir As Integer = axf.RowSel
             ' Output mode empties the file before the loop, so every row to keep must be written
             ' again here. The selected row is the only one skipped.

@@ -1,0 +1,247 @@
+Imports System.IO
+Imports System.Reflection
+Imports alarm
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's screens as a user would: Form1 shown, toolbar buttons and dialogs clicked.
+''' Each test runs in its own working folder. Mono does not map the program's c:\scada\... paths:
+''' the data files are made in that folder under names that hold the whole path, such as
+''' "c:\scada\alarm\yeni.txt".
+''' </summary>
+Public Class ProgramTests
+    Implements IDisposable
+
+    Private ReadOnly klasor As String
+
+    Public Sub New()
+        klasor = Path.Combine(Path.GetTempPath(), "alarm-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(klasor)
+        Environment.CurrentDirectory = klasor
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If F1 IsNot Nothing Then F1.Dispose()
+        F1 = Nothing : FALOL = Nothing : FALM = Nothing : FAKT = Nothing : FESKİ = Nothing
+        FTNKDETAY = Nothing : FBTNTANK = Nothing : FYAZ = Nothing : FTUS = Nothing : FJBLER = Nothing
+        fkarıştırma = Nothing
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Directory.Delete(klasor, True)
+    End Sub
+
+    Private Function Dosya(ByVal alt As String, ByVal ad As String) As String
+        Return Path.Combine(klasor, "c:\scada\" & alt & "\" & ad)
+    End Function
+
+    ''' <summary>Starts the main window as the program does.</summary>
+    Private Shared Function Baslat() As Form1
+        Dim f As New Form1()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Sub Cagir(ByVal hedef As Object, ByVal yontem As String, ByVal arg As Object)
+        Dim m As MethodInfo = hedef.GetType().GetMethod(yontem, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Try
+            m.Invoke(hedef, {arg})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    Private Shared Sub Dugme(ByVal bar As ToolBar, ByVal i As Integer)
+        Cagir(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(bar.Buttons(i)))
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next dialog of the given type name from inside its modal loop
+    ''' ("MessageBoxForm" is Mono's MsgBox window).
+    ''' </summary>
+    Private Shared Sub Cevapla(ByVal ad As String, ByVal cevap As Action(Of Form))
+        Dim t As New Timer()
+        t.Interval = 20
+        AddHandler t.Tick, Sub(s, e)
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = ad AndAlso f.Visible Then
+                                       t.Stop()
+                                       t.Dispose()
+                                       cevap(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Sub Evet()
+        Cevapla("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
+    End Sub
+
+    Private Shared Sub Bekle(ByVal ms As Integer)
+        Dim son As Date = Date.Now.AddMilliseconds(ms)
+        While Date.Now < son
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    Private Shared Function Hucre(ByVal g As AxMSFlexGridLib.AxMSFlexGrid, ByVal satir As Integer, ByVal sutun As Integer) As String
+        g.Row = satir
+        g.Col = sutun
+        Return g.Text
+    End Function
+
+    ''' <summary>Opens the alarm editor through "Alarm Oluştur" and the access-code dialog.</summary>
+    Private Shared Sub SifreyleAc(ByVal f As Form1, ByVal kod As String)
+        Cevapla("Form4", Sub(d)
+                             CType(d, Form4).TextBox1.Text = kod
+                             CType(d, Form4).Button1.PerformClick()
+                         End Sub)
+        Dugme(f.ToolBar1, 10)
+    End Sub
+
+    <Fact>
+    Public Sub AcilistaAktifAlarmlarEskiAlarmlarVeTankDetayiAcilir()
+        Dim f As Form1 = Baslat()
+        Assert.Same(f, F1)
+        Assert.Contains(FAKT, f.MdiChildren)
+        Assert.Contains(FESKİ, f.MdiChildren)
+        Assert.Contains(FTNKDETAY, f.MdiChildren)
+        Assert.True(FAKT.Visible And FESKİ.Visible And FTNKDETAY.Visible)
+        Assert.Equal(FormWindowState.Minimized, FESKİ.WindowState)
+        Assert.Equal(FormWindowState.Maximized, FTNKDETAY.WindowState)
+        Assert.Equal("SIRA NO", Hucre(FAKT.Axfaktif, 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub AlarmOlusturYalnizcaErisimKoduylaAcilir()
+        Dim f As Form1 = Baslat()
+        SifreyleAc(f, "123")
+        Assert.True(FALOL Is Nothing)
+        SifreyleAc(f, "041971")
+        Assert.Contains(FALOL, f.MdiChildren)
+        ' The code stays in the dialog's box, so Timer2 unlocks the engineering fields.
+        Bekle(1300)
+        Assert.True(FTNKDETAY.GroupBox11.Visible)
+        Assert.True(FTNKDETAY.TextBox1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub KaydetFarkliKaydetVeSilYeniTxteYazilirVeYenidenAcilistaGelir()
+        Dim f As Form1 = Baslat()
+        SifreyleAc(f, "041971")
+        ' EKLE, then an ANALOG ALARM rule saved with KAYDET as record 1.
+        FALOL.Button2.PerformClick()
+        FALM.ComboBox1.SelectedIndex = 1
+        FALM.TextBox1.Text = "B1 seviye yüksek"
+        FALM.RadioButton2.Checked = True
+        FALM.RadAnlgAlarm.Checked = True
+        FALM.TextBox5.Text = "80"
+        FALM.RadioButton8.Checked = True
+        FALM.TextBox2.Text = "cm"
+        FALM.TextBox3.Text = "2"
+        FALM.Button1.PerformClick()
+        ' In add mode the form moves on to record 2: a DIGITAL İKAZ rule.
+        Assert.Equal("2", FALM.GroupBox12.Text)
+        FALM.ComboBox1.SelectedIndex = 2
+        FALM.TextBox1.Text = "B2 pompa arıza"
+        FALM.RadioButton1.Checked = True
+        FALM.Radİkaz.Checked = True
+        FALM.RadioButton4.Checked = True
+        FALM.Button1.PerformClick()
+        ' FARKLI KAYDET under the number typed in frkaydet.
+        FALM.ComboBox1.SelectedIndex = 3
+        FALM.TextBox1.Text = "D1 kapak açık"
+        Cevapla("frkaydet", Sub(d)
+                                CType(d, frkaydet).TextBox1.Text = "3"
+                                CType(d, frkaydet).Button1.PerformClick()
+                            End Sub)
+        FALM.Button3.PerformClick()
+        ' SİL of record 1: the others move up one number.
+        FALM.GroupBox12.Text = "1"
+        Evet()
+        FALM.Button4.PerformClick()
+
+        Dim satirlar As String() = File.ReadAllLines(Dosya("alarm", "yeni.txt"))
+        Assert.Equal(2, satirlar.Length)
+        Assert.StartsWith("1;var_3;B2 pompa arıza;DIGITAL;1;İKAZ;", satirlar(0))
+        Assert.StartsWith("2;var_4;D1 kapak açık;DIGITAL;1;İKAZ;", satirlar(1))
+
+        ' Restart: the rules are back in the alarm engine's copy and in the editor.
+        f.Close()
+        f = Baslat()
+        Assert.Equal("var_3", Hucre(FAKT.axf, 1, 1))
+        Assert.Equal("var_4", Hucre(FAKT.axf, 2, 1))
+        Assert.Equal("", Hucre(FAKT.axf, 3, 0))
+        SifreyleAc(f, "041971")
+        Assert.Equal("B2 pompa arıza", Hucre(FALOL.axf, 1, 2))
+        Assert.Equal("D1 kapak açık", Hucre(FALOL.axf, 2, 2))
+        Assert.Equal(Color.Yellow, FALOL.axf.CellBackColor)
+    End Sub
+
+    <Fact>
+    Public Sub TusTakimiDegeriSeciliTankinSatirinaYazarVeKaydeder()
+        Dim f As Form1 = Baslat()
+        ' The product list and the row numbers are what the tank screen's loading provides.
+        FTNKDETAY.ComboBox1.Items.Add("Tank Boş")
+        For r As Integer = 1 To 43
+            FTNKDETAY.axf.Row = r
+            FTNKDETAY.axf.Col = 0
+            FTNKDETAY.axf.Text = r
+        Next
+        Cagir(FTNKDETAY.PictureBox15, "OnClick", EventArgs.Empty)
+        Assert.Equal("2", FTNKDETAY.Label30.Text)
+        Assert.True(FTNKDETAY.ToolBar1.Buttons(1).Pushed)
+        Assert.False(FTNKDETAY.ToolBar1.Buttons(0).Pushed)
+
+        Cevapla("tuslar", Sub(d)
+                              Dim t As tuslar = CType(d, tuslar)
+                              t.Button6.PerformClick()
+                              t.Button5.PerformClick()
+                              t.ButtonTamam.PerformClick()
+                          End Sub)
+        Cagir(FTNKDETAY.TextBox11, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Equal("65", FTNKDETAY.TextBox11.Text)
+        Assert.Equal("65", Hucre(FTNKDETAY.axf, 2, 7))
+        Dim satir2 As String() = File.ReadAllLines(Dosya("tank", "tank.txt"))(1).Split(";"c)
+        Assert.Equal(40, satir2.Length)
+        Assert.Equal("2", satir2(0))
+        Assert.Equal("65", satir2(7))
+    End Sub
+
+    <Fact>
+    Public Sub AktifAlarmlarDosyadanYuklenirVeRenkleriyleGosterilir()
+        File.WriteAllLines(Dosya("alarm", "aktif.txt"), {
+            "1;B1 seviye yüksek;85;cm;18.12.2026;10:00:00;var_2;ALARM;80;BÜYÜK;",
+            "2;B2 pompa arıza;;;18.12.2026;10:01:00;var_3;İKAZ;1;;"})
+        Dim f As Form1 = Baslat()
+        Dugme(f.ToolBar1, 0)
+        Dim kopya As AxMSFlexGridLib.AxMSFlexGrid = FAKT.axfaktifkopya
+        Assert.Equal("B1 seviye yüksek", Hucre(kopya, 1, 1))
+        Assert.Equal(Color.Red, kopya.CellBackColor)
+        Assert.Equal("B2 pompa arıza", Hucre(kopya, 2, 1))
+        Assert.Equal(Color.Yellow, kopya.CellBackColor)
+        Assert.Equal("", Hucre(kopya, 3, 0))
+        Assert.Equal(1001, kopya.Rows)
+        Assert.Equal(FormWindowState.Maximized, FAKT.WindowState)
+    End Sub
+
+    <Fact>
+    Public Sub KaristirmaTankDugmesiKaydinBitisSaatiniYazar()
+        Dim f As Form1 = Baslat()
+        Dugme(f.ToolBar1, 55)
+        ' B2 has no entry yet: one is logged and stamped.
+        Dugme(fkarıştırma.ToolBar1, 1)
+        Assert.Equal("B2", Hucre(FTNKDETAY.axfkr, 1, 0))
+        Assert.NotEqual("", Hucre(FTNKDETAY.axfkr, 1, 7))
+        Assert.Equal("B2", Hucre(fkarıştırma.axfkr, 1, 0))
+        ' Its entry is stamped already: a new one goes on top of it.
+        Dugme(fkarıştırma.ToolBar1, 1)
+        Assert.Equal("B2", Hucre(FTNKDETAY.axfkr, 2, 0))
+        Assert.NotEqual("", Hucre(FTNKDETAY.axfkr, 1, 7))
+        Assert.Equal("", Hucre(FTNKDETAY.axfkr, 3, 0))
+    End Sub
+
+End Class
