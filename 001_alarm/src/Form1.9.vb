@@ -237,6 +237,7 @@ Partial Public Class Form1
             ' code "A12" and name "Base Oil".
             FTNKDETAY.Axf.Col = 6
             str1 = FTNKDETAY.Axf.Text
+            yeni = ""
             ' For an empty tank the name and code cells are left blank.
             If str1 <> "Tank Boş" Then
                 ' Mid is 1-based. If there is no hyphen, the whole text is kept.

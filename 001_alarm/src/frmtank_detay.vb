@@ -152,6 +152,45 @@ Partial Public Class frmtank_detay
     End Sub
 
     ''' <summary>
+    ''' Loads c:\scada\tank\tank.txt into axf, line n into row n (the fields flxkaydet writes), then
+    ''' gives rows 1 to 43 their own number in column 0, the row every handler writes to. The product
+    ''' list follows "Tank Boş" from urunler.txt beside tank.txt, one product a line in the form
+    ''' comboboxdegisti reads. The first tank is shown.
+    ''' </summary>
+    Private Sub frmtank_detay_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim tdosya As String = "c:\scada\tank"
+        Dim satir, sutun As Integer
+        Dim alanlar() As String
+        If IO.File.Exists(tdosya & "\tank.txt") Then
+            FileOpen(1, tdosya & "\tank.txt", OpenMode.Input)
+            satir = 1
+            While Not EOF(1) And satir <= 43
+                alanlar = Split(LineInput(1), ";")
+                axf.Row = satir
+                For sutun = 0 To Math.Min(alanlar.Length, axf.Cols) - 1
+                    axf.Col = sutun : axf.Text = alanlar(sutun)
+                Next
+                satir = satir + 1
+            End While
+            FileClose(1)
+        End If
+        axf.Col = 0
+        For satir = 1 To 43
+            axf.Row = satir : axf.Text = satir
+        Next
+        ComboBox1.Items.Add("Tank Boş")
+        If IO.File.Exists(tdosya & "\urunler.txt") Then
+            FileOpen(1, tdosya & "\urunler.txt", OpenMode.Input)
+            While Not EOF(1)
+                Dim urun As String = LineInput(1)
+                If urun <> "" Then ComboBox1.Items.Add(urun)
+            End While
+            FileClose(1)
+        End If
+        butongetir(0)
+    End Sub
+
+    ''' <summary>
     ''' Rewrites c:\scada\tank\tank.txt from scratch, because Output mode truncates. It writes one
     ''' line per grid row, rows 1 to 43, each built by axfeskisatiral. File number 1 is fixed, so
     ''' this fails if number 1 is already open elsewhere. The loop exits only after moving to row
@@ -191,9 +230,13 @@ Partial Public Class frmtank_detay
         Return st
     End Function
 
+    Private Sub ToolBar1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
+        butongetir(ToolBar1.Buttons.IndexOf(e.Button))
+    End Sub
+
     ''' <summary>
-    ''' A tank icon acts as its button of ToolBar1: the button shows pushed, the others not, and the
-    ''' tank (index + 1) is loaded.
+    ''' A tank button of ToolBar1, or its icon, shows that button pushed, the others not, and loads
+    ''' the tank (index + 1).
     ''' </summary>
     Friend Sub butongetir(ByVal index As Integer)
         Dim b As Integer
@@ -235,19 +278,25 @@ Partial Public Class frmtank_detay
     End Sub
 
     ''' <summary>
-    ''' Logs a mixer stop in column 4 of the tank's latest row, if that row has no stop yet.
+    ''' Logs a mixer stop in column 4 of the tank's latest row, if that row has no stop yet. A tank
+    ''' without a row (its mixer was not started since the program started) gets a new row 1 with
+    ''' the stop alone.
     ''' </summary>
     Friend Sub kr_stop_log(ByVal tankno As Integer)
         Dim satir As Integer
         For satir = 1 To 100
             axfkr.Row = satir : axfkr.Col = 0
-            If axfkr.Text = "" Then Exit Sub
+            If axfkr.Text = "" Then Exit For
             If axfkr.Text = ToolBar1.Buttons(tankno - 1).Text Then
                 axfkr.Col = 4
                 If axfkr.Text = "" Then axfkr.Text = Date.Now.ToShortTimeString
                 Exit Sub
             End If
         Next
+        kr_start_log(tankno)
+        axfkr.Row = 1
+        axfkr.Col = 3 : axfkr.Text = ""
+        axfkr.Col = 4 : axfkr.Text = Date.Now.ToShortTimeString
     End Sub
 
     ''' <summary>
@@ -295,8 +344,9 @@ Partial Public Class frmtank_detay
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Only a user click sets "click", so SelectedIndex changes made from code leave TextBox20
-        ' as it was.
+        ' as it was and write nothing.
         If TextBox20.Text = "click" Then TextBox20.Text = "çalış"
+        If TextBox20.Text = "çalış" Then comboboxdegisti()
     End Sub
 
     ''' <summary>

@@ -184,13 +184,6 @@ Public Class ProgramTests
     <Fact>
     Public Sub TusTakimiDegeriSeciliTankinSatirinaYazarVeKaydeder()
         Dim f As Form1 = Baslat()
-        ' The product list and the row numbers are what the tank screen's loading provides.
-        FTNKDETAY.ComboBox1.Items.Add("Tank Boş")
-        For r As Integer = 1 To 43
-            FTNKDETAY.axf.Row = r
-            FTNKDETAY.axf.Col = 0
-            FTNKDETAY.axf.Text = r
-        Next
         Cagir(FTNKDETAY.PictureBox15, "OnClick", EventArgs.Empty)
         Assert.Equal("2", FTNKDETAY.Label30.Text)
         Assert.True(FTNKDETAY.ToolBar1.Buttons(1).Pushed)
@@ -209,6 +202,85 @@ Public Class ProgramTests
         Assert.Equal(40, satir2.Length)
         Assert.Equal("2", satir2(0))
         Assert.Equal("65", satir2(7))
+    End Sub
+
+    ''' <summary>Opens the keypad on a field of the tank screen and confirms a value.</summary>
+    Private Shared Sub Tusla(ByVal kutu As TextBox, ByVal deger As String)
+        Cevapla("tuslar", Sub(d)
+                              CType(d, tuslar).TextBox1.Text = deger
+                              CType(d, tuslar).ButtonTamam.PerformClick()
+                          End Sub)
+        Cagir(kutu, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+    End Sub
+
+    <Fact>
+    Public Sub UrunVeUretimdeSeciliTankaYazilirVeYenidenAcilistaGelir()
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "urunler.txt"), Dosya("tank", "urunler.txt"))
+        Dim f As Form1 = Baslat()
+        Assert.Equal("1", FTNKDETAY.Label30.Text)
+        Dugme(FTNKDETAY.ToolBar1, 1)
+        Tusla(FTNKDETAY.TextBox1, "12")
+        ' A product picked by the operator is split into the tank's columns.
+        Cagir(FTNKDETAY.ComboBox1, "OnClick", EventArgs.Empty)
+        FTNKDETAY.ComboBox1.SelectedIndex = 1
+        Assert.Equal("bekle", FTNKDETAY.TextBox20.Text)
+        Assert.Equal("A101 Motor Yağı SAE 40-60 030 060 0.89", Hucre(FTNKDETAY.axf, 2, 6))
+        Assert.Equal("60", Hucre(FTNKDETAY.axf, 2, 7))
+        Assert.Equal("30", Hucre(FTNKDETAY.axf, 2, 37))
+        Assert.Equal("60", Hucre(FTNKDETAY.axf, 2, 38))
+        Assert.Equal("0.89", Hucre(FTNKDETAY.axf, 2, 32))
+        Tusla(FTNKDETAY.TextBox17, "2417")
+        FTNKDETAY.rduretim.PerformClick()
+
+        f.Close()
+        f = Baslat()
+        Dugme(FTNKDETAY.ToolBar1, 1)
+        Assert.Equal("2", FTNKDETAY.Label30.Text)
+        Assert.Equal("12", FTNKDETAY.TextBox1.Text)
+        Assert.Equal("60", FTNKDETAY.TextBox11.Text)
+        Assert.Equal(1, FTNKDETAY.ComboBox1.SelectedIndex)
+        Assert.Equal("2417", FTNKDETAY.TextBox17.Text)
+        Assert.True(FTNKDETAY.rduretim.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub RaporTankTablosundanDoldurulur()
+        Dim alanlar(38) As String
+        alanlar(6) = "A101 Motor Yağı SAE 40-60 030 060 0.89"
+        alanlar(29) = "2417" : alanlar(30) = "5000" : alanlar(31) = "1"
+        File.WriteAllLines(Dosya("tank", "tank.txt"), {"", String.Join(";", alanlar) & ";"})
+        Dim f As Form1 = Baslat()
+        Dugme(f.ToolBar1, 30)
+        Dim rapor As AxMSFlexGridLib.AxMSFlexGrid = FYAZ.Axfyazdir
+        Assert.Equal("B2", Hucre(rapor, 2, 0))
+        Assert.Equal("Üretimde", Hucre(rapor, 2, 1))
+        Assert.Equal("Motor Yağı SAE 40", Hucre(rapor, 2, 2))
+        Assert.Equal("A101", Hucre(rapor, 2, 3))
+        Assert.Equal("5000", Hucre(rapor, 2, 4))
+        Assert.Equal("2417", Hucre(rapor, 2, 5))
+        ' A tank without a product lists no name, not the one of the tank above it.
+        Assert.Equal("", Hucre(rapor, 3, 2))
+    End Sub
+
+    <Fact>
+    Public Sub TumKaristiricilarKapaninKaristirmaKaydinaVeGunDosyasinaYazilir()
+        Dim f As Form1 = Baslat()
+        Evet()
+        Dugme(f.ToolBar1, 50)
+        Assert.Equal("off", Hucre(FTNKDETAY.axf, 43, 27))
+        ' A mixer whose stop is logged already is not logged again.
+        Evet()
+        Dugme(f.ToolBar1, 50)
+        Dugme(f.ToolBar1, 55)
+        Assert.Equal("431", Hucre(fkarıştırma.axfkr, 1, 0))
+        Assert.Equal("B1", Hucre(fkarıştırma.axfkr, 43, 0))
+        Assert.NotEqual("", Hucre(fkarıştırma.axfkr, 43, 4))
+        Assert.Equal("", Hucre(fkarıştırma.axfkr, 44, 0))
+        f.Close()
+        Dim gun As String = Date.Now.Day & "_" & Date.Now.Month & "_" & Date.Now.Year & ".txt"
+        Dim satirlar As String() = File.ReadAllLines(Dosya("veri", gun))
+        Assert.Equal(43, satirlar.Length)
+        Assert.StartsWith("B1;", satirlar(42))
     End Sub
 
     <Fact>
