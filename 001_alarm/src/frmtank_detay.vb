@@ -279,8 +279,8 @@ Partial Public Class frmtank_detay
 
     ''' <summary>
     ''' Logs a mixer stop in column 4 of the tank's latest row, if that row has no stop yet. A tank
-    ''' without a row (its mixer was not started since the program started) gets a new row 1 with
-    ''' the stop alone.
+    ''' with no row yet, such as a mixer left on at the last close, gets a new row 1 with the stop
+    ''' alone.
     ''' </summary>
     Friend Sub kr_stop_log(ByVal tankno As Integer)
         Dim satir As Integer

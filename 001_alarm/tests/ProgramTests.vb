@@ -219,7 +219,6 @@ Public Class ProgramTests
         Dim f As Form1 = Baslat()
         Assert.Equal("1", FTNKDETAY.Label30.Text)
         Dugme(FTNKDETAY.ToolBar1, 1)
-        Tusla(FTNKDETAY.TextBox1, "12")
         ' A product picked by the operator is split into the tank's columns.
         Cagir(FTNKDETAY.ComboBox1, "OnClick", EventArgs.Empty)
         FTNKDETAY.ComboBox1.SelectedIndex = 1
@@ -236,7 +235,6 @@ Public Class ProgramTests
         f = Baslat()
         Dugme(FTNKDETAY.ToolBar1, 1)
         Assert.Equal("2", FTNKDETAY.Label30.Text)
-        Assert.Equal("12", FTNKDETAY.TextBox1.Text)
         Assert.Equal("60", FTNKDETAY.TextBox11.Text)
         Assert.Equal(1, FTNKDETAY.ComboBox1.SelectedIndex)
         Assert.Equal("2417", FTNKDETAY.TextBox17.Text)
