@@ -425,9 +425,9 @@ Partial Public Class Form1
                 satirdigitaltarama(lstvar.Items.Item(i), i + 1, deger)
             End If
 
-            ' The next call resumes from this index.
-            alarm_sayacı = i
-            If alarm_sayacı >= lstvar.Items.Count - 1 Then
+            ' The next call resumes after this index.
+            alarm_sayacı = i + 1
+            If alarm_sayacı >= lstvar.Items.Count Then
                 alarm_sayacı = 0
                 basadonuldu = True
                 Exit For

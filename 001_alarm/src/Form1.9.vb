@@ -271,5 +271,61 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Once a second: takes the process values the PLC sent over AxMSComm1, runs the alarm scan,
+    ''' shows the tank markers and the alarm/warning icons, and answers the icons' requests. The
+    ''' PLC sends one line per reading: the values of var_1, var_2, ... in order, each followed by
+    ''' ";". The newest complete line gives the values; with none, they stay as they are. With no
+    ''' port set, or no device there, no values arrive and the next tick tries the port again.
+    ''' </summary>
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+        Static gelen As String = ""
+        Dim satirlar() As String
+        Dim degerler() As String
+        Dim k As Integer
+        Dim lmb As Integer
+
+        If Not AxMSComm1.PortOpen And AxMSComm1.CommPort <> "" Then
+            Try
+                AxMSComm1.PortOpen = True
+            Catch ex As Exception
+            End Try
+        End If
+        If AxMSComm1.PortOpen Then gelen = gelen & AxMSComm1.Input
+        ' The last piece is the line still arriving.
+        satirlar = Split(gelen, vbLf)
+        gelen = satirlar(UBound(satirlar))
+        ' Form3 offers var_1 to var_1000: each has a value, "0" until the PLC sends one.
+        lstvardeger.BeginUpdate()
+        Do While lstvardeger.Items.Count < 1000
+            lstvardeger.Items.Add("0")
+        Loop
+        If UBound(satirlar) > 0 Then
+            degerler = Split(Replace(satirlar(UBound(satirlar) - 1), vbCr, ""), ";")
+            For k = 0 To UBound(degerler) - 1
+                lstvardeger.Items(k) = degerler(k)
+            Next
+        End If
+        lstvardeger.EndUpdate()
+
+        ' A rule deleted since the last call can leave the scan past the end of the list.
+        If alarm_sayacı >= lstvar.Items.Count Then alarm_sayacı = 0
+        If lstvar.Items.Count > 0 Then alarm_sınama()
+        alarm_ikaz_tespit(0)
+        lmb = lamba()
+        FTNKDETAY.PictureBox82.Visible = (lmb = 1 Or lmb = 3)
+        FTNKDETAY.PictureBox81.Visible = (lmb = 2 Or lmb = 3)
+
+        ' The flag goes back first: the messages are modal and the timer keeps ticking.
+        If FTNKDETAY.TextBox22.Text = "alarmları getir" Then
+            FTNKDETAY.TextBox22.Text = "0"
+            alarmları_getir()
+        End If
+        If FTNKDETAY.TextBox22.Text = "ikazları getir" Then
+            FTNKDETAY.TextBox22.Text = "0"
+            ikazları_getir()
+        End If
+    End Sub
+
 
 End Class

@@ -14,6 +14,7 @@ Public Class ProgramTests
     Implements IDisposable
 
     Private ReadOnly klasor As String
+    Private socat As Process
 
     Public Sub New()
         klasor = Path.Combine(Path.GetTempPath(), "alarm-" & Guid.NewGuid().ToString("N"))
@@ -26,6 +27,7 @@ Public Class ProgramTests
         F1 = Nothing : FALOL = Nothing : FALM = Nothing : FAKT = Nothing : FESKİ = Nothing
         FTNKDETAY = Nothing : FBTNTANK = Nothing : FYAZ = Nothing : FTUS = Nothing : FJBLER = Nothing
         fkarıştırma = Nothing
+        If socat IsNot Nothing Then socat.Kill() : socat.WaitForExit()
         Environment.CurrentDirectory = Path.GetTempPath()
         Directory.Delete(klasor, True)
     End Sub
@@ -86,6 +88,42 @@ Public Class ProgramTests
             Threading.Thread.Sleep(10)
         End While
     End Sub
+
+    ''' <summary>Lets the program run until the condition holds, for 10 s at most.</summary>
+    Private Shared Function Bekle(ByVal kosul As Func(Of Boolean)) As Boolean
+        Dim son As Date = Date.Now.AddSeconds(10)
+        Do Until kosul() Or Date.Now > son
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return kosul()
+    End Function
+
+    ''' <summary>
+    ''' The PLC's serial line: socat makes a pseudo-terminal pair; the program's port is one end
+    ''' ("com"), and the test writes to the other ("plc") as the PLC does.
+    ''' </summary>
+    Private Function PlcHatti() As FileStream
+        Dim plc As String = Path.Combine(klasor, "plc")
+        Dim bilgi As New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & plc & " pty,raw,echo=0,link=" & Path.Combine(klasor, "com"))
+        bilgi.UseShellExecute = False
+        socat = Process.Start(bilgi)
+        Assert.True(Bekle(Function() File.Exists(plc) And File.Exists(Path.Combine(klasor, "com"))))
+        Return New FileStream(plc, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
+    End Function
+
+    Private Shared Sub Gonder(ByVal hat As FileStream, ByVal yazi As String)
+        Dim bayt As Byte() = Text.Encoding.ASCII.GetBytes(yazi)
+        hat.Write(bayt, 0, bayt.Length)
+        hat.Flush()
+    End Sub
+
+    ''' <summary>Column 1 of rows 1 and 2, sorted: the scan's timing decides their order.</summary>
+    Private Shared Function IlkIkiAd(ByVal g As AxMSFlexGridLib.AxMSFlexGrid) As String()
+        Dim adlar As String() = {Hucre(g, 1, 1), Hucre(g, 2, 1)}
+        Array.Sort(adlar)
+        Return adlar
+    End Function
 
     Private Shared Function Hucre(ByVal g As AxMSFlexGridLib.AxMSFlexGrid, ByVal satir As Integer, ByVal sutun As Integer) As String
         g.Row = satir
@@ -242,6 +280,74 @@ Public Class ProgramTests
         Assert.Equal("B2", Hucre(FTNKDETAY.axfkr, 2, 0))
         Assert.NotEqual("", Hucre(FTNKDETAY.axfkr, 1, 7))
         Assert.Equal("", Hucre(FTNKDETAY.axfkr, 3, 0))
+    End Sub
+
+    <Fact>
+    Public Sub PlcDegerleriAlarmVeIkazAcarGeriDonunceEskiAlarmlaraTasir()
+        File.WriteAllLines(Dosya("alarm", "yeni.txt"), {
+            "1;var_1;B1 seviye yüksek;ANALOG;;ALARM;80;BÜYÜK;cm;2;;sn;",
+            "2;var_2;B2 pompa arıza;DIGITAL;1;İKAZ;;;;;;sn;"})
+        Dim f As Form1 = Baslat()
+        f.Timer4.Interval = 100
+        Using plc As FileStream = PlcHatti()
+            f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
+            Gonder(plc, "85;1;" & vbLf)
+            ' Each tick scans one of the two rules; the icons show the red and the yellow row.
+            Assert.True(Bekle(Function() FTNKDETAY.PictureBox82.Visible And FTNKDETAY.PictureBox81.Visible))
+            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza"}, IlkIkiAd(FAKT.Axfaktif))
+            For satir As Integer = 1 To 2
+                If Hucre(FAKT.Axfaktif, satir, 2) = "85" Then
+                    Assert.Equal(Color.Red, FAKT.Axfaktif.CellBackColor)
+                Else
+                    Assert.Equal(Color.Yellow, FAKT.Axfaktif.CellBackColor)
+                End If
+            Next
+            Assert.True(FTNKDETAY.PictureBox80.Visible And FTNKDETAY.PictureBox83.Visible)
+            Assert.False(FTNKDETAY.PictureBox84.Visible)
+
+            ' The red icon asks Form1 for the alarms of the tank shown.
+            FTNKDETAY.Label30.Text = "1"
+            Dim mesaj As String = Nothing
+            Cevapla("MessageBoxForm", Sub(m)
+                                          mesaj = m.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(m)
+                                          m.DialogResult = DialogResult.OK
+                                      End Sub)
+            Cagir(FTNKDETAY.PictureBox82, "OnClick", EventArgs.Empty)
+            Assert.True(Bekle(Function() mesaj IsNot Nothing))
+            Assert.Equal("B1 seviye yüksek", mesaj)
+            Assert.Equal("0", FTNKDETAY.TextBox22.Text)
+
+            ' Below 80 - 2 and back to 0: both rows go to the history.
+            Gonder(plc, "77;0;" & vbLf)
+            Assert.True(Bekle(Function() Hucre(FAKT.Axfaktif, 1, 1) = ""))
+            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza"}, IlkIkiAd(FESKİ.axfeski))
+            For satir As Integer = 1 To 2
+                If Hucre(FESKİ.axfeski, satir, 1) = "B1 seviye yüksek" Then
+                    Assert.Equal({"85", "77"}, {Hucre(FESKİ.axfeski, satir, 2), Hucre(FESKİ.axfeski, satir, 5)})
+                End If
+            Next
+            Assert.True(Bekle(Function() Not (FTNKDETAY.PictureBox80.Visible Or FTNKDETAY.PictureBox83.Visible Or FTNKDETAY.PictureBox81.Visible Or FTNKDETAY.PictureBox82.Visible)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeriHatYalnizcaTamSatiriAlirCihazYokkenDeCalisir()
+        Dim f As Form1 = Baslat()
+        f.Timer4.Interval = 100
+        ' No device yet: the ticks go on without values, then the port opens once it is there.
+        f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
+        Assert.True(Bekle(Function() f.lstvardeger.Items.Count = 1000))
+        Assert.False(f.AxMSComm1.PortOpen)
+        Using plc As FileStream = PlcHatti()
+            Gonder(plc, "12;3")
+            Bekle(500)
+            Assert.True(f.AxMSComm1.PortOpen)
+            Assert.Equal("0", f.lstvardeger.Items(0))
+            Gonder(plc, ";" & vbLf & "4;")
+            Assert.True(Bekle(Function() f.lstvardeger.Items(1) = "3"))
+            Assert.Equal("12", f.lstvardeger.Items(0))
+            Assert.Equal("0", f.lstvardeger.Items(2))
+        End Using
     End Sub
 
 End Class
