@@ -115,8 +115,6 @@ namespace TalroRix.VI
 		/// </summary>
 		protected void PropertySet(string pinName)
 		{
-			if (!m_pins.ContainsKey(pinName))
-				throw new ArgumentException("The control has no pin named " + pinName, "pinName");
 			if (!m_pendingPins.Contains(pinName))
 				m_pendingPins.Add(pinName);
 			if (m_bInStep)

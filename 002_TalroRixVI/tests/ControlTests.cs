@@ -1,13 +1,19 @@
 /*
  * Tests of the controls as a program uses them. Controls are created behind the licence check,
  * through subclasses here that name a licence provider of the tests; a control created as a user
- * would is refused by that check.
+ * would is refused by that check. Painting, mouse and click handlers are run through the
+ * controls' own protected methods.
  */
 using System;
 using System.ComponentModel;
+using System.Drawing;
+using System.Reflection;
 using System.Windows.Forms;
 using TalroRix.VI;
 using Xunit;
+
+// The controls share the Windows Forms message loop of Mono; one test runs at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
 
 namespace TalroRix.VI.Tests
 {
@@ -28,18 +34,74 @@ namespace TalroRix.VI.Tests
 		}
 	}
 
-	[LicenseProvider(typeof(TestLicenseProvider))]
-	public class TestAnalogMeter : AnalogMeter
+	/// <summary>
+	/// A display whose shown value, the one RunBlock copies for painting, the tests can read.
+	/// </summary>
+	public interface IShowsValue
 	{
-		/// <summary>
-		/// The readout of the value the meter shows.
-		/// </summary>
-		public string Shown { get { return GetDisplayValue(m_internalValue); } }
+		object Value { get; set; }
+		decimal Shown { get; }
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestAnalogMeter : AnalogMeter, IShowsValue
+	{
+		public decimal Shown { get { return m_internalValue; } }
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestBarMeter : BarMeter, IShowsValue
+	{
+		public decimal Shown { get { return m_internalValue; } }
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestThermometer : Thermometer, IShowsValue
+	{
+		public decimal Shown { get { return m_internalValue; } }
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestDVM : DVM, IShowsValue
+	{
+		public decimal Shown { get { return m_internalValue; } }
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestKnob : Knob
+	{
 	}
 
 	[LicenseProvider(typeof(TestLicenseProvider))]
 	public class TestSlider : Slider
 	{
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestToggleSwitch : ToggleSwitch
+	{
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestBarChart : BarChart
+	{
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestAnalyzerBarChart : AnalyzerBarChart
+	{
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestStripChart : StripChart
+	{
+	}
+
+	[LicenseProvider(typeof(TestLicenseProvider))]
+	public class TestXYGraph : XYGraph
+	{
+		public Rectangle PlotArea { get { return m_plotRectangle; } }
+		public Rectangle YAxisArea { get { return m_yAxisRectangle; } }
 	}
 
 	/// <summary>
@@ -51,34 +113,144 @@ namespace TalroRix.VI.Tests
 
 	public class ControlTests
 	{
-		[Fact]
-		public void MeterShowsTheValueSetOnIt()
+		/// <summary>
+		/// Puts the control on a shown form, as a program does.
+		/// </summary>
+		internal static T OnForm<T>(T control) where T : Control
 		{
-			using (Form form = new Form())
+			Form form = new Form();
+			form.ClientSize = new Size(640, 480);
+			form.Controls.Add(control);
+			form.Show();
+			Application.DoEvents();
+			return control;
+		}
+
+		internal static void Close(Control control)
+		{
+			control.FindForm().Dispose();
+		}
+
+		/// <summary>
+		/// Runs one of the control's own protected event methods (OnPaint, OnMouseDown, ...).
+		/// </summary>
+		internal static void Raise(Control control, string method, EventArgs e)
+		{
+			try
 			{
-				TestAnalogMeter meter = new TestAnalogMeter();
-				form.Controls.Add(meter);
-				form.Show();
-
-				meter.Value = 7;
-
-				Assert.Equal("7", meter.Shown);
+				typeof(Control).GetMethod(method, BindingFlags.Instance | BindingFlags.NonPublic)
+					.Invoke(control, new object[] { e });
+			}
+			catch (TargetInvocationException ex)
+			{
+				throw ex.InnerException;
 			}
 		}
 
-		[Fact]
-		public void NonNumericValueIsReportedAndTheMeterKeepsItsValue()
+		/// <summary>
+		/// What the control's OnPaint draws, as a string of its pixels.
+		/// </summary>
+		static string Picture(Control control)
 		{
-			using (Form form = new Form())
+			using (Bitmap bitmap = new Bitmap(control.Width, control.Height))
 			{
-				TestAnalogMeter meter = new TestAnalogMeter();
-				form.Controls.Add(meter);
-				form.Show();
-				meter.Value = 4;
+				using (Graphics g = Graphics.FromImage(bitmap))
+					Raise(control, "OnPaint", new PaintEventArgs(g, control.ClientRectangle));
+				System.Text.StringBuilder pixels = new System.Text.StringBuilder();
+				for (int y = 0; y < bitmap.Height; y++)
+					for (int x = 0; x < bitmap.Width; x++)
+						pixels.Append(bitmap.GetPixel(x, y).ToArgb()).Append(',');
+				return pixels.ToString();
+			}
+		}
 
-				Assert.Throws<NonNumericValueExeption>(() => meter.Value = "four");
+		static IShowsValue Display(string name)
+		{
+			switch (name)
+			{
+				case "AnalogMeter": return new TestAnalogMeter();
+				case "BarMeter": return new TestBarMeter();
+				case "Thermometer": return new TestThermometer();
+				default: return new TestDVM();
+			}
+		}
 
-				Assert.Equal("4", meter.Shown);
+		[Theory]
+		[InlineData("AnalogMeter", 10)]
+		[InlineData("BarMeter", 10)]
+		[InlineData("Thermometer", 100)]
+		public void DisplayShowsItsValueClampedToItsScale(string name, int maxValue)
+		{
+			IShowsValue display = OnForm((Control)Display(name)) as IShowsValue;
+
+			display.Value = 7;
+			Assert.Equal(7m, display.Shown);
+			display.Value = 1000;
+			Assert.Equal(maxValue, display.Shown);
+			display.Value = -5;
+			Assert.Equal(0m, display.Shown);
+			Close((Control)display);
+		}
+
+		[Fact]
+		public void DvmShowsItsValueUnclamped()
+		{
+			TestDVM dvm = OnForm(new TestDVM());
+
+			dvm.Value = 12345.5;
+
+			Assert.Equal(12345.5m, dvm.Shown);
+			Close(dvm);
+		}
+
+		[Theory]
+		[InlineData("AnalogMeter")]
+		[InlineData("BarMeter")]
+		[InlineData("Thermometer")]
+		[InlineData("DVM")]
+		public void DisplayReportsWhatItCannotShowAndKeepsItsValue(string name)
+		{
+			IShowsValue display = OnForm((Control)Display(name)) as IShowsValue;
+			display.Value = 4;
+
+			Assert.Throws<NonNumericValueExeption>(() => display.Value = "four");
+			Assert.Throws<InvalidArrayDimensionException>(() => display.Value = new double[2, 2]);
+			Assert.Equal(4m, display.Shown);
+
+			// A one-dimensional array shows its mean.
+			display.Value = new double[] { 1, 2, 6 };
+			Assert.Equal(3m, display.Shown);
+			Close((Control)display);
+		}
+
+		/// <summary>
+		/// The Thermometer is left out: under Mono its paint stops at the bulb (see README).
+		/// </summary>
+		[Fact]
+		public void ControlsRepaintWhatTheirValueBecomes()
+		{
+			TestAnalogMeter meter = OnForm(new TestAnalogMeter());
+			TestBarMeter bar = OnForm(new TestBarMeter());
+			TestDVM dvm = OnForm(new TestDVM());
+			TestKnob knob = OnForm(new TestKnob());
+			TestSlider slider = OnForm(new TestSlider());
+			TestToggleSwitch toggle = OnForm(new TestToggleSwitch());
+			Action<decimal>[] setters = {
+				v => meter.Value = v, v => bar.Value = v, v => dvm.Value = v,
+				v => knob.InputValue = v, v => slider.InputValue = v, v => toggle.InputValue = v > 5 };
+			Control[] controls = { meter, bar, dvm, knob, slider, toggle };
+
+			for (int i = 0; i < controls.Length; i++)
+			{
+				setters[i](2);
+				string low = Picture(controls[i]);
+				setters[i](8);
+				string high = Picture(controls[i]);
+				setters[i](2);
+
+				Assert.NotEqual(low, high);
+				Assert.Equal(low, Picture(controls[i]));
+				Close(controls[i]);
 			}
 		}
 
@@ -92,6 +264,77 @@ namespace TalroRix.VI.Tests
 			slider.InputValue = 3;
 
 			Assert.Equal(3, handedOn);
+		}
+
+		[Fact]
+		public void KnobAndSliderClampAndSnapTheirInputToTheirSteps()
+		{
+			TestKnob knob = OnForm(new TestKnob());
+			TestSlider slider = OnForm(new TestSlider());
+			knob.StepSize = slider.StepSize = 3;
+			int readies = 0;
+			knob.DataReady += (sender, e) => readies++;
+			slider.DataReady += (sender, e) => readies++;
+
+			knob.InputValue = slider.InputValue = 7;
+			Assert.Equal(6m, knob.OutputValue);
+			Assert.Equal(6m, slider.OutputValue);
+
+			knob.InputValue = slider.InputValue = 50;
+			Assert.Equal(9m, knob.OutputValue);
+			Assert.Equal(9m, slider.OutputValue);
+			Assert.Equal(4, readies);
+			Close(knob);
+			Close(slider);
+		}
+
+		/// <summary>
+		/// Drags with the left button through the given points, in client coordinates.
+		/// </summary>
+		static void Drag(Control control, params Point[] points)
+		{
+			Raise(control, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, points[0].X, points[0].Y, 0));
+			foreach (Point p in points)
+				Raise(control, "OnMouseMove", new MouseEventArgs(MouseButtons.Left, 0, p.X, p.Y, 0));
+			Raise(control, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, points[points.Length - 1].X, points[points.Length - 1].Y, 0));
+		}
+
+		[Fact]
+		public void DraggingTheKnobOrSliderChangesItsValue()
+		{
+			TestKnob knob = OnForm(new TestKnob());
+			TestSlider slider = OnForm(new TestSlider());
+			decimal knobReady = -1, sliderReady = -1;
+			knob.DataReady += (sender, e) => knobReady = knob.OutputValue;
+			slider.DataReady += (sender, e) => sliderReady = slider.OutputValue;
+
+			// The knob turns clockwise from its minimum at the lower left; the slider is pushed
+			// up from its minimum at the bottom.
+			Drag(knob, new Point(30, 100), new Point(20, 64), new Point(30, 30), new Point(64, 20), new Point(100, 30), new Point(110, 64));
+			Drag(slider, new Point(32, 180), new Point(32, 150), new Point(32, 120), new Point(32, 90), new Point(32, 60));
+
+			Assert.InRange(knob.OutputValue, 6m, 9m);
+			Assert.Equal(knob.OutputValue, knobReady);
+			Assert.InRange(slider.OutputValue, 6m, 9m);
+			Assert.Equal(slider.OutputValue, sliderReady);
+			Close(knob);
+			Close(slider);
+		}
+
+		[Fact]
+		public void ClickingTheToggleSwitchSwitchesItAndRaisesItsEvents()
+		{
+			TestToggleSwitch toggle = OnForm(new TestToggleSwitch());
+			bool? clicked = null, ready = null;
+			toggle.Click += (sender, e) => clicked = toggle.InputValue;
+			toggle.DataReady += (sender, e) => ready = toggle.OutputValue;
+
+			Raise(toggle, "OnClick", EventArgs.Empty);
+
+			Assert.True(toggle.InputValue);
+			Assert.True(clicked);
+			Assert.True(ready);
+			Close(toggle);
 		}
 
 		[Fact]

@@ -1,0 +1,140 @@
+/*
+ * Tests of the graphs as a program feeds them data: each plots on axes that scale to the data,
+ * and its legend carries the values under the markers.
+ */
+using System;
+using System.Reflection;
+using System.Windows.Forms;
+using TalroRix.Common;
+using Xunit;
+
+namespace TalroRix.VI.Tests
+{
+	public class GraphTests
+	{
+		static T Shown<T>(T graph) where T : BaseGraph
+		{
+			graph.Size = new System.Drawing.Size(400, 300);
+			return ControlTests.OnForm(graph);
+		}
+
+		/// <summary>
+		/// Shows the legend and marker 1 once the data is laid out, and returns the legend's labels.
+		/// </summary>
+		static string[] LegendWithMarker(BaseGraph graph)
+		{
+			Application.DoEvents();
+			graph.Legend.Visible = true;
+			graph.ShowMarker1 = true;
+			Application.DoEvents();
+			return (string[])typeof(Legend).GetProperty("Labels", BindingFlags.Instance | BindingFlags.NonPublic)
+				.GetValue(graph.Legend, null);
+		}
+
+		static string Format(BaseGraph graph, Axis yAxis, int series)
+		{
+			return graph.SeriesLabels[series] + ": " + graph.Marker1Values[series + 1].ToString("F" + yAxis.LabelPrecision);
+		}
+
+		[Fact]
+		public void BarChartPlotsItsBinsWithMarkerAndLegend()
+		{
+			TestBarChart chart = Shown(new TestBarChart());
+			double[] heights = { 3, 7, 2, 8, 5 };
+
+			chart.Value = new double[,] { { 1, 2, 3, 4, 5 }, { 3, 7, 2, 8, 5 } };
+			string[] legend = LegendWithMarker(chart);
+
+			Assert.Equal(1, chart.XAxis.MinValue);
+			Assert.Equal(6, chart.XAxis.MaxValue);
+			Assert.InRange(chart.YAxis.MaxValue, 8, 10);
+			// The marker reads the bar it stands on.
+			Assert.Equal(heights[(int)chart.Marker1Values[0] - 1], chart.Marker1Values[1]);
+			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
+			ControlTests.Close(chart);
+		}
+
+		[Fact]
+		public void AnalyzerBarChartPlotsItsSeriesPerCategory()
+		{
+			TestAnalyzerBarChart chart = Shown(new TestAnalyzerBarChart());
+			chart.SeriesLabels = new string[] { "first", "second", "", "", "", "", "", "" };
+
+			chart.Values = new object[,] { { "a", "b", "c" }, { 1.0, 4.0, 2.0 }, { 2.0, 1.0, 3.0 } };
+			string[] legend = LegendWithMarker(chart);
+
+			Assert.Equal(new string[] { "a", "b", "c" }, chart.XLabels);
+			Assert.InRange(chart.YAxis.MaxValue, 4, 5);
+			Assert.Equal(new double[] { 1, 4, 2 }[(int)chart.Marker1Values[0]], chart.Marker1Values[1]);
+			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
+			ControlTests.Close(chart);
+		}
+
+		[Fact]
+		public void StripChartScrollsAsValuesArrive()
+		{
+			TestStripChart chart = Shown(new TestStripChart());
+			LegendWithMarker(chart);
+
+			for (int i = 0; i < 100; i++)
+				chart.Value = new double[] { i };
+			Application.DoEvents();
+			double before = chart.Marker1Values[1];
+			for (int i = 100; i < 150; i++)
+				chart.Value = new double[] { i };
+			Application.DoEvents();
+
+			double[,] shown = chart.DisplayDataBuffer;
+			int last = shown.GetLength(1) - 1;
+			Assert.Equal(149, shown[0, last]);
+			Assert.Equal(149 - last, shown[0, 0]);
+			Assert.InRange(chart.YAxis.MinValue, 149 - last - 10, 149 - last);
+			// The sample under the fixed marker moves on with the data.
+			Assert.InRange(chart.Marker1Values[1] - before, 45, 55);
+			ControlTests.Close(chart);
+		}
+
+		[Fact]
+		public void XYGraphPlotsEachSeriesAgainstItsXValues()
+		{
+			TestXYGraph graph = Shown(new TestXYGraph());
+
+			graph.XValues = new double[] { 0, 1, 2, 3, 4, 5 };
+			graph.YValues = new double[,] { { 0, 1, 4, 9, 16, 25 }, { 25, 16, 9, 4, 1, 0 } };
+			string[] legend = LegendWithMarker(graph);
+
+			Assert.Equal(0, graph.XAxis.MinValue);
+			Assert.Equal(5, graph.XAxis.MaxValue);
+			Assert.InRange(graph.YAxis.MinValue, -5, 0);
+			Assert.InRange(graph.YAxis.MaxValue, 25, 30);
+			// The marker reads each series at the X value nearest to it.
+			int nearest = (int)Math.Round(graph.Marker1Values[0]);
+			Assert.Equal(nearest * nearest, graph.Marker1Values[1]);
+			Assert.Equal((5 - nearest) * (5 - nearest), graph.Marker1Values[2]);
+			Assert.Equal(Format(graph, graph.YAxis, 1), legend[1]);
+			ControlTests.Close(graph);
+		}
+
+		[Fact]
+		public void GraphsReportDataTheyCannotPlot()
+		{
+			TestBarChart bars = Shown(new TestBarChart());
+			TestAnalyzerBarChart analyzer = Shown(new TestAnalyzerBarChart());
+			TestStripChart strip = Shown(new TestStripChart());
+			TestXYGraph xy = Shown(new TestXYGraph());
+
+			Assert.Throws<InvalidArrayDimensionException>(() => bars.Value = new double[] { 1, 2 });
+			Assert.Throws<TalroRixException>(() => bars.Value = new double[3, 2]);
+			Assert.Throws<NonNumericValueExeption>(() => bars.Value = new object[,] { { 1, 2 }, { "x", 3 } });
+			bars.Value = new double[2, 2];
+			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.Values = new double[] { 1, 2 });
+			Assert.Throws<NonNumericValueExeption>(() => analyzer.Values = new object[,] { { "a" }, { "x" } });
+			Assert.Throws<NonNumericValueExeption>(() => strip.Value = new object[] { "x" });
+			Assert.Throws<TalroRixException>(() => strip.Value = new double[strip.BufferSize + 1]);
+			Assert.Throws<InvalidArrayDimensionException>(() => xy.YValues = new double[1, 1, 1]);
+			Assert.Throws<NonNumericValueExeption>(() => xy.XValues = new object[] { "x" });
+			foreach (Control graph in new Control[] { bars, analyzer, strip, xy })
+				ControlTests.Close(graph);
+		}
+	}
+}
