@@ -145,7 +145,7 @@ namespace TalroRix.VI
 			m_SeriesColors = GetSeriesColors();
 
 			m_SeriesLabels = new string[BarChartMaxPlots];
-			m_SeriesLabelsVisible = new bool[BarChartMaxPlots];
+			m_SeriesLabelsVisible = new bool[] {true,true,true,true,true,true,true,true};
 
 			//Make the default first color Firebrick
 			c_DefaultColors[0] = System.Drawing.Color.Firebrick;

@@ -3,6 +3,7 @@
  * and its legend carries the values under the markers.
  */
 using System;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using TalroRix.Common;
@@ -19,7 +20,8 @@ namespace TalroRix.VI.Tests
 		}
 
 		/// <summary>
-		/// Shows the legend and marker 1 once the data is laid out, and returns the legend's labels.
+		/// Shows the legend and marker 1 once the data is laid out, and returns the entries the
+		/// legend draws: the visible series that have a label.
 		/// </summary>
 		static string[] LegendWithMarker(BaseGraph graph)
 		{
@@ -27,8 +29,14 @@ namespace TalroRix.VI.Tests
 			graph.Legend.Visible = true;
 			graph.ShowMarker1 = true;
 			Application.DoEvents();
-			return (string[])typeof(Legend).GetProperty("Labels", BindingFlags.Instance | BindingFlags.NonPublic)
-				.GetValue(graph.Legend, null);
+			string[] labels = (string[])Internal(graph.Legend, "Labels");
+			bool[] visible = (bool[])Internal(graph.Legend, "LabelsVisible");
+			return labels.Where((label, i) => visible[i] && label != "").ToArray();
+		}
+
+		static object Internal(Legend legend, string property)
+		{
+			return typeof(Legend).GetProperty(property, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(legend, null);
 		}
 
 		static string Format(BaseGraph graph, Axis yAxis, int series)
