@@ -2,7 +2,7 @@
  * The part of BaseGraph that hands the legend what it shows: one entry per series, with the
  * series label, its visibility and its current colour. While a marker is shown, each label also
  * carries the value of its series under that marker, with the Y axis's label precision, so the
- * legend is set again whenever the marker values are recalculated.
+ * legend is set again whenever the marker values are recalculated, also while a marker is dragged.
  */
 using System.Drawing;
 
@@ -35,7 +35,7 @@ namespace TalroRix.VI
                 {
                     // Slot 0 of the marker values is the X value; series i is in slot i + 1.
                     double[] values = markerValues[marker];
-                    if (m_showMarker[marker] && values != null && i + 1 < values.Length)
+                    if ((m_showMarker[marker] || m_bInMarker[marker]) && values != null && i + 1 < values.Length)
                     {
                         labels[i] += separator + values[i + 1].ToString(format);
                         separator = " | ";

@@ -102,6 +102,7 @@ namespace TalroRix.VI.Tests
 	{
 		public Rectangle PlotArea { get { return m_plotRectangle; } }
 		public Rectangle YAxisArea { get { return m_yAxisRectangle; } }
+		public Rectangle Marker1Handle { get { return m_rectMarker[0]; } }
 	}
 
 	/// <summary>

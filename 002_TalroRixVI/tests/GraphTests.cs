@@ -5,6 +5,7 @@
 using System;
 using System.Linq;
 using System.Reflection;
+using System.Drawing;
 using System.Windows.Forms;
 using TalroRix.Common;
 using Xunit;
@@ -29,6 +30,11 @@ namespace TalroRix.VI.Tests
 			graph.Legend.Visible = true;
 			graph.ShowMarker1 = true;
 			Application.DoEvents();
+			return LegendEntries(graph);
+		}
+
+		static string[] LegendEntries(BaseGraph graph)
+		{
 			string[] labels = (string[])Internal(graph.Legend, "Labels");
 			bool[] visible = (bool[])Internal(graph.Legend, "LabelsVisible");
 			return labels.Where((label, i) => visible[i] && label != "").ToArray();
@@ -120,6 +126,31 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(nearest * nearest, graph.Marker1Values[1]);
 			Assert.Equal((5 - nearest) * (5 - nearest), graph.Marker1Values[2]);
 			Assert.Equal(Format(graph, graph.YAxis, 1), legend[1]);
+			ControlTests.Close(graph);
+		}
+
+		[Fact]
+		public void DraggedMarkerReadsTheSeriesAsItMoves()
+		{
+			TestXYGraph graph = Shown(new TestXYGraph());
+			graph.XValues = new double[] { 0, 1, 2, 3, 4, 5 };
+			graph.YValues = new double[] { 0, 10, 20, 30, 40, 50 };
+			LegendWithMarker(graph);
+			int changes = 0;
+			graph.Marker1Changed += (sender, e) => changes++;
+			Rectangle handle = graph.Marker1Handle;
+			int x = handle.X + handle.Width / 2, y = handle.Y + handle.Height / 2;
+
+			ControlTests.Raise(graph, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, x, y, 0));
+			ControlTests.Raise(graph, "OnMouseMove", new MouseEventArgs(MouseButtons.Left, 0, x + 100, y, 0));
+			string[] whileDragged = LegendEntries(graph);
+			ControlTests.Raise(graph, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, x + 100, y, 0));
+			Application.DoEvents();
+
+			Assert.Equal(10 * Math.Round(graph.Marker1Values[0]), graph.Marker1Values[1]);
+			Assert.Equal(Format(graph, graph.YAxis, 0), whileDragged[0]);
+			Assert.Equal(Format(graph, graph.YAxis, 0), LegendEntries(graph)[0]);
+			Assert.Equal(1, changes);
 			ControlTests.Close(graph);
 		}
 
