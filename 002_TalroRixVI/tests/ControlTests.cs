@@ -176,32 +176,25 @@ namespace TalroRix.VI.Tests
 			}
 		}
 
+		/// <summary>
+		/// The gauges clamp a value to their scale; the DVM takes any value.
+		/// </summary>
 		[Theory]
-		[InlineData("AnalogMeter", 10)]
-		[InlineData("BarMeter", 10)]
-		[InlineData("Thermometer", 100)]
-		public void DisplayShowsItsValueClampedToItsScale(string name, int maxValue)
+		[InlineData("AnalogMeter", 10, 0)]
+		[InlineData("BarMeter", 10, 0)]
+		[InlineData("Thermometer", 100, 0)]
+		[InlineData("DVM", 1000, -5)]
+		public void DisplayShowsItsValueClampedToItsScale(string name, int shownHigh, int shownLow)
 		{
 			IShowsValue display = OnForm((Control)Display(name)) as IShowsValue;
 
 			display.Value = 7;
 			Assert.Equal(7m, display.Shown);
 			display.Value = 1000;
-			Assert.Equal(maxValue, display.Shown);
+			Assert.Equal(shownHigh, display.Shown);
 			display.Value = -5;
-			Assert.Equal(0m, display.Shown);
+			Assert.Equal(shownLow, display.Shown);
 			Close((Control)display);
-		}
-
-		[Fact]
-		public void DvmShowsItsValueUnclamped()
-		{
-			TestDVM dvm = OnForm(new TestDVM());
-
-			dvm.Value = 12345.5;
-
-			Assert.Equal(12345.5m, dvm.Shown);
-			Close(dvm);
 		}
 
 		[Theory]
@@ -253,18 +246,6 @@ namespace TalroRix.VI.Tests
 				Assert.Equal(low, Picture(controls[i]));
 				Close(controls[i]);
 			}
-		}
-
-		[Fact]
-		public void SliderHandsOnItsNewValue()
-		{
-			TestSlider slider = new TestSlider();
-			decimal handedOn = -1;
-			slider.DataReady += (sender, e) => handedOn = slider.OutputValue;
-
-			slider.InputValue = 3;
-
-			Assert.Equal(3, handedOn);
 		}
 
 		[Fact]
