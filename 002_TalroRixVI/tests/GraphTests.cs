@@ -16,7 +16,7 @@ namespace TalroRix.VI.Tests
 	{
 		static T Shown<T>(T graph) where T : BaseGraph
 		{
-			graph.Size = new System.Drawing.Size(400, 300);
+			graph.Size = new Size(400, 300);
 			return ControlTests.OnForm(graph);
 		}
 
