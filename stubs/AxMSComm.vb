@@ -5,12 +5,7 @@
 ' number), read from the "CommPort" entry of the program's appSettings (alarm.exe.config). The
 ' device is opened as a file, since Mono's SerialPort cannot open a pseudo-terminal. A reader
 ' thread keeps what arrives in the input buffer, which Input hands over and empties, so reading
-' never waits.
-Imports System.ComponentModel
-Imports System.Configuration
-Imports System.IO
-Imports System.Text
-Imports System.Threading
+' never waits. When the device goes away the port closes, so that it can be opened again.
 
 Namespace Global.AxMSCommLib
 
@@ -18,14 +13,12 @@ Namespace Global.AxMSCommLib
         Inherits Control
         Implements ISupportInitialize
 
-        Private holder As ContainerControl
         Private port As FileStream
         Private ReadOnly inBuffer As New StringBuilder()
 
         ''' <summary>The form that holds the control, as ActiveX controls need it.</summary>
         Public WriteOnly Property ContainingControl() As ContainerControl
             Set(ByVal value As ContainerControl)
-                holder = value
             End Set
         End Property
 
@@ -69,7 +62,7 @@ Namespace Global.AxMSCommLib
             End Get
         End Property
 
-        ''' <summary>Reads the device until it is closed or goes away.</summary>
+        ''' <summary>Reads the device until it is closed, or until it goes away and the port closes.</summary>
         Private Sub Receive(ByVal device As Object)
             Dim stream As FileStream = CType(device, FileStream)
             Dim decoder As Decoder = Encoding.Default.GetDecoder()
@@ -87,6 +80,7 @@ Namespace Global.AxMSCommLib
             Catch ex As IOException
             Catch ex As ObjectDisposedException
             End Try
+            If port Is stream Then PortOpen = False
         End Sub
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)

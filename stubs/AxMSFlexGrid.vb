@@ -4,8 +4,6 @@
 ' cell, draws its cells, and works on the current cell (Row, Col) as the ActiveX grid does.
 ' Sizes are in twips (15 per pixel). Row 0 and column 0 are fixed (headers and row numbers).
 ' The grid sizes that the lost OcxState held are set by each form's designer code.
-Imports System.Collections.Generic
-Imports System.ComponentModel
 
 Namespace Global.AxMSFlexGridLib
 

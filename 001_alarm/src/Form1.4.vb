@@ -441,8 +441,8 @@ Partial Public Class Form1
         Return st
     End Function
     ''' <summary>
-    ''' Appends FESKİ.axfeski rows 1 to 999 as they stand at call time, stopping at the first empty
-    ''' column 0. Rows already written by an earlier call are written again if still in the grid.
+    ''' Rewrites eski.txt with FESKİ.axfeski rows 1 to 999 as they stand at call time, stopping at
+    ''' the first empty column 0: the file is the grid's copy.
     ''' </summary>
     Friend Sub eskialmkaydet()
         Dim dosyaadi As String
@@ -456,7 +456,7 @@ Partial Public Class Form1
             MkDir(dosyayolu)
         End If
 
-        FileOpen(1, dosyaadi, OpenMode.Append)
+        FileOpen(1, dosyaadi, OpenMode.Output)
 
         FESKİ.axfeski.Col = 0
         FESKİ.axfeski.Row = dsy

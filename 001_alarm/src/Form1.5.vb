@@ -38,12 +38,8 @@ Partial Public Class Form1
                     ' 7 direction the entry was raised with. All three must match the config row.
                     If FAKT.lst2.Items.Item(i) & FAKT.lst3.Items.Item(i) & FAKT.lst4.Items.Item(i) = vartipi & baslangic_deger & bitis_deger Then
                         FAKT.axf.Col = 9
-                        ' Read only while the field is empty, so the first hysteresis value found
-                        ' stays in the field and is used for every later variable here and in
-                        ' silinecekaktifno.
-                        If histerisiz = "" Then
-                            histerisiz = FAKT.axf.Text
-                        End If
+                        ' The rule's own hysteresis, which silinecekaktifno uses next.
+                        histerisiz = FAKT.axf.Text
                         FAKT.axf.Col = 7
                         If FAKT.axf.Text = "BÜYÜK" Then
                             ' The alarm clears only once the value passes the limit by the
@@ -392,6 +388,23 @@ Partial Public Class Form1
         Loop
 
     End Function
+    ''' <summary>
+    ''' Rewrites aktif.txt with the active rows, one line each as Form3.axfaktifsilineceksatiral
+    ''' builds it, so that aktif_alarmlar reads them back when it is made anew.
+    ''' </summary>
+    Private Sub aktifkaydet()
+        Dim satir As Integer = 1
+        FileOpen(1, "c:\scada\alarm\aktif.txt", OpenMode.Output)
+        FAKT.Axfaktif.Col = 0
+        FAKT.Axfaktif.Row = satir
+        Do While FAKT.Axfaktif.Text <> ""
+            PrintLine(1, Form3.axfaktifsilineceksatiral(satir))
+            FAKT.Axfaktif.Col = 0
+            satir = satir + 1
+            FAKT.Axfaktif.Row = satir
+        Loop
+        FileClose(1)
+    End Sub
     Private Sub alarm_sınama()
 
         Dim i As Integer
@@ -403,6 +416,7 @@ Partial Public Class Form1
         Dim t2 As String
         Dim eskiallar As Integer
         Dim basadonuldu As Boolean
+        Dim degisti As Boolean
         ' Each call checks a slice of about Count/43 + 1 variables, so covering the whole list
         ' takes many calls. With 430 variables a call checks 11.
         For i = alarm_sayacı To (alarm_sayacı + (lstvar.Items.Count / 43))
@@ -415,12 +429,14 @@ Partial Public Class Form1
                 ' runs.
                 Do Until silinecekvarmi(lstvar.Items.Item(i), "a", i + 1) = False
                     aktifsatirlariyukaritasi(silinecekaktifno(lstvar.Items.Item(i), "a") + 1)
+                    degisti = True
                 Loop
                 satiranalogtarama(lstvar.Items.Item(i), i + 1, deger)
             End If
             If deger <> "" And lstaxd.Items.Item(i) = "DIGITAL" Then
                 Do Until silinecekvarmi(lstvar.Items.Item(i), "d", i + 1) = False
                     aktifsatirlariyukaritasi(silinecekaktifno(lstvar.Items.Item(i), "d") + 1)
+                    degisti = True
                 Loop
                 satirdigitaltarama(lstvar.Items.Item(i), i + 1, deger)
             End If
@@ -433,6 +449,8 @@ Partial Public Class Form1
                 Exit For
             End If
         Next
+        ' A raised row sets TextBox21 to 1 until Timer4 answers it.
+        If degisti Or FTNKDETAY.TextBox21.Text = "1" Then aktifkaydet()
         ' Grid resizing and tank switching run only on the call that completes the pass.
         If Not basadonuldu Then
             Exit Sub

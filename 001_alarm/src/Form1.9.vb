@@ -276,11 +276,14 @@ Partial Public Class Form1
     ''' Once a second: takes the process values the PLC sent over AxMSComm1, runs the alarm scan,
     ''' shows the tank markers and the alarm/warning icons, and answers the icons' requests. The
     ''' PLC sends one line per reading: the values of var_1, var_2, ... in order, each followed by
-    ''' ";". The newest complete line gives the values; with none, they stay as they are. With no
-    ''' port set, or no device there, no values arrive and the next tick tries the port again.
+    ''' ";". The newest complete line gives the values; with none, they stay as they are, and until
+    ''' the first one has come no scan runs. With no port set, or no device there, no values arrive
+    ''' and the next tick tries the port again. A new alarm row (the flag TextBox21) refreshes the
+    ''' visible copy of Aktif Alarmlar.
     ''' </summary>
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Static gelen As String = ""
+        Static degergeldi As Boolean
         Dim satirlar() As String
         Dim degerler() As String
         Dim k As Integer
@@ -302,6 +305,7 @@ Partial Public Class Form1
             lstvardeger.Items.Add("0")
         Loop
         If UBound(satirlar) > 0 Then
+            degergeldi = True
             degerler = Split(Replace(satirlar(UBound(satirlar) - 1), vbCr, ""), ";")
             For k = 0 To UBound(degerler) - 1
                 lstvardeger.Items(k) = degerler(k)
@@ -311,7 +315,11 @@ Partial Public Class Form1
 
         ' A rule deleted since the last call can leave the scan past the end of the list.
         If alarm_sayacı >= lstvar.Items.Count Then alarm_sayacı = 0
-        If lstvar.Items.Count > 0 Then alarm_sınama()
+        If lstvar.Items.Count > 0 And degergeldi Then alarm_sınama()
+        If FTNKDETAY.TextBox21.Text = "1" Then
+            FAKT.flxkopyala()
+            FTNKDETAY.TextBox21.Text = "0"
+        End If
         alarm_ikaz_tespit(0)
         lmb = lamba()
         FTNKDETAY.PictureBox82.Visible = (lmb = 1 Or lmb = 3)

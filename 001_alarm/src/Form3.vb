@@ -469,7 +469,7 @@ Public Class Form3
     ''' Builds one file line: grid columns 0 to 5, then the matching lst, lst2, lst3 and lst4
     ''' entries, each followed by ';'. The lists are zero-based, hence satir - 1.
     ''' </summary>
-    Private Function axfaktifsilineceksatiral(ByVal satir As Integer) As String
+    Friend Shared Function axfaktifsilineceksatiral(ByVal satir As Integer) As String
 
         Dim i As Integer
         FAKT.Axfaktif.Row = satir

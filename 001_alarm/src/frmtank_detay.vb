@@ -279,8 +279,7 @@ Partial Public Class frmtank_detay
 
     ''' <summary>
     ''' Logs a mixer stop in column 4 of the tank's latest row, if that row has no stop yet. A tank
-    ''' with no row yet, such as a mixer left on at the last close, gets a new row 1 with the stop
-    ''' alone.
+    ''' with no open row logs nothing.
     ''' </summary>
     Friend Sub kr_stop_log(ByVal tankno As Integer)
         Dim satir As Integer
@@ -293,10 +292,6 @@ Partial Public Class frmtank_detay
                 Exit Sub
             End If
         Next
-        kr_start_log(tankno)
-        axfkr.Row = 1
-        axfkr.Col = 3 : axfkr.Text = ""
-        axfkr.Col = 4 : axfkr.Text = Date.Now.ToShortTimeString
     End Sub
 
     ''' <summary>
