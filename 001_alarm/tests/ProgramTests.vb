@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports alarm
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -118,11 +114,14 @@ Public Class ProgramTests
         hat.Flush()
     End Sub
 
-    ''' <summary>Column 1 of rows 1 and 2, sorted: the scan's timing decides their order.</summary>
-    Private Shared Function IlkIkiAd(ByVal g As AxMSFlexGridLib.AxMSFlexGrid) As String()
-        Dim adlar As String() = {Hucre(g, 1, 1), Hucre(g, 2, 1)}
-        Array.Sort(adlar)
-        Return adlar
+    ''' <summary>Column 1 of rows 1 to n, sorted: the scan's timing decides their order.</summary>
+    Private Shared Function Adlar(ByVal g As AxMSFlexGridLib.AxMSFlexGrid, ByVal n As Integer) As String()
+        Dim ad(n - 1) As String
+        For satir As Integer = 1 To n
+            ad(satir - 1) = Hucre(g, satir, 1)
+        Next
+        Array.Sort(ad)
+        Return ad
     End Function
 
     Private Shared Function Hucre(ByVal g As AxMSFlexGridLib.AxMSFlexGrid, ByVal satir As Integer, ByVal sutun As Integer) As String
@@ -158,6 +157,17 @@ Public Class ProgramTests
         Dim f As Form1 = Baslat()
         SifreyleAc(f, "123")
         Assert.True(FALOL Is Nothing)
+        ' A code not accepted is not kept: the wrong one, and the right one cancelled with İPTAL.
+        Dim kutu As String = Nothing
+        Cevapla("Form4", Sub(d)
+                             kutu = CType(d, Form4).TextBox1.Text
+                             CType(d, Form4).TextBox1.Text = "041971"
+                             CType(d, Form4).Button2.PerformClick()
+                         End Sub)
+        Dugme(f.ToolBar1, 10)
+        Assert.Equal("", kutu)
+        Bekle(1300)
+        Assert.False(FTNKDETAY.GroupBox11.Visible)
         SifreyleAc(f, "041971")
         Assert.Contains(FALOL, f.MdiChildren)
         ' The code stays in the dialog's box, so Timer2 unlocks the engineering fields.
@@ -299,24 +309,27 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub TumKaristiricilarKapaninKaristirmaKaydinaVeGunDosyasinaYazilir()
+    Public Sub TumKaristiricilarKapaninYalnizcaCalisaninDurusuYazilir()
+        Dim alanlar(38) As String
+        alanlar(27) = "on"
+        File.WriteAllLines(Dosya("tank", "tank.txt"), {"", String.Join(";", alanlar) & ";"})
         Dim f As Form1 = Baslat()
+        ' B2's mixer runs: its button in the mixing window logs a stamped entry and an open one.
+        Dugme(f.ToolBar1, 55)
+        Dugme(fkarıştırma.ToolBar1, 1)
+        Assert.Equal("", Hucre(FTNKDETAY.axfkr, 1, 4))
         Evet()
         Dugme(f.ToolBar1, 50)
         Assert.Equal("off", Hucre(FTNKDETAY.axf, 43, 27))
-        ' A mixer whose stop is logged already is not logged again.
-        Evet()
-        Dugme(f.ToolBar1, 50)
-        Dugme(f.ToolBar1, 55)
-        Assert.Equal("431", Hucre(fkarıştırma.axfkr, 1, 0))
-        Assert.Equal("B1", Hucre(fkarıştırma.axfkr, 43, 0))
-        Assert.NotEqual("", Hucre(fkarıştırma.axfkr, 43, 4))
-        Assert.Equal("", Hucre(fkarıştırma.axfkr, 44, 0))
+        ' The open entry gets its stop; the mixers that did not run log nothing.
+        Assert.NotEqual("", Hucre(FTNKDETAY.axfkr, 1, 4))
+        Assert.Equal("B2", Hucre(FTNKDETAY.axfkr, 2, 0))
+        Assert.Equal("", Hucre(FTNKDETAY.axfkr, 3, 0))
         f.Close()
         Dim gun As String = Date.Now.Day & "_" & Date.Now.Month & "_" & Date.Now.Year & ".txt"
         Dim satirlar As String() = File.ReadAllLines(Dosya("veri", gun))
-        Assert.Equal(43, satirlar.Length)
-        Assert.StartsWith("B1;", satirlar(42))
+        Assert.Equal(2, satirlar.Length)
+        Assert.StartsWith("B2;", satirlar(0))
     End Sub
 
     <Fact>
@@ -353,27 +366,42 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub EskiAlarmlarHepsiniTemizleYenidenAcilistaBosKalir()
+        File.WriteAllLines(Dosya("alarm", "eski.txt"), {"1;B1 seviye yüksek;85;18.12.2026;10:00:00;77;18.12.2026;10:05:00;cm;ALARM;"})
+        Dim f As Form1 = Baslat()
+        Assert.Equal("B1 seviye yüksek", Hucre(FESKİ.axfeski, 1, 1))
+        FESKİ.Button1.PerformClick()
+        f.Close()
+        f = Baslat()
+        Assert.Equal("", Hucre(FESKİ.axfeski, 1, 0))
+    End Sub
+
+    <Fact>
     Public Sub PlcDegerleriAlarmVeIkazAcarGeriDonunceEskiAlarmlaraTasir()
         File.WriteAllLines(Dosya("alarm", "yeni.txt"), {
             "1;var_1;B1 seviye yüksek;ANALOG;;ALARM;80;BÜYÜK;cm;2;;sn;",
-            "2;var_2;B2 pompa arıza;DIGITAL;1;İKAZ;;;;;;sn;"})
+            "2;var_2;B2 pompa arıza;DIGITAL;1;İKAZ;;;;;;sn;",
+            "3;var_3;B3 sıcaklık yüksek;ANALOG;;ALARM;50;BÜYÜK;C;10;;sn;"})
+        Dim aktifler As String() = {"B1 seviye yüksek", "B2 pompa arıza", "B3 sıcaklık yüksek"}
         Dim f As Form1 = Baslat()
         f.Timer4.Interval = 100
         Using plc As FileStream = PlcHatti()
             f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
-            Gonder(plc, "85;1;" & vbLf)
-            ' Each tick scans one of the two rules; the icons show the red and the yellow row.
-            Assert.True(Bekle(Function() FTNKDETAY.PictureBox82.Visible And FTNKDETAY.PictureBox81.Visible))
-            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza"}, IlkIkiAd(FAKT.Axfaktif))
-            For satir As Integer = 1 To 2
-                If Hucre(FAKT.Axfaktif, satir, 2) = "85" Then
-                    Assert.Equal(Color.Red, FAKT.Axfaktif.CellBackColor)
+            ' "77;0" is a line still arriving: the complete line before it gives the values.
+            Gonder(plc, "85;1;60;" & vbLf & "77;0")
+            ' Each tick scans one rule; the open Aktif Alarmlar window shows each new row.
+            Dim kopya As AxMSFlexGridLib.AxMSFlexGrid = FAKT.axfaktifkopya
+            Assert.True(Bekle(Function() Hucre(kopya, 3, 0) <> ""))
+            Assert.Equal(aktifler, Adlar(kopya, 3))
+            For satir As Integer = 1 To 3
+                If Hucre(kopya, satir, 2) = "" Then
+                    Assert.Equal(Color.Yellow, kopya.CellBackColor)
                 Else
-                    Assert.Equal(Color.Yellow, FAKT.Axfaktif.CellBackColor)
+                    Assert.Equal(Color.Red, kopya.CellBackColor)
                 End If
             Next
-            Assert.True(FTNKDETAY.PictureBox80.Visible And FTNKDETAY.PictureBox83.Visible)
-            Assert.False(FTNKDETAY.PictureBox84.Visible)
+            Assert.True(Bekle(Function() FTNKDETAY.PictureBox82.Visible And FTNKDETAY.PictureBox81.Visible))
+            Assert.True(FTNKDETAY.PictureBox80.Visible And FTNKDETAY.PictureBox83.Visible And FTNKDETAY.PictureBox84.Visible)
 
             ' The red icon asks Form1 for the alarms of the tank shown.
             FTNKDETAY.Label30.Text = "1"
@@ -387,36 +415,33 @@ Public Class ProgramTests
             Assert.Equal("B1 seviye yüksek", mesaj)
             Assert.Equal("0", FTNKDETAY.TextBox22.Text)
 
-            ' Below 80 - 2 and back to 0: both rows go to the history.
-            Gonder(plc, "77;0;" & vbLf)
-            Assert.True(Bekle(Function() Hucre(FAKT.Axfaktif, 1, 1) = ""))
-            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza"}, IlkIkiAd(FESKİ.axfeski))
+            ' Closed, the window is made anew with the active list.
+            FAKT.Close()
+            Assert.Equal(aktifler, Adlar(FAKT.Axfaktif, 3))
+
+            ' Below 80 - 2 and back to 0: B1 and B2 go to the history. B3 stays at 45, above 50 - 10.
+            Gonder(plc, ";45;" & vbLf)
+            Assert.True(Bekle(Function() Hucre(FESKİ.axfeski, 2, 0) <> ""))
+            Bekle(500)
+            Assert.Equal({"B3 sıcaklık yüksek", ""}, {Hucre(FAKT.Axfaktif, 1, 1), Hucre(FAKT.Axfaktif, 2, 1)})
+            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza"}, Adlar(FESKİ.axfeski, 2))
             For satir As Integer = 1 To 2
                 If Hucre(FESKİ.axfeski, satir, 1) = "B1 seviye yüksek" Then
                     Assert.Equal({"85", "77"}, {Hucre(FESKİ.axfeski, satir, 2), Hucre(FESKİ.axfeski, satir, 5)})
                 End If
             Next
-            Assert.True(Bekle(Function() Not (FTNKDETAY.PictureBox80.Visible Or FTNKDETAY.PictureBox83.Visible Or FTNKDETAY.PictureBox81.Visible Or FTNKDETAY.PictureBox82.Visible)))
-        End Using
-    End Sub
 
-    <Fact>
-    Public Sub SeriHatYalnizcaTamSatiriAlirCihazYokkenDeCalisir()
-        Dim f As Form1 = Baslat()
-        f.Timer4.Interval = 100
-        ' No device yet: the ticks go on without values, then the port opens once it is there.
-        f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
-        Assert.True(Bekle(Function() f.lstvardeger.Items.Count = 1000))
-        Assert.False(f.AxMSComm1.PortOpen)
-        Using plc As FileStream = PlcHatti()
-            Gonder(plc, "12;3")
+            ' After a restart B3 is still active, and no scan runs before the PLC's first line.
+            f.Close()
+            f = Baslat()
+            f.Timer4.Interval = 100
             Bekle(500)
-            Assert.True(f.AxMSComm1.PortOpen)
-            Assert.Equal("0", f.lstvardeger.Items(0))
-            Gonder(plc, ";" & vbLf & "4;")
-            Assert.True(Bekle(Function() f.lstvardeger.Items(1) = "3"))
-            Assert.Equal("12", f.lstvardeger.Items(0))
-            Assert.Equal("0", f.lstvardeger.Items(2))
+            Assert.Equal({"B3 sıcaklık yüksek", ""}, {Hucre(FAKT.Axfaktif, 1, 1), Hucre(FAKT.Axfaktif, 2, 1)})
+            f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
+            Gonder(plc, "77;0;39;" & vbLf)
+            Assert.True(Bekle(Function() Hucre(FAKT.Axfaktif, 1, 1) = ""))
+            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza", "B3 sıcaklık yüksek"}, Adlar(FESKİ.axfeski, 3))
+            Assert.True(Bekle(Function() Not (FTNKDETAY.PictureBox80.Visible Or FTNKDETAY.PictureBox84.Visible Or FTNKDETAY.PictureBox81.Visible Or FTNKDETAY.PictureBox82.Visible)))
         End Using
     End Sub
 
