@@ -292,7 +292,7 @@ namespace TalroRix.VI
 			set 
 			{ 
 				m_startPosition = (int)value;
-				// Values outside 1 to 12 fall back to Position.TwelveOClock.
+				// Values outside 1 to 12 fall back to Position.Twelve.
 				if (m_startPosition>(int)Position.TwelveOClock || m_startPosition <= 0)
 				{
 					m_startPosition = (int)Position.TwelveOClock;

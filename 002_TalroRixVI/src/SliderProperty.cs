@@ -120,56 +120,76 @@ namespace TalroRix.VI
 	/// <summary>
 	/// Helper class for 'StepSize' property in Knob
 	/// </summary>
-	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
 	internal class KnobStepSizeProperty : DecimalProperty
 	{
 		[Description("The minimum change in output value as the Knob is rotated")]
 		public override decimal Value
 		{
-			get { return base.Value; }
-			set { base.Value = value; }
+			get
+			{
+				return base.Value;
+			}
+			set
+			{
+				base.Value = value;
+			}
 		}
 	}
 
 	/// <summary>
 	/// Helper class for the 'BackColor' property in Knob control
 	/// </summary>
-	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
 	internal class KnobBackColorProperty : ColorProperty
-	{
+		{
 		[Description("The background color of the Knob")]
 		public override Color Value
 		{
-			get { return base.Value; }
-			set { base.Value = value; }
+			get
+			{
+				return base.Value;
+			}
+			set
+			{
+				base.Value = value;
+			}
 		}
 	}
-
+	
 	/// <summary>
 	/// Helper class for FaceColor property
 	/// </summary>
-	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
 	internal class KnobFaceColorProperty : ColorProperty
 	{
 		[Description("The Knob's face color")]
 		public override Color Value
 		{
-			get { return base.Value; }
-			set { base.Value = value; }
+			get
+			{
+				return base.Value;
+			}
+			set
+			{
+				base.Value = value;
+			}
 		}
 	}
 
 	/// <summary>
 	/// Helper class for 'Value' property in Knob.
 	/// </summary>
-	[Obfuscation(Exclude=true,ApplyToMembers = true)] 
 	internal class InputValueProperty : DecimalProperty
 	{
 		[Description("The control's initial value")]
 		public override decimal Value
 		{
-			get { return base.Value; }
-			set { base.Value = value; }
+			get
+			{
+				return base.Value;
+			}
+			set
+			{
+				base.Value = value;
+			}
 		}
-	}
+	}	
 }

@@ -1,9 +1,10 @@
 /*
- * Lets the user change an axis's major and minor tick colors, its tick label color, its label
- * font and its label precision. Setting Axis copies those five values into working fields. The
- * Color and Font buttons and the precision box edit only those fields, and OK or Apply write all
- * five back to the axis, while Cancel writes nothing. ShowPrecision hides the precision setting. Axis must be assigned before the form is shown, because Load reads it
+ * Lets the user change an axis's major and minor tick colors, its tick label color and its label
+ * font. Setting Axis copies those four values into working fields. The Color and Font buttons edit
+ * only those fields through shared dialogs, and OK or Apply write all four back to the axis, while
+ * Cancel writes nothing. Axis must be assigned before the form is shown, because Load reads it
  * without a null check. The start position is manual, so the caller places the form.
+ * The label precision, a fifth value, goes the same way in a box that ShowPrecision can hide.
  */
 using System;
 using System.Drawing;
@@ -290,8 +291,8 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// The label font, label color and precision settings are disabled when the axis hides tick
-		/// labels; the tick color buttons stay usable.
+		/// The label font and label color buttons are disabled when the axis hides tick labels; the
+		/// tick color buttons stay usable. The precision box is disabled with them.
 		/// </summary>
 		private void TicksColorForm_Load(object sender, System.EventArgs e)
 		{

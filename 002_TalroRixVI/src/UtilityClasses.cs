@@ -1,9 +1,10 @@
 /*
- * Small mutable holders that each wrap one value (a double, a float, a surface style, a text or a
- * color) behind a single read-write property, so a setting can be handed to a property grid or an
- * editor and changed in place. Each has a parameterless constructor that gives a default (zero,
- * Flat, an empty string or black) and one that takes the starting value. The setters store
- * whatever they are given, with no range or null checks.
+ * Small mutable holders that each wrap one value (a double, a float, a surface style or a text)
+ * behind a single read-write property, so a setting can be handed to a property grid or an editor
+ * and changed in place. Each has a parameterless constructor that gives a default (zero, Flat or
+ * an empty string) and one that takes the starting value. The setters store whatever they are
+ * given, with no range or null checks.
+ * ColorProperty, a color holder that defaults to black, is the copy of the one in AnalogMeter.2.cs.
  */
 using System.ComponentModel;
 using System.Drawing;
@@ -77,27 +78,26 @@ namespace TalroRix.VI
 		}
 	}
 
-    /// <summary>
-    /// Color holder used for editor property pages; defaults to black.
-    /// </summary>
-    [Obfuscation(Exclude = true, ApplyToMembers = true)]
-    class ColorProperty
-    {
-        private Color m_value;
+	/// <summary>
+	/// Color holder used for editor property pages; defaults to black.
+	/// </summary>
+	class ColorProperty
+	{
+		private Color m_value;
 
-        public ColorProperty()
-        {
-            m_value = Color.Black;
-        }
-        public ColorProperty(Color value)
-        {
-            m_value = value;
-        }
+		public ColorProperty()
+		{
+			m_value = Color.Black;
+		}
+		public ColorProperty(Color value)
+		{
+			m_value = value;
+		}
 
-        public virtual Color Value
-        {
-            get {return m_value;}
-            set {m_value = value;}
-        }
-    }
+		public virtual Color Value
+		{
+			get {return m_value;}
+			set {m_value = value;}
+		}
+	}
 }
