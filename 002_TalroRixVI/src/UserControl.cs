@@ -1,12 +1,12 @@
 /*
- * The VI framework's block model, the base of every control in the library. A control registers
+ * The VI framework's block model, the base of every control in the library. A control declares
  * its data and event pins by name, and a property backed by a pin reports a change through
  * PropertySet. No diagram drives these controls, so PropertySet runs one execution step at once:
  * PreRunBlock, the pending pin actions, RunBlock, then GenerateDataEvents. A step started while
  * another runs only queues its pin for the running one. ReportError throws the error a RunBlock
  * found to the code that set the value. CheckLicense validates the control with the licence
  * provider named by its class or its nearest base class that names one. Invalidate with a null
- * region repaints the whole control, under Mono as on .NET.
+ * region repaints the whole control.
  */
 using System;
 using System.Collections.Generic;
@@ -20,13 +20,6 @@ namespace TalroRix.VI
 	[Obfuscation(Exclude=true, ApplyToMembers=true)]
 	public class UserControl : System.Windows.Forms.UserControl
 	{
-		private class Pin
-		{
-			public PinType	Type;
-			public int		Group;
-		}
-
-		private Dictionary<string, Pin>	m_pins = new Dictionary<string, Pin>();
 		private List<string>			m_pendingPins = new List<string>();
 		private bool					m_bInStep;
 		private License					m_license;
@@ -91,7 +84,7 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Registers a pin whose name is the name later handed to PropertySet.
+		/// Declares a pin whose name is the name later handed to PropertySet; nothing is kept of it.
 		/// </summary>
 		protected void AddPin(string name, PinType type, PinGroup group)
 		{
@@ -99,15 +92,11 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Registers a pin in a numbered group; an event pin's group is the number passed to
-		/// RaiseEvent.
+		/// Declares a pin in a numbered group, an event pin's group being the number passed to
+		/// RaiseEvent; nothing is kept of it.
 		/// </summary>
 		protected void AddPin(string name, PinType type, int group)
 		{
-			Pin pin = new Pin();
-			pin.Type = type;
-			pin.Group = group;
-			m_pins[name] = pin;
 		}
 
 		/// <summary>
@@ -175,9 +164,8 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Invalidates the region, or the whole control when the region is null, as Windows Forms
-		/// does on .NET. Mono's own method throws on null, and the controls pass their update
-		/// region before a first paint has set it.
+		/// Invalidates the region; a null region repaints the whole control. The controls pass their
+		/// update region before a first paint has set it.
 		/// </summary>
 		public new void Invalidate(Region region)
 		{
