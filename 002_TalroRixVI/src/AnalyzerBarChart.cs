@@ -1496,6 +1496,8 @@ namespace TalroRix.VI
 		protected override void CalculateMarkerValues(int pos, int index)
 		{
 			double[] values = new double[9];
+			for(int i = 0; i < values.Length; i++)
+				values[i] = double.NaN;
 
 			try
 			{

@@ -35,7 +35,7 @@ namespace TalroRix.VI
                 {
                     // Slot 0 of the marker values is the X value; series i is in slot i + 1.
                     double[] values = markerValues[marker];
-                    if ((m_showMarker[marker] || m_bInMarker[marker]) && values != null && i + 1 < values.Length)
+                    if ((m_showMarker[marker] || m_bInMarker[marker]) && values != null && i + 1 < values.Length && !double.IsNaN(values[i + 1]))
                     {
                         labels[i] += separator + values[i + 1].ToString(format);
                         separator = " | ";

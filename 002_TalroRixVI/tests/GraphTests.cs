@@ -81,6 +81,7 @@ namespace TalroRix.VI.Tests
 			Assert.InRange(chart.YAxis.MaxValue, 4, 5);
 			Assert.Equal(new double[] { 1, 4, 2 }[(int)chart.Marker1Values[0]], chart.Marker1Values[1]);
 			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
+			Assert.Equal("second", legend[1]);
 			ControlTests.Close(chart);
 		}
 
