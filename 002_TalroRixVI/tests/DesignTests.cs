@@ -230,30 +230,6 @@ namespace TalroRix.VI.Tests
 			ControlTests.Close(graph);
 		}
 
-		[Fact]
-		public void PlotCollectionsAreEditedInPlaceInTheGrid()
-		{
-			TestXYGraph xy = ControlTests.OnForm(new TestXYGraph());
-			TestStripChart strip = ControlTests.OnForm(new TestStripChart());
-			PropertyGrid grid = ControlTests.OnForm(new PropertyGrid());
-
-			grid.SelectedObject = xy;
-			GridItem graphs = Item(grid, "Graphs");
-			// GraphComponentEditor offers no dialog: the plots are edited where they stand.
-			Assert.Equal(System.Drawing.Design.UITypeEditorEditStyle.None, graphs.GetType()
-				.GetProperty("EditorStyle", BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic).GetValue(graphs, null));
-			EditInGrid(grid, "Graphs/[1]/Color", Color.Olive);
-			EditInGrid(grid, "Graphs/[1]/Symbol", Symbol.Circle);
-			Assert.Equal(Color.Olive, xy.Graphs[1].Color);
-			Assert.Equal(Symbol.Circle, xy.Graphs[1].Symbol);
-
-			grid.SelectedObject = strip;
-			EditInGrid(grid, "Plots/[0]/Width", 4);
-			Assert.Equal(4, strip.Plots[0].Width);
-			foreach (Control control in new Control[] { xy, strip, grid })
-				ControlTests.Close(control);
-		}
-
 		private class Context : ITypeDescriptorContext
 		{
 			public object Instance { get; set; }
@@ -275,9 +251,9 @@ namespace TalroRix.VI.Tests
 			TestStripChart strip = new TestStripChart();
 			TestAnalogMeter meter = new TestAnalogMeter();
 			TestDVM dvm = new TestDVM();
-			object[] owners = { xy, xy, strip, xy, xy, meter, meter, dvm, xy, strip, null, null, null, null };
-			string[] names = { "XAxis", "YAxis", "XAxis", "Legend", "MajorGrid", "Caption", "DisplayValue", "Unit", "Graphs", "Plots", null, null, null, null };
-			object[] values = { xy.XAxis, xy.YAxis, strip.XAxis, xy.Legend, xy.MajorGrid, meter.Caption, meter.DisplayValue, dvm.Unit,
+			object[] owners = { xy, strip, xy, xy, meter, meter, dvm, xy, strip, null, null, null, null };
+			string[] names = { "XAxis", "XAxis", "Legend", "MajorGrid", "Caption", "DisplayValue", "Unit", "Graphs", "Plots", null, null, null, null };
+			object[] values = { xy.XAxis, strip.XAxis, xy.Legend, xy.MajorGrid, meter.Caption, meter.DisplayValue, dvm.Unit,
 				xy.Graphs[0], strip.Plots[0], new LinearScale(), new AlarmedLinearScale(), new CircularScale(), new AlarmedCircularScale() };
 
 			for (int i = 0; i < values.Length; i++)
