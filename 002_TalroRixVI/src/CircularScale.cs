@@ -293,6 +293,7 @@ namespace TalroRix.VI
 			{ 
 				m_startPosition = (int)value;
 				// Values outside 1 to 12 fall back to Position.Twelve.
+				// The enum names it TwelveOClock.
 				if (m_startPosition>(int)Position.TwelveOClock || m_startPosition <= 0)
 				{
 					m_startPosition = (int)Position.TwelveOClock;
