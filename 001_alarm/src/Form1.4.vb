@@ -595,6 +595,8 @@ Partial Public Class Form1
             FAKT.Axfaktif.Text = FAKT.axf.Text
             FAKT.Axfaktif.Col = 2
             FAKT.Axfaktif.Text = ""
+            FAKT.Axfaktif.Col = 3
+            FAKT.Axfaktif.Text = ""
             FAKT.Axfaktif.Col = 4
             FAKT.Axfaktif.Text = Today
             FAKT.Axfaktif.Col = 5

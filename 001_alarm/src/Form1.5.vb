@@ -100,12 +100,14 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Removes active row no and its list entries, then moves each later row up one and lowers its
-    ''' number in column 0 by 1. Only the text moves; colours are not copied with it.
+    ''' number in column 0 by 1. Each row takes its colours along.
     ''' </summary>
     Private Sub aktifsatirlariyukaritasi(ByVal no As Integer)
         Dim tarih As String
         Dim yazi As String
         Dim j As Integer
+        Dim renk As Color
+        Dim renk1 As Color
 
         FAKT.Axfaktif.Row = no
         FAKT.Axfaktif.Col = 0
@@ -132,11 +134,15 @@ Partial Public Class Form1
                 FAKT.Axfaktif.Row = no
                 FAKT.Axfaktif.Col = j
                 yazi = FAKT.Axfaktif.Text
+                renk = FAKT.Axfaktif.CellBackColor
+                renk1 = FAKT.Axfaktif.CellForeColor
                 If j = 0 And yazi <> "" Then
                     yazi = Val(yazi) - 1
                 End If
                 FAKT.Axfaktif.Row = no - 1
                 FAKT.Axfaktif.Text = yazi
+                FAKT.Axfaktif.CellBackColor = renk
+                FAKT.Axfaktif.CellForeColor = renk1
                 j = j + 1
             Loop Until j > 5
             no = no + 1

@@ -396,6 +396,7 @@ Public Class ProgramTests
             For satir As Integer = 1 To 3
                 If Hucre(kopya, satir, 2) = "" Then
                     Assert.Equal(Color.Yellow, kopya.CellBackColor)
+                    Assert.Equal("", Hucre(kopya, satir, 3))
                 Else
                     Assert.Equal(Color.Red, kopya.CellBackColor)
                 End If
@@ -431,16 +432,21 @@ Public Class ProgramTests
                 End If
             Next
 
-            ' After a restart B3 is still active, and no scan runs before the PLC's first line.
+            ' B2 comes back above B3. After a restart both are still active, and no scan runs
+            ' before the PLC's first line.
+            Gonder(plc, "0;1;45;" & vbLf)
+            Assert.True(Bekle(Function() Hucre(FAKT.Axfaktif, 1, 1) = "B2 pompa arıza"))
             f.Close()
             f = Baslat()
             f.Timer4.Interval = 100
             Bekle(500)
-            Assert.Equal({"B3 sıcaklık yüksek", ""}, {Hucre(FAKT.Axfaktif, 1, 1), Hucre(FAKT.Axfaktif, 2, 1)})
+            Assert.Equal({"B2 pompa arıza", "B3 sıcaklık yüksek", ""}, {Hucre(FAKT.Axfaktif, 1, 1), Hucre(FAKT.Axfaktif, 2, 1), Hucre(FAKT.Axfaktif, 3, 1)})
             f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
+            ' One pass clears B2, then B3, which has moved up onto B2's row with its own red.
             Gonder(plc, "77;0;39;" & vbLf)
             Assert.True(Bekle(Function() Hucre(FAKT.Axfaktif, 1, 1) = ""))
-            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza", "B3 sıcaklık yüksek"}, Adlar(FESKİ.axfeski, 3))
+            Assert.Equal({"B3 sıcaklık yüksek", "ALARM"}, {Hucre(FESKİ.axfeski, 1, 1), Hucre(FESKİ.axfeski, 1, 9)})
+            Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza", "B2 pompa arıza", "B3 sıcaklık yüksek"}, Adlar(FESKİ.axfeski, 4))
             Assert.True(Bekle(Function() Not (FTNKDETAY.PictureBox80.Visible Or FTNKDETAY.PictureBox84.Visible Or FTNKDETAY.PictureBox81.Visible Or FTNKDETAY.PictureBox82.Visible)))
         End Using
     End Sub
