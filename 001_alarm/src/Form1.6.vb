@@ -78,9 +78,10 @@ Partial Public Class Form1
                 hepsiniasagikaydir()
                 FAKT.axf.Col = 5
                 If FAKT.axf.Text = "İKAZ" Then satirikazyap(1)
-                ' In this branch TextBox21 is set only for ALARM rows, while the upper-limit
-                ' branch sets it for every logged row.
-                If FAKT.axf.Text = "ALARM" Then satirialarmyap(1) : FTNKDETAY.TextBox21.Text = 1
+                ' In this branch, as in the upper-limit branch, TextBox21 is set for every
+                ' logged row.
+                If FAKT.axf.Text = "ALARM" Then satirialarmyap(1)
+                FTNKDETAY.TextBox21.Text = 1
                 FAKT.lstkaydir()
                 FAKT.lst.Items(0) = var
                 FAKT.axf.Col = 5
