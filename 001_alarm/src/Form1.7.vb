@@ -12,6 +12,7 @@ Partial Public Class Form1
             FAKT.Axfaktif.Row = i
             ' Scanning stops at the first empty cell in column 1, or after row 1000.
             If FAKT.Axfaktif.Text = "" Then Exit Do
+            sayfano = ""
             If Mid$(FAKT.Axfaktif.Text, 1, 1) = "B" Then
                 ' When the current page is past 12, a "B" code's two digits run one ahead of the
                 ' page, so "B14" on page 13 gives 13.
@@ -64,6 +65,7 @@ Partial Public Class Form1
             FAKT.Axfaktif.Col = 1
             FAKT.Axfaktif.Row = i
             If FAKT.Axfaktif.Text = "" Then Exit Do
+            sayfano = ""
             ' This page mapping repeats alarmları_getir, so change both together.
             If Mid$(FAKT.Axfaktif.Text, 1, 1) = "B" Then
                 If Val(FTNKDETAY.Label30.Text) > 12 Then
