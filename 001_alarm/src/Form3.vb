@@ -333,7 +333,10 @@ Public Class Form3
 
         FALOL.axf.Text = TextBox4.Text
         FALOL.axf.Col = 11
+        FALOL.axf.Text = ""
+        If RadioButton5.Checked = True Then FALOL.axf.Text = "mlsn"
         If RadioButton6.Checked = True Then FALOL.axf.Text = "sn"
+        If RadioButton7.Checked = True Then FALOL.axf.Text = "dk"
 
 
         ' The count is taken before flxkaydet so it reflects the grid as it was when the dialog
@@ -613,6 +616,12 @@ Public Class Form3
             End If
         End If
         ''=====================================================================================================================
+        If RadioButton2.Checked = True Then
+            If Not RadioButton8.Checked And Not RadioButton9.Checked Then
+                MsgBox("ANALOG değer için BÜYÜK - KÜÇÜK seçiniz")
+                Exit Sub
+            End If
+        End If
         ''==============================ZAMANİLE İLGİLİ İSLER ==========================================================================================================================
         ''   ZAMAN=======================================================================
 
@@ -672,7 +681,10 @@ Public Class Form3
 
 
         If FALOL.axf.Text <> "" Then
-            If MsgBox((girilenkayitno) & " no lu kayıt degiştirilsin mi?", vbYesNo) = vbNo Then Exit Sub
+            If MsgBox((girilenkayitno) & " no lu kayıt degiştirilsin mi?", vbYesNo) = vbNo Then
+                frkaydet.a = False
+                Exit Sub
+            End If
         End If
         '==============
         FALOL.axf.Text = GroupBox12.Text
@@ -696,6 +708,8 @@ Public Class Form3
             FALOL.axf.Text = ""
             FALOL.axf.Col = 8
             FALOL.axf.Text = ""
+            FALOL.axf.Col = 9
+            FALOL.axf.Text = ""
         End If
         If RadioButton1.Checked = True And RadAlarm.Checked = True Then
             FALOL.axf.Col = 3
@@ -712,6 +726,8 @@ Public Class Form3
             FALOL.axf.Col = 7
             FALOL.axf.Text = ""
             FALOL.axf.Col = 8
+            FALOL.axf.Text = ""
+            FALOL.axf.Col = 9
             FALOL.axf.Text = ""
         End If
 
@@ -745,6 +761,7 @@ Public Class Form3
         FALOL.axf.Col = 10
         FALOL.axf.Text = TextBox4.Text
         FALOL.axf.Col = 11
+        FALOL.axf.Text = ""
         If RadioButton5.Checked = True Then FALOL.axf.Text = "mlsn"
         If RadioButton6.Checked = True Then FALOL.axf.Text = "sn"
         If RadioButton7.Checked = True Then FALOL.axf.Text = "dk"
