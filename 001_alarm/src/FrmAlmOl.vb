@@ -390,6 +390,7 @@ Public Class frmAlmOl
             FALOL.axf.Clear()
             flxbaslik()
             FALOL.flexesatirkoy()
+            FALOL.falolrenklendir()
             If Not IsNothing(FAKT) Then FAKT.kopyafalolasatirkoy()
         End If
         If FALOL.flxalarmsayisi < 1 Then
