@@ -9,11 +9,14 @@ Public Class frmAlmOl
         Dim dosyayol As String = Yol & "\yeni.txt"
         If System.IO.File.Exists(dosyayol) = True Then
             FileOpen(1, dosyayol, OpenMode.Input)
-            Do Until EOF(1)
-                satir = LineInput(1)
-                flxhucredoldur(satir)
-            Loop
-            FileClose(1)
+            Try
+                Do Until EOF(1)
+                    satir = LineInput(1)
+                    flxhucredoldur(satir)
+                Loop
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
 

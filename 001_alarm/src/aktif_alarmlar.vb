@@ -157,11 +157,14 @@ Partial Public Class aktif_alarmlar
         If IO.File.Exists(dosya) Then
             FileOpen(1, dosya, OpenMode.Input)
             ' Cleared only when yeni.txt exists. Otherwise axf keeps whatever it already held.
-            axf.Clear()
-            While Not EOF(1) 'satirlar okunuyor
-                kopyafalolhucredoldur(LineInput(1))
-            End While
-            FileClose(1)
+            Try
+                axf.Clear()
+                While Not EOF(1) 'satirlar okunuyor
+                    kopyafalolhucredoldur(LineInput(1))
+                End While
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
     Private Sub flxhucredoldur(ByVal satir As String)
@@ -253,10 +256,13 @@ Partial Public Class aktif_alarmlar
         dosya = dosyayolu & "\aktif.txt"
         If IO.File.Exists(dosya) Then
             FileOpen(1, dosya, OpenMode.Input)
-            While Not EOF(1) 'satirlar okunuyor
-                flxhucredoldur(LineInput(1))
-            End While
-            FileClose(1)
+            Try
+                While Not EOF(1) 'satirlar okunuyor
+                    flxhucredoldur(LineInput(1))
+                End While
+            Finally
+                FileClose(1)
+            End Try
         End If
         ' Runs even when aktif.txt is missing, colouring from whatever the lists already hold.
         axfrenklendir()
