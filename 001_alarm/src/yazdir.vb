@@ -105,10 +105,13 @@ Partial Public Class yazdir
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim pr As New System.Drawing.Printing.PrintDocument
-        On Error Resume Next
-        ' Each click makes a new document, so the handler is attached once per document.
-        AddHandler pr.PrintPage, AddressOf printtext
-        pr.Print()
+        Try
+            ' Each click makes a new document, so the handler is attached once per document.
+            AddHandler pr.PrintPage, AddressOf printtext
+            pr.Print()
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+        End Try
     End Sub
     Private Sub yazdir_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Centres the button on the form's outer width and keeps its vertical position.
