@@ -55,9 +55,10 @@ Public Class ProgramTests
 
     ''' <summary>
     ''' Answers the next dialog of the given type name from inside its modal loop
-    ''' ("MessageBoxForm" is Mono's MsgBox window).
+    ''' ("MessageBoxForm" is Mono's MsgBox window). Disposing the timer returned withdraws the
+    ''' answer.
     ''' </summary>
-    Private Shared Sub Cevapla(ByVal ad As String, ByVal cevap As Action(Of Form))
+    Private Shared Function Cevapla(ByVal ad As String, ByVal cevap As Action(Of Form)) As Timer
         Dim t As New Timer()
         t.Interval = 20
         AddHandler t.Tick, Sub(s, e)
@@ -71,7 +72,8 @@ Public Class ProgramTests
                                Next
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     Private Shared Sub Evet()
         Cevapla("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
@@ -207,6 +209,19 @@ Public Class ProgramTests
                                 CType(d, frkaydet).Button1.PerformClick()
                             End Sub)
         FALM.Button3.PerformClick()
+        ' FARKLI KAYDET over record 1 answered No, then one closed without a number: no question,
+        ' and record 1 stays.
+        Cevapla("frkaydet", Sub(d)
+                                CType(d, frkaydet).TextBox1.Text = "1"
+                                CType(d, frkaydet).Button1.PerformClick()
+                            End Sub)
+        Cevapla("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.No)
+        FALM.Button3.PerformClick()
+        Cevapla("frkaydet", Sub(d) d.Close())
+        Dim soru As Timer = Cevapla("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
+        FALM.Button3.PerformClick()
+        soru.Dispose()
+        Assert.StartsWith("1;var_2;B1 seviye yüksek;ANALOG;", File.ReadAllLines(Dosya("alarm", "yeni.txt"))(0))
         ' SİL of record 1: the others move up one number.
         FALM.GroupBox12.Text = "1"
         Evet()
@@ -226,6 +241,12 @@ Public Class ProgramTests
         SifreyleAc(f, "041971")
         Assert.Equal("B2 pompa arıza", Hucre(FALOL.axf, 1, 2))
         Assert.Equal("D1 kapak açık", Hucre(FALOL.axf, 2, 2))
+        Assert.Equal(Color.Yellow, FALOL.axf.CellBackColor)
+        ' SİL in the rules list, on the row clicked: the row that moves up keeps its colour.
+        Cagir(FALOL.axf, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Evet()
+        FALOL.Button1.PerformClick()
+        Assert.Equal("D1 kapak açık", Hucre(FALOL.axf, 1, 2))
         Assert.Equal(Color.Yellow, FALOL.axf.CellBackColor)
     End Sub
 
@@ -381,14 +402,15 @@ Public Class ProgramTests
         File.WriteAllLines(Dosya("alarm", "yeni.txt"), {
             "1;var_1;B1 seviye yüksek;ANALOG;;ALARM;80;BÜYÜK;cm;2;;sn;",
             "2;var_2;B2 pompa arıza;DIGITAL;1;İKAZ;;;;;;sn;",
-            "3;var_3;B3 sıcaklık yüksek;ANALOG;;ALARM;50;BÜYÜK;C;10;;sn;"})
+            "3;var_3;B3 sıcaklık yüksek;ANALOG;;ALARM;50;BÜYÜK;C;10;;sn;",
+            "4;var_4;B4 basınç düşük;ANALOG;;İKAZ;10;KÜÇÜK;bar;1;;sn;"})
         Dim aktifler As String() = {"B1 seviye yüksek", "B2 pompa arıza", "B3 sıcaklık yüksek"}
         Dim f As Form1 = Baslat()
         f.Timer4.Interval = 100
         Using plc As FileStream = PlcHatti()
             f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
             ' "77;0" is a line still arriving: the complete line before it gives the values.
-            Gonder(plc, "85;1;60;" & vbLf & "77;0")
+            Gonder(plc, "85;1;60;20;" & vbLf & "77;0")
             ' Each tick scans one rule; the open Aktif Alarmlar window shows each new row.
             Dim kopya As AxMSFlexGridLib.AxMSFlexGrid = FAKT.axfaktifkopya
             Assert.True(Bekle(Function() Hucre(kopya, 3, 0) <> ""))
@@ -443,11 +465,14 @@ Public Class ProgramTests
             Assert.Equal({"B2 pompa arıza", "B3 sıcaklık yüksek", ""}, {Hucre(FAKT.Axfaktif, 1, 1), Hucre(FAKT.Axfaktif, 2, 1), Hucre(FAKT.Axfaktif, 3, 1)})
             f.AxMSComm1.CommPort = Path.Combine(klasor, "com")
             ' One pass clears B2, then B3, which has moved up onto B2's row with its own red.
-            Gonder(plc, "77;0;39;" & vbLf)
+            Gonder(plc, "77;0;39;20;" & vbLf)
             Assert.True(Bekle(Function() Hucre(FAKT.Axfaktif, 1, 1) = ""))
             Assert.Equal({"B3 sıcaklık yüksek", "ALARM"}, {Hucre(FESKİ.axfeski, 1, 1), Hucre(FESKİ.axfeski, 1, 9)})
             Assert.Equal({"B1 seviye yüksek", "B2 pompa arıza", "B2 pompa arıza", "B3 sıcaklık yüksek"}, Adlar(FESKİ.axfeski, 4))
             Assert.True(Bekle(Function() Not (FTNKDETAY.PictureBox80.Visible Or FTNKDETAY.PictureBox84.Visible Or FTNKDETAY.PictureBox81.Visible Or FTNKDETAY.PictureBox82.Visible)))
+            ' Below a lower limit: the İKAZ row shows in the open window too.
+            Gonder(plc, "77;0;39;5;" & vbLf)
+            Assert.True(Bekle(Function() Hucre(FAKT.axfaktifkopya, 1, 1) = "B4 basınç düşük"))
         End Using
     End Sub
 
