@@ -17,22 +17,22 @@ Partial Public Class Form1
                 FAKT.flxkopyala()
                 ' The other maximized children are minimized so the selected screen is not hidden
                 ' behind them.
-                FTNKDETAY.WindowState = 1
-                FBTNTANK.WindowState = 1
+                FTNKDETAY.WindowState = FormWindowState.Minimized
+                FBTNTANK.WindowState = FormWindowState.Minimized
                 If Not IsNothing(FAKT) Then
                     If Not FAKT.IsDisposed Then
-                        FAKT.WindowState = 2
+                        FAKT.WindowState = FormWindowState.Maximized
                         FAKT.BringToFront()
                     Else
                         FAKT = New aktif_alarmlar
                         FAKT.MdiParent = Me
-                        FAKT.WindowState = 2
+                        FAKT.WindowState = FormWindowState.Maximized
                         FAKT.Show()
                     End If
                 Else
                     FAKT = New aktif_alarmlar
                     FAKT.MdiParent = Me
-                    FAKT.WindowState = 2
+                    FAKT.WindowState = FormWindowState.Maximized
                     FAKT.Show()
                 End If
                 If IsNothing(FAKT) Then MessageBox.Show("Is Nothing")
@@ -41,20 +41,20 @@ Partial Public Class Form1
             Case 5
 
                 On Error Resume Next
-                FTNKDETAY.WindowState = 1
-                FBTNTANK.WindowState = 1
+                FTNKDETAY.WindowState = FormWindowState.Minimized
+                FBTNTANK.WindowState = FormWindowState.Minimized
                 If Not IsNothing(FESKİ) Then
                     If Not FESKİ.IsDisposed Then
                     Else
                         FESKİ = New eski_alm
                         FESKİ.MdiParent = F1
-                        FESKİ.WindowState = 2
+                        FESKİ.WindowState = FormWindowState.Maximized
                         FESKİ.Show()
                     End If
                 Else
                     FESKİ = New eski_alm
                     FESKİ.MdiParent = F1
-                    FESKİ.WindowState = 2
+                    FESKİ.WindowState = FormWindowState.Maximized
                     FESKİ.Show()
                 End If
                 If IsNothing(FESKİ) Then MessageBox.Show("Is Nothing")
@@ -69,22 +69,22 @@ Partial Public Class Form1
                 Else
 
                     On Error Resume Next
-                    FTNKDETAY.WindowState = 1
-                    FBTNTANK.WindowState = 1
+                    FTNKDETAY.WindowState = FormWindowState.Minimized
+                    FBTNTANK.WindowState = FormWindowState.Minimized
                     If Not IsNothing(FALOL) Then
                         If Not FALOL.IsDisposed Then
-                            FALOL.WindowState = 2
+                            FALOL.WindowState = FormWindowState.Maximized
                             FALOL.BringToFront()
                         Else
                             FALOL = New frmAlmOl
                             FALOL.MdiParent = Me
-                            FALOL.WindowState = 2
+                            FALOL.WindowState = FormWindowState.Maximized
                             FALOL.Show()
                         End If
                     Else
                         FALOL = New frmAlmOl
                         FALOL.MdiParent = Me
-                        FALOL.WindowState = 2
+                        FALOL.WindowState = FormWindowState.Maximized
                         FALOL.Show()
                     End If
                     If IsNothing(FALOL) Then MessageBox.Show("Is Nothing")
@@ -99,18 +99,18 @@ Partial Public Class Form1
                     Timer1.Enabled = True
                     If Not IsNothing(FALOL) Then
                         If Not FALOL.IsDisposed Then
-                            FALOL.WindowState = 2
+                            FALOL.WindowState = FormWindowState.Maximized
                             FALOL.BringToFront()
                         Else
                             FALOL = New frmAlmOl
                             FALOL.MdiParent = Me
-                            FALOL.WindowState = 2
+                            FALOL.WindowState = FormWindowState.Maximized
                             FALOL.Show()
                         End If
                     Else
                         FALOL = New frmAlmOl
                         FALOL.MdiParent = Me
-                        FALOL.WindowState = 2
+                        FALOL.WindowState = FormWindowState.Maximized
                         FALOL.Show()
                     End If
                     If IsNothing(FALOL) Then MessageBox.Show("Is Nothing")
@@ -120,19 +120,19 @@ Partial Public Class Form1
             Case 15
 
                 On Error Resume Next
-                FBTNTANK.WindowState = 1
+                FBTNTANK.WindowState = FormWindowState.Minimized
                 If Not IsNothing(FTNKDETAY) Then
                     If Not FTNKDETAY.IsDisposed Then
                     Else
                         FTNKDETAY = New frmtank_detay
                         FTNKDETAY.MdiParent = F1
-                        FTNKDETAY.WindowState = 2
+                        FTNKDETAY.WindowState = FormWindowState.Maximized
                         FTNKDETAY.Show()
                     End If
                 Else
                     FTNKDETAY = New frmtank_detay
                     FTNKDETAY.MdiParent = F1
-                    FTNKDETAY.WindowState = 2
+                    FTNKDETAY.WindowState = FormWindowState.Maximized
                     FTNKDETAY.Show()
                 End If
                 If IsNothing(FTNKDETAY) Then MessageBox.Show("Is Nothing")
@@ -141,22 +141,22 @@ Partial Public Class Form1
                 F1.Refresh()
                 FTNKDETAY.Refresh()
                 FTNKDETAY.BringToFront()
-                FTNKDETAY.WindowState = 2
+                FTNKDETAY.WindowState = FormWindowState.Maximized
             Case 20
 
-                FTNKDETAY.WindowState = 1
+                FTNKDETAY.WindowState = FormWindowState.Minimized
                 If Not IsNothing(FBTNTANK) Then
                     If Not FBTNTANK.IsDisposed Then
                     Else
                         FBTNTANK = New btntnk
                         FBTNTANK.MdiParent = F1
-                        FBTNTANK.WindowState = 2
+                        FBTNTANK.WindowState = FormWindowState.Maximized
                         FBTNTANK.Show()
                     End If
                 Else
                     FBTNTANK = New btntnk
                     FBTNTANK.MdiParent = F1
-                    FBTNTANK.WindowState = 2
+                    FBTNTANK.WindowState = FormWindowState.Maximized
                     FBTNTANK.Show()
                 End If
                 If IsNothing(FBTNTANK) Then MessageBox.Show("Is Nothing")
@@ -165,7 +165,7 @@ Partial Public Class Form1
                 F1.Refresh()
                 FBTNTANK.Refresh()
                 FBTNTANK.BringToFront()
-                FBTNTANK.WindowState = 2
+                FBTNTANK.WindowState = FormWindowState.Maximized
 
             Case 25
 
@@ -173,14 +173,14 @@ Partial Public Class Form1
                 If jb_form_acik = False Then
                     FJBLER = New jb_tanklari
                     FJBLER.MdiParent = F1
-                    FJBLER.WindowState = 2
+                    FJBLER.WindowState = FormWindowState.Maximized
                     FJBLER.Show()
 
                 End If
                 FJBLER.Refresh()
                 FJBLER.BringToFront()
 
-                FJBLER.WindowState = 2
+                FJBLER.WindowState = FormWindowState.Maximized
             Case 30
                 yaz()
 
@@ -352,7 +352,7 @@ Partial Public Class Form1
         ' FAKT must exist and be shown before tanimlivarlarial, which reads FAKT.axf.
         FAKT = New aktif_alarmlar
         FAKT.MdiParent = F1
-        FAKT.WindowState = 0
+        FAKT.WindowState = FormWindowState.Normal
         FAKT.Show()
 
         tanimlivarlarial()
@@ -360,14 +360,14 @@ Partial Public Class Form1
 
         FESKİ = New eski_alm
         FESKİ.MdiParent = F1
-        FESKİ.WindowState = 1
+        FESKİ.WindowState = FormWindowState.Minimized
         FESKİ.Show()
 
 
-        F1.WindowState = 2
+        F1.WindowState = FormWindowState.Maximized
         FTNKDETAY = New frmtank_detay
         FTNKDETAY.MdiParent = F1
-        FTNKDETAY.WindowState = 2
+        FTNKDETAY.WindowState = FormWindowState.Maximized
         FTNKDETAY.Show()
 
     End Sub
