@@ -490,7 +490,7 @@ Partial Public Class Form1
                             FTNKDETAY.axf.Col = 32
                             ' Indexes i - 1 and i + 43 read tank i's entries from two blocks of 43
                             ' values in lstvardeger.
-                            If FTNKDETAY.bt_hacim(Val(i), CInt(lstvardeger.Items.Item(i + 43)), lstvardeger.Items.Item(i - 1), Val(FTNKDETAY.axf.Text)) > 30 Then
+                            If FTNKDETAY.bt_hacim(i, CInt(lstvardeger.Items.Item(i + 43)), lstvardeger.Items.Item(i - 1), Val(FTNKDETAY.axf.Text)) > 30 Then
                                 FTNKDETAY.axf.Col = 38
                                 eskiallar = Val(FTNKDETAY.axf.Text)
                             Else

@@ -23,7 +23,7 @@ Partial Public Class yazdir
         y1 = 110
         x = 14
         ' Month names are written out in Turkish, not taken from the system culture.
-        Select Case Val(Today.Month)
+        Select Case Today.Month
             Case 1
                 ev.Graphics.DrawString("Tarih: " + CStr(Today.Day) + " Ocak " + CStr(Today.Year) + "  Saat: " + TimeString, New Font("arial", x, FontStyle.Regular), Brushes.Black, 60, 76)
 
