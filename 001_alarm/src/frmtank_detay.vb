@@ -199,7 +199,7 @@ Partial Public Class frmtank_detay
     Friend Sub flxkaydet()
         Dim tdosya As String = "c:\scada\tank"
         Dim tdosya2 As String = tdosya & "\tank.txt"
-        Dim ts As Integer = 1, tst As Integer
+        Dim ts As Integer = 1
         If Dir(tdosya, FileAttribute.Directory) = "" Then
             MkDir(tdosya)
         End If
@@ -207,8 +207,7 @@ Partial Public Class frmtank_detay
         axf.Col = 0
         axf.Row = ts
         While axf.Row < 44
-            tst = 1
-            PrintLine(tst, axfeskisatiral(ts))
+            PrintLine(1, axfeskisatiral(ts))
             ts = ts + 1
             axf.Row = ts
             axf.Col = 0
