@@ -395,7 +395,7 @@ Partial Public Class Form1
 
     End Function
     ''' <summary>
-    ''' Rewrites aktif.txt with the active rows, one line each as Form3.axfaktifsilineceksatiral
+    ''' Rewrites aktif.txt with the active rows, one line each as Form3.axfaktifsatiral
     ''' builds it, so that aktif_alarmlar reads them back when it is made anew.
     ''' </summary>
     Private Sub aktifkaydet()
@@ -404,7 +404,7 @@ Partial Public Class Form1
         FAKT.Axfaktif.Col = 0
         FAKT.Axfaktif.Row = satir
         Do While FAKT.Axfaktif.Text <> ""
-            PrintLine(1, Form3.axfaktifsilineceksatiral(satir))
+            PrintLine(1, Form3.axfaktifsatiral(satir))
             FAKT.Axfaktif.Col = 0
             satir = satir + 1
             FAKT.Axfaktif.Row = satir
@@ -418,9 +418,9 @@ Partial Public Class Form1
         Dim sayi As String
         Dim j As Integer
         Dim k As Integer
-        Dim vartipi As String
+        Dim varadi As String
         Dim t2 As String
-        Dim eskiallar As Integer
+        Dim karistirmasuresi As Integer
         Dim basadonuldu As Boolean
         Dim degisti As Boolean
         ' Each call checks a slice of about Count/43 + 1 variables, so covering the whole list
@@ -428,8 +428,8 @@ Partial Public Class Form1
         For i = alarm_sayacı To (alarm_sayacı + (lstvar.Items.Count / 43))
             FAKT.axf.Col = 0
             FAKT.axf.Row = 1
-            vartipi = lstvar.Items.Item(i)
-            deger = Val(varindegeri(vartipi))
+            varadi = lstvar.Items.Item(i)
+            deger = Val(varindegeri(varadi))
             If deger <> "" And lstaxd.Items.Item(i) = "ANALOG" Then
                 ' Every recovered entry for this variable is removed before satiranalogtarama
                 ' runs.
@@ -492,13 +492,13 @@ Partial Public Class Form1
                             ' values in lstvardeger.
                             If FTNKDETAY.bt_hacim(i, CInt(lstvardeger.Items.Item(i + 43)), lstvardeger.Items.Item(i - 1), Val(FTNKDETAY.axf.Text)) > 30 Then
                                 FTNKDETAY.axf.Col = 38
-                                eskiallar = Val(FTNKDETAY.axf.Text)
+                                karistirmasuresi = Val(FTNKDETAY.axf.Text)
                             Else
                                 FTNKDETAY.axf.Col = 37
-                                eskiallar = Val(FTNKDETAY.axf.Text)
+                                karistirmasuresi = Val(FTNKDETAY.axf.Text)
                             End If
                             FTNKDETAY.axf.Col = 36
-                            FTNKDETAY.axf.Text = eskiallar
+                            FTNKDETAY.axf.Text = karistirmasuresi
 
                             FTNKDETAY.kr_start_log(i)
                         End If

@@ -196,8 +196,8 @@ Partial Public Class Form1
         FYAZ.Axfyazdir.Row = 43
         FYAZ.Axfyazdir.Text = "KT431"
 
-        Dim str1 As String
-        Dim yeni As String
+        Dim urunkodu As String
+        Dim urunadi As String
         Dim i As Integer
         Dim satir As Integer
         ' Both grids use the same row index, so row N of the detail grid always lands on the tank
@@ -236,29 +236,29 @@ Partial Public Class Form1
             ' is cut at the first hyphen to "A12 Base Oil", then split at the first space into
             ' code "A12" and name "Base Oil".
             FTNKDETAY.Axf.Col = 6
-            str1 = FTNKDETAY.Axf.Text
-            yeni = ""
+            urunkodu = FTNKDETAY.Axf.Text
+            urunadi = ""
             ' For an empty tank the name and code cells are left blank.
-            If str1 <> "Tank Boş" Then
+            If urunkodu <> "Tank Boş" Then
                 ' Mid is 1-based. If there is no hyphen, the whole text is kept.
-                For i = 1 To str1.Length
-                    If Mid(str1, i, 1) = "-" Then
-                        str1 = Mid(str1, 1, i - 1)
+                For i = 1 To urunkodu.Length
+                    If Mid(urunkodu, i, 1) = "-" Then
+                        urunkodu = Mid(urunkodu, 1, i - 1)
                         Exit For
                     End If
                 Next
-                For i = 1 To str1.Length
-                    If Mid(str1, i, 1) = " " Then
-                        yeni = Mid(str1, i + 1)
-                        str1 = Mid(str1, 1, i - 1)
+                For i = 1 To urunkodu.Length
+                    If Mid(urunkodu, i, 1) = " " Then
+                        urunadi = Mid(urunkodu, i + 1)
+                        urunkodu = Mid(urunkodu, 1, i - 1)
                         Exit For
                     End If
                 Next
 
                 FYAZ.Axfyazdir.Col = 2
-                FYAZ.Axfyazdir.Text = yeni
+                FYAZ.Axfyazdir.Text = urunadi
                 FYAZ.Axfyazdir.Col = 3
-                FYAZ.Axfyazdir.Text = str1
+                FYAZ.Axfyazdir.Text = urunkodu
             End If
         Next
 

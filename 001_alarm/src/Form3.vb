@@ -440,14 +440,14 @@ Public Class Form3
         Do While FAKT.Axfaktif.Text <> ""
 
             If i < silinecek Then
-                PrintLine(1, axfaktifsilineceksatiral(i))
+                PrintLine(1, axfaktifsatiral(i))
             End If
             If i > silinecek Then
                 ' The number is decremented in the grid before the line is built, so the written
                 ' record carries its new number.
                 FAKT.Axfaktif.Text = Val(FAKT.Axfaktif.Text) - 1
 
-                PrintLine(1, axfaktifsilineceksatiral(i))
+                PrintLine(1, axfaktifsatiral(i))
             End If
 
 
@@ -472,15 +472,15 @@ Public Class Form3
     ''' Builds one file line: grid columns 0 to 5, then the matching lst, lst2, lst3 and lst4
     ''' entries, each followed by ';'. The lists are zero-based, hence satir - 1.
     ''' </summary>
-    Friend Shared Function axfaktifsilineceksatiral(ByVal satir As Integer) As String
+    Friend Shared Function axfaktifsatiral(ByVal satir As Integer) As String
 
         Dim i As Integer
         FAKT.Axfaktif.Row = satir
         For i = 0 To 5
             FAKT.Axfaktif.Col = i
-            axfaktifsilineceksatiral = axfaktifsilineceksatiral & FAKT.Axfaktif.Text & ";"
+            axfaktifsatiral = axfaktifsatiral & FAKT.Axfaktif.Text & ";"
         Next
-        axfaktifsilineceksatiral = axfaktifsilineceksatiral & FAKT.lst.Items(satir - 1) & ";" & FAKT.lst2.Items(satir - 1) & ";" & FAKT.lst3.Items(satir - 1) & ";" & FAKT.lst4.Items(satir - 1) & ";"
+        axfaktifsatiral = axfaktifsatiral & FAKT.lst.Items(satir - 1) & ";" & FAKT.lst2.Items(satir - 1) & ";" & FAKT.lst3.Items(satir - 1) & ";" & FAKT.lst4.Items(satir - 1) & ";"
 
 
     End Function
@@ -670,8 +670,8 @@ Public Class Form3
         '==============================================================================================================================================================================
         frkaydet.flxkayitsay = (flxkayitsayisi)
         frkaydet.ShowDialog()
-        ' frkaydet.a stays False when the number dialog is cancelled.
-        If frkaydet.a = False Then
+        ' frkaydet.onaylandi stays False when the number dialog is cancelled.
+        If frkaydet.onaylandi = False Then
             Exit Sub
         End If
         girilenkayitno = frkaydet.girilenkayitno
@@ -682,7 +682,7 @@ Public Class Form3
 
         If FALOL.axf.Text <> "" Then
             If MsgBox((girilenkayitno) & " no lu kayıt degiştirilsin mi?", vbYesNo) = vbNo Then
-                frkaydet.a = False
+                frkaydet.onaylandi = False
                 Exit Sub
             End If
         End If
@@ -773,7 +773,7 @@ Public Class Form3
 
         ' frkaydet is one instance reused for every call, so its flag must be reset or a later
         ' cancel would read as confirmed.
-        frkaydet.a = False
+        frkaydet.onaylandi = False
         FALOL.falolrenklendir()
         F1.tanimlivarlarial()
     End Sub

@@ -35,7 +35,7 @@ Partial Public Class aktif_alarmlar
     End Sub
     Friend Sub flxkopyala()
         Dim satir, kol As Integer
-        Dim metin, yanip As String
+        Dim metin, renkharfi As String
         Dim renk As Color
 
         For satir = 0 To Axfaktif.Rows - 1
@@ -49,7 +49,7 @@ Partial Public Class aktif_alarmlar
                 ' Color.ToString gives "Color [Name]" for a named colour, so the 8th character is
                 ' the first letter of the name: "Y" for Yellow, "R" for Red. Any other colour
                 ' leaves the copy cell's colours as they were.
-                yanip = Mid(renk.ToString, 8, 1)
+                renkharfi = Mid(renk.ToString, 8, 1)
                 ' An empty number cell ends the data. Shrinking the copy to the current row
                 ' discards its rows from here down, and growing it back to 1001 leaves those rows
                 ' blank.
@@ -59,11 +59,11 @@ Partial Public Class aktif_alarmlar
                     Exit Sub
                 Else
                     axfaktifkopya.Text = metin
-                    If yanip = "Y" Then
+                    If renkharfi = "Y" Then
                         axfaktifkopya.CellBackColor = Color.Yellow
                         axfaktifkopya.CellForeColor = Color.Black
                     End If
-                    If yanip = "R" Then
+                    If renkharfi = "R" Then
                         axfaktifkopya.CellBackColor = Color.Red
                         axfaktifkopya.CellForeColor = Color.White
                     End If

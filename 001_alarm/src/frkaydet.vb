@@ -7,7 +7,7 @@ Public Class frkaydet
     Public flxkayitsay As Integer
     Public girilenkayitno As Integer
     ''' <summary>True once a number is confirmed; the caller resets it after the save.</summary>
-    Public a As Boolean = False
+    Public onaylandi As Boolean = False
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Not IsNumeric(TextBox1.Text) Then
@@ -19,12 +19,12 @@ Public Class frkaydet
             Exit Sub
         End If
         girilenkayitno = Val(TextBox1.Text)
-        a = True
+        onaylandi = True
         Me.Close()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        a = False
+        onaylandi = False
         Me.Close()
     End Sub
 End Class

@@ -158,11 +158,11 @@ Partial Public Class frmtank_detay
     ''' comboboxdegisti reads. The first tank is shown.
     ''' </summary>
     Private Sub frmtank_detay_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim tdosya As String = "c:\scada\tank"
+        Dim tankklasoru As String = "c:\scada\tank"
         Dim satir, sutun As Integer
         Dim alanlar() As String
-        If IO.File.Exists(tdosya & "\tank.txt") Then
-            FileOpen(1, tdosya & "\tank.txt", OpenMode.Input)
+        If IO.File.Exists(tankklasoru & "\tank.txt") Then
+            FileOpen(1, tankklasoru & "\tank.txt", OpenMode.Input)
             satir = 1
             While Not EOF(1) And satir <= 43
                 alanlar = Split(LineInput(1), ";")
@@ -179,8 +179,8 @@ Partial Public Class frmtank_detay
             axf.Row = satir : axf.Text = satir
         Next
         ComboBox1.Items.Add("Tank Boş")
-        If IO.File.Exists(tdosya & "\urunler.txt") Then
-            FileOpen(1, tdosya & "\urunler.txt", OpenMode.Input)
+        If IO.File.Exists(tankklasoru & "\urunler.txt") Then
+            FileOpen(1, tankklasoru & "\urunler.txt", OpenMode.Input)
             While Not EOF(1)
                 Dim urun As String = LineInput(1)
                 If urun <> "" Then ComboBox1.Items.Add(urun)
@@ -192,22 +192,22 @@ Partial Public Class frmtank_detay
 
     ''' <summary>
     ''' Rewrites c:\scada\tank\tank.txt from scratch, because Output mode truncates. It writes one
-    ''' line per grid row, rows 1 to 43, each built by axfeskisatiral. File number 1 is fixed, so
+    ''' line per grid row, rows 1 to 43, each built by tanksatiral. File number 1 is fixed, so
     ''' this fails if number 1 is already open elsewhere. The loop exits only after moving to row
     ''' 44, so the grid must have that row. The current cell is left at row 44, column 0.
     ''' </summary>
     Friend Sub flxkaydet()
-        Dim tdosya As String = "c:\scada\tank"
-        Dim tdosya2 As String = tdosya & "\tank.txt"
+        Dim tankklasoru As String = "c:\scada\tank"
+        Dim tankdosyasi As String = tankklasoru & "\tank.txt"
         Dim ts As Integer = 1
-        If Dir(tdosya, FileAttribute.Directory) = "" Then
-            MkDir(tdosya)
+        If Dir(tankklasoru, FileAttribute.Directory) = "" Then
+            MkDir(tankklasoru)
         End If
-        FileOpen(1, tdosya2, OpenMode.Output)
+        FileOpen(1, tankdosyasi, OpenMode.Output)
         axf.Col = 0
         axf.Row = ts
         While axf.Row < 44
-            PrintLine(1, axfeskisatiral(ts))
+            PrintLine(1, tanksatiral(ts))
             ts = ts + 1
             axf.Row = ts
             axf.Col = 0
@@ -218,7 +218,7 @@ Partial Public Class frmtank_detay
     ''' <summary>
     ''' One line of tank.txt: columns 0 to 38 of the row, each followed by ";".
     ''' </summary>
-    Private Function axfeskisatiral(ByVal satir As Integer) As String
+    Private Function tanksatiral(ByVal satir As Integer) As String
         Dim st As String = ""
         Dim sutun As Integer
         axf.Row = satir
@@ -316,13 +316,13 @@ Partial Public Class frmtank_detay
     End Function
 
     ''' <summary>
-    ''' The tank's content from its level reading a (cm): the level above the zero level (column 1),
+    ''' The tank's content from its level reading seviyecm (cm): the level above the zero level (column 1),
     ''' at most the tank height (column 2), times the volume per cm that the calibration gives
-    ''' (column 3, the volume up to the calibration height in column 4), times the product factor k
-    ''' (column 32, the density; 1 by default). b, the raw reading, is not needed. axf keeps its
+    ''' (column 3, the volume up to the calibration height in column 4), times the product factor urunkatsayisi
+    ''' (column 32, the density; 1 by default). hamdeger, the raw reading, is not needed. axf keeps its
     ''' current cell.
     ''' </summary>
-    Friend Function bt_hacim(ByVal tankno As Integer, ByVal a As Integer, ByVal b As Object, ByVal k As Double) As Double
+    Friend Function bt_hacim(ByVal tankno As Integer, ByVal seviyecm As Integer, ByVal hamdeger As Object, ByVal urunkatsayisi As Double) As Double
         Dim eskisatir As Integer = axf.Row, eskisutun As Integer = axf.Col
         axf.Row = tankno
         axf.Col = 1 : Dim sifir As Double = Val(axf.Text)
@@ -331,9 +331,9 @@ Partial Public Class frmtank_detay
         axf.Col = 4 : Dim kalboy As Double = Val(axf.Text)
         axf.Row = eskisatir : axf.Col = eskisutun
         If kalboy <= 0 Then Return 0
-        Dim seviye As Double = Math.Max(0, a - sifir)
+        Dim seviye As Double = Math.Max(0, seviyecm - sifir)
         If boy > 0 Then seviye = Math.Min(seviye, boy)
-        Return seviye * kazanc / kalboy * k
+        Return seviye * kazanc / kalboy * urunkatsayisi
     End Function
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -97,107 +97,107 @@ Public Class karıştırma
     ''' </summary>
     Friend Function kr_son(ByVal tankno As Integer)
 
-        Dim ss As String
+        Dim tankkodu As String
         If tankno = 1 Then
-            ss = "B1"
+            tankkodu = "B1"
         End If
         If tankno = 2 Then
-            ss = "B2"
+            tankkodu = "B2"
         End If
         If tankno = 3 Then
-            ss = "B3"
+            tankkodu = "B3"
         End If
         If tankno = 4 Then
-            ss = "B4"
+            tankkodu = "B4"
         End If
         If tankno = 5 Then
-            ss = "B5"
+            tankkodu = "B5"
         End If
         If tankno = 6 Then
-            ss = "B6"
+            tankkodu = "B6"
         End If
         If tankno = 7 Then
-            ss = "B7"
+            tankkodu = "B7"
         End If
         If tankno = 8 Then
-            ss = "B8"
+            tankkodu = "B8"
         End If
         If tankno = 9 Then
-            ss = "B9"
+            tankkodu = "B9"
         End If
         If tankno = 10 Then
-            ss = "B10"
+            tankkodu = "B10"
         End If
         If tankno = 11 Then
-            ss = "B11"
+            tankkodu = "B11"
         End If
         If tankno = 12 Then
-            ss = "B12"
+            tankkodu = "B12"
         End If
         ' Tank 13 maps to "B14" and there is no "B13". This matches the button texts, so both
         ' lists must change together.
         If tankno = 13 Then
-            ss = "B14"
+            tankkodu = "B14"
         End If
         If tankno = 14 Then
-            ss = "B15"
+            tankkodu = "B15"
         End If
         If tankno = 15 Then
-            ss = "B16"
+            tankkodu = "B16"
         End If
         If tankno = 16 Then
-            ss = "D1"
+            tankkodu = "D1"
         End If
         If tankno = 17 Then
-            ss = "D2"
+            tankkodu = "D2"
         End If
         If tankno = 18 Then
-            ss = "D3"
+            tankkodu = "D3"
         End If
         If tankno = 19 Then
-            ss = "D4"
+            tankkodu = "D4"
         End If
         If tankno = 20 Then
-            ss = "D5"
+            tankkodu = "D5"
         End If
         If tankno = 21 Then
-            ss = "D6"
+            tankkodu = "D6"
         End If
         If tankno = 22 Then
-            ss = "D7"
+            tankkodu = "D7"
         End If
         If tankno = 23 Then
-            ss = "D8"
+            tankkodu = "D8"
         End If
         If tankno = 24 Then
-            ss = "D9"
+            tankkodu = "D9"
         End If
         If tankno = 25 Then
-            ss = "JB1"
+            tankkodu = "JB1"
         End If
         If tankno = 26 Then
-            ss = "JB2"
+            tankkodu = "JB2"
         End If
         If tankno = 27 Then
-            ss = "JB3"
+            tankkodu = "JB3"
         End If
         If tankno = 28 Then
-            ss = "JB4"
+            tankkodu = "JB4"
         End If
         If tankno = 29 Then
-            ss = "JB5"
+            tankkodu = "JB5"
         End If
         If tankno = 30 Then
-            ss = "JB6"
+            tankkodu = "JB6"
         End If
         If tankno = 31 Then
-            ss = "JB7"
+            tankkodu = "JB7"
         End If
         If tankno = 32 Then
-            ss = "JB8"
+            tankkodu = "JB8"
         End If
         If tankno = 33 Then
-            ss = "JB9"
+            tankkodu = "JB9"
         End If
 
         Dim i As Integer
@@ -211,7 +211,7 @@ kroto:
             ' An empty code cell, or a matching row already stamped, sends control to kayit. From
             ' there the scan restarts at row 1.
             If FTNKDETAY.axfkr.Text = "" Then GoTo kayit
-            If FTNKDETAY.axfkr.Text = ss Then
+            If FTNKDETAY.axfkr.Text = tankkodu Then
 
                 FTNKDETAY.axfkr.Col = 7
                 If FTNKDETAY.axfkr.Text <> "" Then GoTo kayit
@@ -239,24 +239,24 @@ kayit:
         GoTo kroto
     End Function
     Private Sub karıştır()
-        Dim i, e As Integer
+        Dim i, sutun As Integer
         ' Copies rows 1 to 100 and columns 0 to 8 into fkarıştırma.axfkr. A column 5 value
         ' starting with "-" is painted yellow.
         For i = 1 To 100
             FTNKDETAY.axfkr.Row = i
             fkarıştırma.axfkr.Row = i
-            For e = 0 To 8
-                FTNKDETAY.axfkr.Col = e
-                fkarıştırma.axfkr.Col = e
+            For sutun = 0 To 8
+                FTNKDETAY.axfkr.Col = sutun
+                fkarıştırma.axfkr.Col = sutun
                 fkarıştırma.axfkr.Text = FTNKDETAY.axfkr.Text
-                If e = 5 Then
+                If sutun = 5 Then
                     If Mid(fkarıştırma.axfkr.Text, 1, 1) = "-" Then
                         fkarıştırma.axfkr.CellBackColor = Color.Yellow
                     Else
                         fkarıştırma.axfkr.CellBackColor = Color.White
                     End If
                 End If
-                If e = 7 Then
+                If sutun = 7 Then
                     If axfkr.Text <> "" Then
                         fkarıştırma.axfkr.CellBackColor = Color.LightGreen
                     Else

@@ -18,7 +18,7 @@ Partial Public Class yazdir
     ''' </summary>
     Private Sub printtext(ByVal sender As System.Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Dim l, x, y1 As Integer
-        Dim blackPen As New Pen(Color.Gray)
+        Dim grayPen As New Pen(Color.Gray)
         ' x is the font size: 14 points for the date and grid row 0, then 8 points from row 1 on.
         y1 = 110
         x = 14
@@ -62,9 +62,9 @@ Partial Public Class yazdir
         End Select
 
         ' Top rule at y 104, sides down to 1088, just below the last row separator.
-        ev.Graphics.DrawLine(blackPen, 55, 104, 755, 104)
-        ev.Graphics.DrawLine(blackPen, 55, 104, 55, 1088)
-        ev.Graphics.DrawLine(blackPen, 755, 104, 755, 1088)
+        ev.Graphics.DrawLine(grayPen, 55, 104, 755, 104)
+        ev.Graphics.DrawLine(grayPen, 55, 104, 55, 1088)
+        ev.Graphics.DrawLine(grayPen, 755, 104, 755, 1088)
         ' Row 1 sits at y 147 and row 43 at 125 + 43 * 22 = 1071, so its separator falls at 1087.
         For l = 0 To 43
             ' Row 0 keeps y 110 and 14 points, so it prints as the header.
@@ -95,9 +95,9 @@ Partial Public Class yazdir
 
             ' The header separator sits lower, at y 140, to clear the larger font.
             If l = 0 Then
-                ev.Graphics.DrawLine(blackPen, 55, y1 + 30, 755, y1 + 30)
+                ev.Graphics.DrawLine(grayPen, 55, y1 + 30, 755, y1 + 30)
             Else
-                ev.Graphics.DrawLine(blackPen, 55, y1 + 16, 755, y1 + 16)
+                ev.Graphics.DrawLine(grayPen, 55, y1 + 16, 755, y1 + 16)
             End If
         Next
         ev.HasMorePages = False
