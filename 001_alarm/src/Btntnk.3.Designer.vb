@@ -1,4 +1,0 @@
-Partial Class btntnk
-    Inherits System.Windows.Forms.Form
-
-End Class

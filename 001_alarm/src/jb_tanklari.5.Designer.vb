@@ -1,4 +1,0 @@
-Partial Class jb_tanklari
-    Inherits System.Windows.Forms.Form
-
-End Class
