@@ -1,109 +1,233 @@
 /*
- * Type converters that let the designer expand a plot in the property grid and serialize it as a
- * call to a public constructor through InstanceDescriptor. PlotTypeConverter reads Width, Style,
- * Color and Visible by reflection and passes them to Plot's four-argument constructor.
- * GraphTypeConverter adds Symbol and DrawingOptions for Graph's six-argument constructor. All
- * other target types fall back to the base TypeConverter.
+ * Holds one data series as an array of doubles, together with the pen color, width, dash style,
+ * visibility flag and input type used to draw it. Whole arrays are set through Data, and Size
+ * replaces the array with a zeroed one. Code in the same assembly reads and writes single samples
+ * through the indexer. Only the buffer-size constructor allocates the array, so after the other
+ * two constructors Data stays null until Data or Size is set.
  */
-using System;
-using System.Reflection;
 using System.ComponentModel;
+using System.Drawing;
 using System.Drawing.Drawing2D;
+using System.Reflection;
 
 namespace TalroRix.VI
 {
+	/// <summary>
+	/// The plot object provides the basic properties for data arrays.
+	/// This includes storage space for numeric values and provides
+	/// information on how the data should be displayed.
+	/// <para>Note: designer serialization uses the ToString method of the control.  By defining a
+	/// an empty string for this base class will cause the designer to serialize
+	/// classes derived from this class.  To prevent serialization, those classes
+	/// should provide their own ToString overrides.</para></summary>
 	[Obfuscation( Exclude=true, ApplyToMembers=true )]
-	public class PlotTypeConverter : TypeConverter
+	[TypeConverter( typeof(TalroRix.VI.PlotTypeConverter) )]
+	public class Plot
 	{
-		public override bool GetPropertiesSupported(ITypeDescriptorContext context)
+		/// <summary>
+		/// Sample storage. It is null until the buffer-size constructor, Size or Data supplies an
+		/// array, and Data hands out this same array reference.
+		/// </summary>
+		double[] m_data;
+		Color m_color;
+		int m_width;
+		DashStyle m_style;
+		/// <summary>
+		/// Requested buffer length. The default constructor records 1000 here without allocating
+		/// anything, and the buffer-size constructor sizes m_data from it.
+		/// </summary>
+		int m_length;
+		int m_yIndex;
+		bool m_visible;
+		TalroRix.VI.InputType m_inputType;
+
+		/// <summary>Creates a new instance of the class.</summary>
+		public Plot()
 		{
-			return true;
+			m_length = 1000;
+			m_color = Color.Red;
+			m_width = 1;
+			m_style = DashStyle.Solid;
+			m_visible = true;
+			m_inputType = TalroRix.VI.InputType.Analog;
 		}
 
-		public override System.ComponentModel.PropertyDescriptorCollection GetProperties(System.ComponentModel.ITypeDescriptorContext context, object value, System.Attribute[] attributes) 
+		/// <summary>Creates a new instance of the class with the specified buffer size.</summary>
+		/// <param name="bufferSize">The size of the data buffer.</param>
+		public Plot( int bufferSize )
 		{
-			// Returns the object's own properties filtered by the given attributes, which is what
-			// lets the grid expand it.
-			PropertyDescriptorCollection collection =TypeDescriptor.GetProperties(value, attributes);
-			return collection;
+			m_length = bufferSize;
+			// The new array is zero-filled, so a new plot starts as bufferSize zeros. A negative
+			// bufferSize makes this allocation throw.
+			m_data = new double[m_length];
+			m_color = Color.Red;
+			m_width = 1;
+			m_style = DashStyle.Solid;
+			m_visible = true;
+			m_inputType = TalroRix.VI.InputType.Analog;
 		}
 
-		public override bool CanConvertTo(System.ComponentModel.ITypeDescriptorContext context, Type destinationType)
+		/// <summary>Creates a new instance of the class with the specified properties.</summary>
+		/// <param name="width">The width used to draw the plot.</param>
+		/// <param name="style">The style used to draw the plot.</param>
+		/// <param name="color">The color used to draw the plot.</param>
+		/// <param name="visible">Determines if the plot is visible.</param>
+		public Plot( int width, DashStyle style, Color color, bool visible )
 		{
-			if (destinationType == typeof(System.ComponentModel.Design.Serialization.InstanceDescriptor))
+			// This overload leaves the buffer null and the y-axis index at zero. Data or Size must
+			// be set before the indexer or Data's elements are used.
+			m_width = width;
+			m_style = style;
+			m_color = color;
+			m_visible = visible;
+			m_inputType = TalroRix.VI.InputType.Analog;
+		}
+
+		/// <summary>
+		/// Every plot reports an empty string, whatever its settings or data.
+		/// </summary>
+		public override string ToString()
+		{
+			return string.Empty;
+		}
+
+		/// <summary>
+		/// Gives same-assembly code direct element access with no checks of its own. An index
+		/// outside 0 to Size-1, or a buffer that was never allocated, throws from the array access
+		/// itself.
+		/// </summary>
+		internal double this[int index]
+		{
+			get
 			{
-				return true;
+				return m_data[index];
 			}
-			return base.CanConvertTo (context, destinationType);
-		}
-
-		public override object ConvertTo(System.ComponentModel.ITypeDescriptorContext context, System.Globalization.CultureInfo cInfo, object value, Type destinationType)
-		{
-            if (destinationType == typeof(System.ComponentModel.Design.Serialization.InstanceDescriptor))
-           {
-				Type[] ctorTypes;
-				ConstructorInfo ctor;
-				object[] ctorParams;
-             
-				// This order must match both the target constructor's signature and the ctorParams
-				// array built below.
-				ctorTypes = new Type[] {typeof(int), typeof(DashStyle), typeof(System.Drawing.Color), typeof(bool)};
-				ctor = typeof(Plot).GetConstructor(ctorTypes);
-				ctorParams = null;
-
-				// Properties are looked up by name, so the value only needs those properties with
-				// those exact types. A missing or differently typed property makes the conversion
-				// fail.
-				Type t = value.GetType();
-				int width = (int)t.GetProperty("Width").GetValue(value, null);
-				DashStyle style = (DashStyle)t.GetProperty("Style").GetValue(value, null);
-				System.Drawing.Color color = (System.Drawing.Color)t.GetProperty("Color").GetValue(value, null);
-				bool visible = (bool)t.GetProperty("Visible").GetValue(value, null);
-             
-				ctorParams = new object[] {width, style, color, visible};
-             
-				return new System.ComponentModel.Design.Serialization.InstanceDescriptor(ctor, ctorParams);
-			}
-			return base.ConvertTo(context, cInfo, value, destinationType);
-		}
-
-	}
-
-
-	[Obfuscation( Exclude=true, ApplyToMembers=true )]
-	public class GraphTypeConverter : PlotTypeConverter
-	{
-		public override object ConvertTo(System.ComponentModel.ITypeDescriptorContext context, System.Globalization.CultureInfo cInfo, object value, Type destinationType)
-		{
-			if (destinationType == typeof(System.ComponentModel.Design.Serialization.InstanceDescriptor))
+			set
 			{
-				Type[] ctorTypes;
-				ConstructorInfo ctor;
-				object[] ctorParams;
-             
-				// Same layout as the base converter, with Symbol and DrawingOptions appended in
-				// the order Graph's constructor takes them.
-				ctorTypes = new Type[] {typeof(int), typeof(DashStyle), typeof(System.Drawing.Color), typeof(bool), typeof(Symbol), typeof(DrawingOptions)};
-				ctor = typeof(Graph).GetConstructor(ctorTypes);
-				ctorParams = null;
-
-				Type t = value.GetType();
-				int width = (int)t.GetProperty("Width").GetValue(value, null);
-				DashStyle style = (DashStyle)t.GetProperty("Style").GetValue(value, null);
-				System.Drawing.Color color = (System.Drawing.Color)t.GetProperty("Color").GetValue(value, null);
-				bool visible = (bool)t.GetProperty("Visible").GetValue(value, null);
-				Symbol symbol = (Symbol)t.GetProperty("Symbol").GetValue(value, null);
-				DrawingOptions drawingOption = (DrawingOptions)t.GetProperty("DrawingOptions").GetValue(value, null);
-
-             
-				ctorParams = new object[] {width, style, color, visible, symbol, drawingOption};
-             
-				return new System.ComponentModel.Design.Serialization.InstanceDescriptor(ctor, ctorParams);
+				m_data[index] = value;
 			}
-			return base.ConvertTo(context, cInfo, value, destinationType);
+		}
+		#region Public Properties
+		[Browsable(false)]
+		/// <summary>Gets or Sets the data for the plot</summary>
+		public double[] Data
+		{
+			get
+			{
+				return m_data;
+			}
+			set
+			{
+				// Keeps the caller's array itself rather than a copy, so later writes to that
+				// array show up in the plot, and Size follows its length.
+				m_data = value;
+			}
 		}
 
+		[Description("The color used for this plot")]
+		/// <summary>Gets or Sets the color used to draw the plot.</summary>
+		public Color Color
+		{
+			get
+			{
+				return m_color;
+			}
+			set
+			{
+				m_color = value;
+			}
+		}
+
+		[Description("The width of the plot line in pixels")]
+		/// <summary>Gets or Sets the width of the plot line.</summary>
+		public int Width
+		{
+			get
+			{
+				return m_width;
+			}
+			set
+			{
+				m_width = value;
+			}
+		}
+
+		[Description("The style of the plot line")]
+		/// <summary>Gets or Sets the DashStyle used to draw the plot.</summary>
+		public DashStyle Style
+		{
+			get
+			{
+				return m_style;
+			}
+			set
+			{
+				m_style = value;
+			}
+		}
+
+		[Description("Determines if the graph is visible")]
+		/// <summary>Gets or Sets a flag to control visibility of the plot.</summary>
+		public bool Visible
+		{
+			get
+			{
+				return m_visible;
+			}
+			set
+			{
+				m_visible = value;
+			}
+		}
+
+		[Browsable(false)]
+		/// <summary>Gets or Sets the index of the y-axis to use for plotting the data array.</summary>
+		public int YAxisIndex
+		{
+			get
+			{
+				return m_yIndex;
+			}
+			set
+			{
+				m_yIndex = 0;
+			}
+		}
+
+		[Browsable(false)]
+		/// <summary>Gets or Sets the size the internal data mb_buffer (not the data window).</summary>
+		public virtual int Size
+		{
+			get
+			{
+				// A plot whose buffer was never allocated reports zero instead of throwing.
+				if ( m_data != null )
+				{
+					return m_data.Length;
+				}
+				return 0;
+			}
+			set
+			{
+				// Any assignment discards all existing samples, even when the size is unchanged.
+				// For example, setting Size to 500 on a 500-sample plot leaves 500 zeros.
+				m_data = new double[value];
+			}
+		}
+
+		[Browsable(false)]
+		/// <summary>Gets or Sets the data type used to populate the data array.</summary>
+		public TalroRix.VI.InputType InputType
+		{
+			get
+			{
+				return m_inputType;
+			}
+			set
+			{
+				m_inputType = value;
+			}
+		}
+		#endregion Public Properties
 	}
-
-
 }
