@@ -98,8 +98,8 @@ namespace TalroRix.VI
 			m_highAlarmValue = highAlarmValue;
 			m_lowAlarmColor = lowAlarmColor;
 			m_highAlarmColor = highAlarmColor;
-			m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
-			m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
+			m_minAngle = 30.0f * m_startPosition - 90.0f;
+			m_maxAngle = 30.0f * m_stopPosition - 90.0f;
 			// Range always uses the wrapping rule here: position values 9 and 3 give 180 and 0
 			// degrees and a range of 180.
 			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
@@ -359,7 +359,7 @@ namespace TalroRix.VI
 				// angle along the sweep. With 0 to 10, a 120 start and a 300 range, a low alarm of
 				// 2.5 gives 0.25 and an end angle of 195, so the arc sweeps 75 degrees from the
 				// start.
-				float percent = (float)(float)Math.Abs((m_lowAlarmValue - m_minValue) / (m_maxValue - m_minValue));
+				float percent = (float)Math.Abs((m_lowAlarmValue - m_minValue) / (m_maxValue - m_minValue));
 				float e = m_minAngle + percent * m_range;
 				// The pen is as wide as the length passed in and drawn at alpha 120, so the zone
 				// is translucent.
@@ -372,7 +372,7 @@ namespace TalroRix.VI
 			}
 			if (m_bHighAlarmEnable && m_highAlarmValue > m_lowAlarmValue && m_highAlarmValue<m_maxValue)
 			{
-				float percent = (float)(float)Math.Abs((m_highAlarmValue - m_minValue) / (m_maxValue - m_minValue));
+				float percent = (float)Math.Abs((m_highAlarmValue - m_minValue) / (m_maxValue - m_minValue));
 				float e = m_minAngle + percent * m_range;
 				Pen p = new Pen(Color.FromArgb(120, m_highAlarmColor), ((float)tickLength)) ;
 				// The high zone runs from its value to the end. On the same scale, 7.5 gives 345,

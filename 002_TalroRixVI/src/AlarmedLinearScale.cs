@@ -233,7 +233,7 @@ namespace TalroRix.VI
 			float	bottomY = rc.Bottom;
 
 			float increment = (float) (rc.Right - rc.Left) / intervals;
-			float y1 = (float) bottomY;
+			float y1 = bottomY;
 			float y2 = (float)(y1 - fontHeight / 2) + 1;
 
 			// Draw the minor ticks 
@@ -261,7 +261,7 @@ namespace TalroRix.VI
 
 			startX = rc.Left;
 			bottomY = rc.Bottom;
-			y1 = (float) bottomY;
+			y1 = bottomY;
 			y2 = (float) (y1 - fontHeight) + 2;
 
 			Pen pm = new Pen (m_majorTickColor, 1);

@@ -819,7 +819,7 @@ namespace TalroRix.VI
 			// added to it. With min 0 and max 100, a value of 25 sits a quarter of the way along
 			// the arc.
 			decimal fracTemp = (value - m_scale.minValue) / (m_scale.maxValue - m_scale.minValue);
-			float angle1 = (float)(float)(fracTemp) * m_scale.Range + m_scale.MinAngle;
+			float angle1 = (float)fracTemp * m_scale.Range + m_scale.MinAngle;
 			return m_scale.DegreesToRadians(angle1);
 		}
 

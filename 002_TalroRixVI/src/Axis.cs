@@ -1195,9 +1195,9 @@ namespace TalroRix.VI
 					// keeps its value.
 					d =  Math.Log10(m_maxValue);
 					d = Math.Ceiling(d);
-					double temp = Math.Pow(10, (double)d-1);
+					double temp = Math.Pow(10, d-1);
 					if(m_maxValue != temp)
-						m_maxValue = Math.Pow(10, (double)d);
+						m_maxValue = Math.Pow(10, d);
 				
 					double min;
 					// Set min value to '10' to the power of a whole # less than max value exp

@@ -639,7 +639,7 @@ namespace TalroRix.VI
 				// The editor gets a null context; any exception is reported to the caller as
 				// false.
 				BarChartEditor ComponentEditor = new BarChartEditor();
-				ComponentEditor.EditComponent((ITypeDescriptorContext)null, this);
+				ComponentEditor.EditComponent(null, this);
 			}
 			catch( Exception )
 			{

@@ -256,7 +256,7 @@ namespace TalroRix.VI
 			}
 			set 
 			{
-				m_caption = (Caption) value;
+				m_caption = value;
 			}
 		}
 

@@ -85,8 +85,8 @@ namespace TalroRix.VI
 			m_stopPosition = (int)Position.FiveOClock;
 			// For position values 7 and 5 the angles are 120 and 60, and the range is 360 - |120 -
 			// 60| = 300, a clockwise sweep from lower left over the top to lower right.
-			m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
-			m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
+			m_minAngle = 30.0f * m_startPosition - 90.0f;
+			m_maxAngle = 30.0f * m_stopPosition - 90.0f;
 			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
 
 			// Eleven stored ticks means nine between the ends, so the default 0 to 10 scale gets a
@@ -120,8 +120,8 @@ namespace TalroRix.VI
 			m_minorTickCount = minorTickCount;
 			m_startPosition = (int)Position.SevenOClock;
 			m_stopPosition = (int)Position.FiveOClock;
-			m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
-			m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
+			m_minAngle = 30.0f * m_startPosition - 90.0f;
+			m_maxAngle = 30.0f * m_stopPosition - 90.0f;
 			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
 			m_font = labelFont;
 			m_labelPrecision = precision;
@@ -149,8 +149,8 @@ namespace TalroRix.VI
 			m_minorTickCount = 0;
 			m_startPosition = (int)Position.SevenOClock;
 			m_stopPosition = (int)Position.FiveOClock;
-			m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
-			m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
+			m_minAngle = 30.0f * m_startPosition - 90.0f;
+			m_maxAngle = 30.0f * m_stopPosition - 90.0f;
 			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
 			m_font = labelFont;
 			m_labelPrecision = precision;
@@ -298,7 +298,7 @@ namespace TalroRix.VI
 				{
 					m_startPosition = (int)Position.TwelveOClock;
 				}
-				m_minAngle = 30.0f * (int)(m_startPosition) - 90.0f;
+				m_minAngle = 30.0f * m_startPosition - 90.0f;
 				// Negative angles (position values 1 and 2 give -60 and -30) are wrapped into 0 to
 				// 360 before the range comparison.
 				if (m_minAngle < 0.0f) 
@@ -333,7 +333,7 @@ namespace TalroRix.VI
 				{
 					m_stopPosition = (int)Position.TwelveOClock;
 				}
-				m_maxAngle = 30.0f * (int)(m_stopPosition) - 90.0f;
+				m_maxAngle = 30.0f * m_stopPosition - 90.0f;
 				if (m_maxAngle < 0.0f) 
 					m_maxAngle += 360.0f;
 				if (m_maxAngle > m_minAngle)

@@ -891,7 +891,7 @@ namespace TalroRix.VI
 									break;
 								}
 							}
-							m_value		= (decimal)(float)fAverage/(decimal)iLength;
+							m_value		= (decimal)fAverage/(decimal)iLength;
 						}
 						else
 						{

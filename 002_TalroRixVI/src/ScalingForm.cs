@@ -206,8 +206,8 @@ namespace TalroRix.VI
 
 			// Reloads the fields from the axis so they show the values it stored; a value outside
 			// the control's Minimum/Maximum makes the Value setter throw.
-			numMaximum.Value = (decimal)(double)m_Axis.MaxValue;
-			numMinimum.Value = (decimal)(double)m_Axis.MinValue;
+			numMaximum.Value = (decimal)m_Axis.MaxValue;
+			numMinimum.Value = (decimal)m_Axis.MinValue;
 		}
 
 		private void chkAutoscale_CheckedChanged(object sender, System.EventArgs e)
@@ -270,8 +270,8 @@ namespace TalroRix.VI
 		{
 			if(m_Axis != null)
 			{
-				numMaximum.Value      = (decimal)(double)m_Axis.MaxValue;
-				numMinimum.Value      = (decimal)(double)m_Axis.MinValue;
+				numMaximum.Value      = (decimal)m_Axis.MaxValue;
+				numMinimum.Value      = (decimal)m_Axis.MinValue;
 				chkLogarithmic.Checked= m_Axis.Logarithmic;
 			}
 		}

@@ -879,7 +879,7 @@ namespace TalroRix.VI
 											// last is the slot that now falls on, which is elapsed
 											// seconds times samples per second; 8.2 s at
 											// m_stepSize 1 gives slot 8.
-											last = (int)((double)span1.TotalMilliseconds / 1000.0 * m_stepSize);
+											last = (int)(span1.TotalMilliseconds / 1000.0 * m_stepSize);
 											// If that slot lies before the next free one, the
 											// sample arrived within the same interval as the
 											// previous one and is dropped.
@@ -1137,7 +1137,7 @@ namespace TalroRix.VI
 								{
 									System.DateTime stop1 = System.DateTime.Now;
 									TimeSpan span1 = stop1.Subtract(m_startTime);
-									last = (int)((double)span1.TotalMilliseconds / 1000.0 * m_stepSize);
+									last = (int)(span1.TotalMilliseconds / 1000.0 * m_stepSize);
 									if(last < index)
 									{
 										PropertySet("Value");
@@ -1884,7 +1884,7 @@ namespace TalroRix.VI
 						{
 							try
 							{
-								firstTick += ticks / (double)m_stepSize;
+								firstTick += ticks / m_stepSize;
 								System.DateTime newDateTime = dt.AddSeconds(firstTick);
 								string spot = newDateTime.ToString(m_strDateTimeFormat);
 								htTicks.Add(spot, tickf);
@@ -2111,7 +2111,7 @@ namespace TalroRix.VI
 								for(int i = 1; i < displayBufferSize; i++)
 								{
 									PointF point1 = new PointF(x1, y1);
-									x1 = (float)(x2 + tickScale * i);
+									x1 = x2 + tickScale * i;
 									if(m_liveBuffer[plot].InputType == InputType.Analog)
 										y1 = rect.Bottom - tickScaleY * ((float)m_displayBuffer[plot,i] +
 											(float)this.m_verticalOffset[plot] - (float)m_yAxis.MinValue);

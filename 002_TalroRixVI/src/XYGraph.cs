@@ -752,7 +752,7 @@ namespace TalroRix.VI
 									xpos = r.X;
 							}
 							else
-								xpos = r.X + (float)(xscale * (((double)m_xValues[0]) - m_xAxis.MinValue));
+								xpos = r.X + (float)(xscale * (m_xValues[0] - m_xAxis.MinValue));
 
 
 							if (YAxis.Logarithmic)
@@ -766,7 +766,7 @@ namespace TalroRix.VI
 									ypos = r.Bottom - (float)(yscale * m_verticalOffset[plotIndex]);
 							}
 							else
-								ypos = r.Bottom - (float)(yscale * (((double)m_yValues[plotIndex].Y[0] + m_verticalOffset[plotIndex]) - m_yAxis.MinValue));
+								ypos = r.Bottom - (float)(yscale * ((m_yValues[plotIndex].Y[0] + m_verticalOffset[plotIndex]) - m_yAxis.MinValue));
 					
 							
 							Color realCol = m_yValues[plotIndex].Color;
@@ -813,7 +813,7 @@ namespace TalroRix.VI
 											cury = r.Bottom - (float)(yscale * m_verticalOffset[plotIndex]);
 									}
 									else
-										cury = r.Bottom - (float)(yscale * ((double)m_yValues[plotIndex].Y[pointIndex] + m_verticalOffset[plotIndex] - m_yAxis.MinValue));
+										cury = r.Bottom - (float)(yscale * (m_yValues[plotIndex].Y[pointIndex] + m_verticalOffset[plotIndex] - m_yAxis.MinValue));
 						
 									PointF pt2 = new PointF(curx, cury);
 						
