@@ -23,13 +23,13 @@ namespace TalroRix.VI
     public abstract partial class BaseGraph : UserControl
     {
         /// <summary>
-        /// Upper bound for PlotCount. The per-series arrays below are sized with a literal 8, so
-        /// changing this constant does not resize them.
+        /// Upper bound for PlotCount. The per-series arrays BaseGraph makes are sized with it, except
+        /// c_DefaultColors, which lists eight colours, and the marker values (a literal 9).
         /// </summary>
         public const int    MaxPlots = 8;
         public const int    MaxYAxes = 1;
         /// <summary>
-        /// The marker arrays and every marker loop use a literal 2 rather than this constant.
+        /// The marker arrays and every marker loop use this constant rather than a literal 2.
         /// </summary>
         public const int    MaxMarkers = 2;
 
@@ -138,26 +138,26 @@ namespace TalroRix.VI
         /// m_showMarker is false and m_bInMarker is true, so OnPaint skips the marker while the
         /// reversible line shows it.
         /// </summary>
-        protected bool[]        m_showMarker = new bool[2];
-        protected Rectangle[]   m_rectMarker = new Rectangle[2];
+        protected bool[]        m_showMarker = new bool[MaxMarkers];
+        protected Rectangle[]   m_rectMarker = new Rectangle[MaxMarkers];
         /// <summary>
         /// A negative position means the marker has never been placed; SetMarkerPosition then puts
         /// it at its default spot instead of rescaling.
         /// </summary>
         protected int[]         m_posMarker = {-25, -25};
-        protected bool[]        m_bInMarker = new bool[2];
+        protected bool[]        m_bInMarker = new bool[MaxMarkers];
         /// <summary>
         /// True until the first move of a drag, because there is no reversible marker on screen yet
         /// to erase.
         /// </summary>
-        protected bool[]        m_firstMarkerMove = new bool[2] {true, true};
+        protected bool[]        m_firstMarkerMove = new bool[MaxMarkers] {true, true};
         /// <summary>
         /// Slot 0 holds the X value at the marker and slots 1 to 8 the Y values filled by
         /// GetYValues; null while marker 1 is hidden.
         /// </summary>
         protected double[]      m_Marker1Values;
         protected double[]      m_Marker2Values;
-        protected double[] m_verticalOffset   = new double[8];
+        protected double[] m_verticalOffset   = new double[MaxPlots];
 
         protected Legend m_Legend;
         protected string[] m_SeriesLabels;
@@ -201,7 +201,7 @@ namespace TalroRix.VI
         /// Marker position as a fraction of plot width (0 at the left edge, 1 at the right), so
         /// markers keep their relative place when the plot width changes.
         /// </summary>
-        protected double[] m_MarkerPostionScale = new double[2];
+        protected double[] m_MarkerPostionScale = new double[MaxMarkers];
 
         /// <summary>
         /// Asks the next OnPaint to recompute marker pixel positions from m_MarkerPostionScale;
@@ -266,18 +266,18 @@ namespace TalroRix.VI
             m_bInZoom = false;
             m_rectZoom = Rectangle.Empty;
             // These reassignments give the same values as the field initializers.
-            m_showMarker = new bool[2];
-            m_rectMarker = new Rectangle[2];
-            m_posMarker = new int[2]{-25, -25};
-            m_bInMarker = new bool[2];
-            m_verticalOffset = new double[8];
+            m_showMarker = new bool[MaxMarkers];
+            m_rectMarker = new Rectangle[MaxMarkers];
+            m_posMarker = new int[MaxMarkers]{-25, -25};
+            m_bInMarker = new bool[MaxMarkers];
+            m_verticalOffset = new double[MaxPlots];
 
             m_Legend = new TalroRix.VI.Legend();
             m_Legend.Visible = false;
             // Default labels run from "Label 1" to "Label 8".
-            m_SeriesLabels = new string[8];
-            m_SeriesLabelsVisible = new bool[8];
-            for (int i = 0; i < 8; i++)
+            m_SeriesLabels = new string[MaxPlots];
+            m_SeriesLabelsVisible = new bool[MaxPlots];
+            for (int i = 0; i < MaxPlots; i++)
             {
                 m_SeriesLabels[i] = "Label " + (i+1).ToString();
                 m_SeriesLabelsVisible[i] = true;
@@ -1923,7 +1923,7 @@ namespace TalroRix.VI
                 // First pass refreshes positions when flagged and rebuilds each handle rectangle,
                 // 14 wide and as tall as the X axis area, just below the plot. Markers being
                 // dragged get a rectangle but are not drawn.
-                for(int index=0; index<2; index++)
+                for(int index=0; index<MaxMarkers; index++)
                 {
                     if(m_showMarker[index] || m_bInMarker[index])
                     {
@@ -1932,7 +1932,7 @@ namespace TalroRix.VI
                         m_rectMarker[index] = new Rectangle(m_posMarker[index]-7, m_plotRectangle.Bottom, 14, m_xAxisRectangle.Height);
                     }
                 }
-                for(int index=0; index<2; index++)
+                for(int index=0; index<MaxMarkers; index++)
                 {
                     if(!m_bInMarker[index] && m_showMarker[index])
                     {
@@ -2118,7 +2118,7 @@ namespace TalroRix.VI
                         m_bInZoom = true;
                     }
                 }
-                for(int index=0; index<2; index++)
+                for(int index=0; index<MaxMarkers; index++)
                 {
                     if(m_showMarker[index])
                     {
@@ -2195,7 +2195,7 @@ namespace TalroRix.VI
             // Releasing ends a marker drag: the position is clamped, the handle is rebuilt, the
             // marker is shown again, the fraction and values are recomputed and the marker event
             // fires.
-            for(int index=0; index<2; index++)
+            for(int index=0; index<MaxMarkers; index++)
             {
                 if(m_bInMarker[index]) // check if a marker is currently being moved
                 {
@@ -2237,7 +2237,7 @@ namespace TalroRix.VI
 				m_rectZoom = new Rectangle(startpoint.X, startpoint.Y, rectZoomArea.Width, rectZoomArea.Height);
 				ControlPaint.DrawReversibleFrame(m_rectZoom, Color.Black, FrameStyle.Dashed);
 			}
-            for(int index=0; index<2; index++)
+            for(int index=0; index<MaxMarkers; index++)
             {
                 // The first move skips the erase because normal painting already hid the marker.
                 // Only the legend is invalidated, leaving the reversible line intact while values

@@ -208,7 +208,7 @@ namespace TalroRix.VI
 			m_displayFrom = 0;
 			m_displayTo = 0;
 
-			m_liveBuffer = new Plot[8];
+			m_liveBuffer = new Plot[MaxPlots];
 			m_displayBuffer = null;
 			m_liveLeadingPointCounter = 0;
 			m_pointCounterSave = 0;
@@ -236,7 +236,7 @@ namespace TalroRix.VI
 			AddPin("Value", PinType.Input, PinGroup.None);
 			AddPin("HistoryMode", PinType.Output, PinGroup.None);
 			AddPin("Reset", PinType.InputTerminal, PinGroup.None);
-			for(int i = 0; i < 8; i++)
+			for(int i = 0; i < MaxPlots; i++)
 			{
 				m_liveBuffer[i] = new Plot();
 				m_liveBuffer[i].Color = c_DefaultColors[i];
@@ -314,7 +314,7 @@ namespace TalroRix.VI
 					}
 					// Both markers are refreshed in turn; m_showMarker, m_posMarker and the marker
 					// readouts are indexed 0 and 1.
-					for(int i = 0; i < 2; i++)
+					for(int i = 0; i < MaxMarkers; i++)
 					{
 						if(m_showMarker[i])
 						{
@@ -345,7 +345,7 @@ namespace TalroRix.VI
 			{
 				base.RunBlock();
 			}
-			for(int i = 0; i < 2; i++)
+			for(int i = 0; i < MaxMarkers; i++)
 			{
 				if(m_showMarker[i])
 				{
@@ -386,7 +386,7 @@ namespace TalroRix.VI
 			// m_bInMarker is checked so that a click used to drag a marker does not also toggle
 			// the mode.
 			bool showMarkerCheck = false;
-			for(int i = 0; i < 2; i++)
+			for(int i = 0; i < MaxMarkers; i++)
 			{
 				if(m_bInMarker[i])
 				{
@@ -804,7 +804,7 @@ namespace TalroRix.VI
 								}
 								// Both limits are checked before any write, so an oversized array
 								// leaves the buffers untouched.
-								if(m_plotCount > 8)
+								if(m_plotCount > MaxPlots)
 								{
 									string str = "The maximum number of plots have been exceeded";
 									m_exceptionNotification.Exception = new TalroRixException(
@@ -1540,7 +1540,7 @@ namespace TalroRix.VI
 				m_liveBuffer = value;
                 if (!DesignMode)
                 {
-                    for (int i = 0; i < 8; i++)
+                    for (int i = 0; i < MaxPlots; i++)
                     {
                         if (m_liveBuffer[i] != null && m_liveBuffer[i].Size != m_bufferSize)
                         {
@@ -2576,7 +2576,7 @@ namespace TalroRix.VI
 		[Obfuscation(Exclude=false)]
 		protected void AllocateBuffers()
 		{
-			for(int i = 0; i < 8; i++)
+			for(int i = 0; i < MaxPlots; i++)
 			{
 				m_liveBuffer[i].Size = m_bufferSize;
 			}
@@ -2597,7 +2597,7 @@ namespace TalroRix.VI
 			ShowHistory();
 
 			// Update any markers if there are any
-			for(int i = 0; i < 2; i++)
+			for(int i = 0; i < MaxMarkers; i++)
 			{
 				if(m_showMarker[i])
 				{
@@ -2705,7 +2705,7 @@ namespace TalroRix.VI
 			int pointNumber = (int)t;
 			values[0] = pointNumber / m_stepSize;
 			pointNumber %= m_bufferSize;
-			for(int i = 0; i < 8; i++)
+			for(int i = 0; i < MaxPlots; i++)
 			{
 				try
 				{
@@ -2736,8 +2736,8 @@ namespace TalroRix.VI
 		/// </summary>
 		protected override Color[] GetSeriesColors()
 		{
-			Color[] cSeries = new Color[8];
-			for(int i = 0; i < 8; i++)
+			Color[] cSeries = new Color[MaxPlots];
+			for(int i = 0; i < MaxPlots; i++)
 			{
 				cSeries[i] = Plots[i].Color;
 			}

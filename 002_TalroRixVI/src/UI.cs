@@ -98,10 +98,10 @@ namespace TalroRix.VI
 			//
 			// Plot Params
 			//
-			m_plots = new Plot[8];
+			m_plots = new Plot[BaseGraph.MaxPlots];
 			// Eight fixed plot slots; the Plot 0 to Plot 7 tree nodes and both copy loops in
 			// StripChartEditor rely on this count.
-			for( int i = 0; i < 8; i++ )
+			for( int i = 0; i < BaseGraph.MaxPlots; i++ )
 			{
 				m_plots[i] = new Plot();
 			}
@@ -696,7 +696,7 @@ namespace TalroRix.VI
 				//
 				// Plots
 				//
-				for (int i = 0; i < 8; i++)
+				for (int i = 0; i < BaseGraph.MaxPlots; i++)
 				{
 					// Assumes sc.Plots has at least eight entries; fewer would throw
 					// IndexOutOfRangeException.
@@ -801,7 +801,7 @@ namespace TalroRix.VI
 				//
 				// Plots
 				//
-				for (int i=0; i<8; i++)
+				for (int i=0; i<BaseGraph.MaxPlots; i++)
 				{
 					// Copies only visibility, style, width and colour; any other Plot member on
 					// the chart keeps its value.

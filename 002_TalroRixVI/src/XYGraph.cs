@@ -99,8 +99,8 @@ namespace TalroRix.VI
 			m_yAxis.MinValue = 0;
 			m_yAxis.MaxValue = 10;
 			m_xAutoScale = TalroRix.VI.AutoScale.Both;
-			m_yValues = new Graph[8];
-			m_GraphData = new Graph[8];
+			m_yValues = new Graph[MaxPlots];
+			m_GraphData = new Graph[MaxPlots];
 
 			m_strHelpUrl = "Controls\\GUI\\X-Y_graph_control.htm";
 
@@ -110,7 +110,7 @@ namespace TalroRix.VI
 			AddPin("XYValues", PinType.Scalar, PinGroup.None);
 
 			//intialise defaults
-			for(int i = 0; i < 8; i++)
+			for(int i = 0; i < MaxPlots; i++)
 			{
 				// Both arrays get the same default colour, symbol and drawing options for each
 				// series. c_DefaultColors must therefore have at least eight entries.
@@ -208,7 +208,7 @@ namespace TalroRix.VI
 				{
 					// There are two markers. Each visible one has its values recomputed from the
 					// new data, and the legend labels are refreshed.
-					for(int i = 0; i < 2; i++)
+					for(int i = 0; i < MaxMarkers; i++)
 					{
 						if(m_showMarker[i])
 						{
@@ -232,7 +232,7 @@ namespace TalroRix.VI
 				Invalidate(invalRect);
 			
 				// markers
-				for(int i = 0; i < 2; i++)
+				for(int i = 0; i < MaxMarkers; i++)
 				{
 					// Marker events are raised only after the repaint has been requested, once per
 					// visible marker.
@@ -406,7 +406,7 @@ namespace TalroRix.VI
              
 				m_xValues = new double[1];
 				m_xValues[0] = 0;
-				for(int i=0; i<8; i++)
+				for(int i=0; i<MaxPlots; i++)
 				{
 					m_yValues[i].Size = 1;
 					m_yValues[i].Y[0] = 0;
@@ -508,7 +508,7 @@ namespace TalroRix.VI
 							{
 								// determine number of plots and number of points per plot.
 								// use MIN if the dimensions do not divide evenly.
-								m_plotCount = Math.Min(arr.GetLength(0), 8);
+								m_plotCount = Math.Min(arr.GetLength(0), MaxPlots);
 								// For a rectangular array, the total length divided by the row
 								// count equals the column count.
 								m_numberOfPoints = arr.Length / arr.GetLength(0);
@@ -606,7 +606,7 @@ namespace TalroRix.VI
 							{
 								// determine number of plots and number of points per plot.
 								// use MIN if the dimensions do not divide evenly.
-								m_plotCount = Math.Min(arr.GetLength(0)-1, 8);
+								m_plotCount = Math.Min(arr.GetLength(0)-1, MaxPlots);
 								m_numberOfPoints = arr.Length / arr.GetLength(0);
 
 								// create new X Value array
@@ -1100,7 +1100,7 @@ namespace TalroRix.VI
 			if(closest != -1)
 			{
 				// Get the indexed y-value for each graph.
-				for(int i = 0; i < 8; i++)
+				for(int i = 0; i < MaxPlots; i++)
 				{
 					try
 					{
