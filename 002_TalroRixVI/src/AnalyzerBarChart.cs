@@ -906,7 +906,7 @@ namespace TalroRix.VI
 				float barWidth = (float)(rect.Right - rect.Left - 4 * (m_binCount + 1))/ (m_binCount  * m_plotCount);
 				// Pixels per y unit across the axis range. Bars are measured up from the bottom
 				// edge, so zero sits at the bottom; auto scaling keeps MinValue at 0 for this.
-				float dthPerUnit = ((float)(rect.Bottom - rect.Top)/(float)(m_yAxis.MaxValue-m_yAxis.MinValue));
+				float pixelsPerUnit = ((float)(rect.Bottom - rect.Top)/(float)(m_yAxis.MaxValue-m_yAxis.MinValue));
 
 				//Bin coordinates
 				float X,Y,Height = 0;
@@ -968,13 +968,13 @@ namespace TalroRix.VI
 						X = rect.X + barWidth * (i + j*m_plotCount) + (j + 1) *4;
 
 						//get the height of the bars
-						Y = rect.Bottom - dthPerUnit *((float)m_yValues[i,j]);
+						Y = rect.Bottom - pixelsPerUnit *((float)m_yValues[i,j]);
 						// Bars whose top lies within 2 px of the bottom edge are lifted 2 px so
 						// they clear the clipped border strip.
 						if(rect.Bottom - Y <= 2)
 							Y = Y - 2;
 						
-						Height = dthPerUnit *((float)m_yValues[i,j]);
+						Height = pixelsPerUnit *((float)m_yValues[i,j]);
 						// A zero value is drawn as a 1 px bar so the bin is still visible.
 						if(Height == 0)
 							Height = 1;
@@ -1040,7 +1040,7 @@ namespace TalroRix.VI
 
 				// line width or bar width
 				float barWidth = (float)(rect.Right - rect.Left - 4 * (m_binCount + 1))/ m_binCount;
-				float dthPerUnit = ((float)(rect.Bottom - rect.Top)/(float)(m_yAxis.MaxValue-m_yAxis.MinValue));
+				float pixelsPerUnit = ((float)(rect.Bottom - rect.Top)/(float)(m_yAxis.MaxValue-m_yAxis.MinValue));
 
 				//Bin coordinates
 				float X = 0,Y= 0, Height = 0;
@@ -1100,10 +1100,10 @@ namespace TalroRix.VI
 						X = rect.X + barWidth * j + (j + 1) *4;
 
 						//if it's not visible skip over, still increment y, hence skipping the layer
-						Y = Y - dthPerUnit *((float)m_yValues[i,j]);										
+						Y = Y - pixelsPerUnit *((float)m_yValues[i,j]);										
 						if(rect.Bottom - Y <= 2)
 							Y = Y - 2;
-						Height = dthPerUnit *((float)m_yValues[i,j]);
+						Height = pixelsPerUnit *((float)m_yValues[i,j]);
 						if(Height == 0)
 							Height = 1;
 						// A hidden layer still raises Y, so it leaves a gap in the stack rather
@@ -1165,7 +1165,7 @@ namespace TalroRix.VI
 
 				// line width or bar width
 				float barWidth = (float)(rect.Right - rect.Left - 4 * (m_binCount + 1))/ m_binCount;
-				float dthPerUnit = ((float)(rect.Bottom - rect.Top)/(float)(m_yAxis.MaxValue-m_yAxis.MinValue));
+				float pixelsPerUnit = ((float)(rect.Bottom - rect.Top)/(float)(m_yAxis.MaxValue-m_yAxis.MinValue));
 
 				//Bin coordinates
 				float X = 0,Y= 0, Height = 0;
@@ -1235,10 +1235,10 @@ namespace TalroRix.VI
 					for(int i = 0; i< 2; i++)
 					{
 						X = rect.X + barWidth * j + (j + 1) *4;
-						Y = Y - dthPerUnit *((float)m_yValues[i,j]);										
+						Y = Y - pixelsPerUnit *((float)m_yValues[i,j]);										
 						if(rect.Bottom - Y <= 2)
 							Y = Y - 2;
-						Height = dthPerUnit *((float)m_yValues[i,j]);
+						Height = pixelsPerUnit *((float)m_yValues[i,j]);
 						if(Height == 0)
 							Height = 1;
 						//Special case for the second layer

@@ -39,8 +39,8 @@ namespace TalroRix.VI
                 // The scale supplies its display order from a non-public instance method named
                 // GetNames, so reflection is needed to call it. Because the lookup uses the
                 // runtime type, the same code serves both CircularScale and AlarmedCircularScale.
-                MethodInfo getChannelNamesMethod = t.GetMethod("GetNames", BindingFlags.Instance | BindingFlags.NonPublic);
-                object answer = getChannelNamesMethod.Invoke(value, null);
+                MethodInfo getNamesMethod = t.GetMethod("GetNames", BindingFlags.Instance | BindingFlags.NonPublic);
+                object answer = getNamesMethod.Invoke(value, null);
                 String[] names = (String[])answer;
                 int nameCount = 0;
                 // Each returned name takes its first matching descriptor. For names MaxValue,

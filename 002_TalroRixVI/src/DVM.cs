@@ -601,10 +601,10 @@ namespace TalroRix.VI
 			Point	[]rgPoints		= new Point[6];
 			for( int iLoop=0; iLoop<7 && (int)rgSegs[iLoop]!=0; iLoop++ )
 			{
-				int		iLV			= rc.Bottom-rc.Top;
+				int		cellHeight	= rc.Bottom-rc.Top;
 				// Segment thickness is a sixteenth of the cell height, but never less than 2
 				// pixels. For example, a 48-pixel cell gives 3 and a 20-pixel cell gives 2.
-				int		iSegLesser	= Math.Max( 2, iLV/16 );
+				int		segThickness	= Math.Max( 2, cellHeight/16 );
 
 				int		iPadding	= 1;
 				switch( rgSegs[iLoop] )
@@ -619,11 +619,11 @@ namespace TalroRix.VI
 						rgPoints[1].X	= rc.Right-iPadding;
 						rgPoints[1].Y	= rc.Top;
 
-						rgPoints[2].X	= rgPoints[1].X - iSegLesser;
-						rgPoints[2].Y	= rgPoints[1].Y + iSegLesser;
+						rgPoints[2].X	= rgPoints[1].X - segThickness;
+						rgPoints[2].Y	= rgPoints[1].Y + segThickness;
 
-						rgPoints[3].X	= rgPoints[0].X + iSegLesser;
-						rgPoints[3].Y	= rgPoints[1].Y + iSegLesser;
+						rgPoints[3].X	= rgPoints[0].X + segThickness;
+						rgPoints[3].Y	= rgPoints[1].Y + segThickness;
 
 						rgPoints[4].X	= rgPoints[3].X;
 						rgPoints[4].Y	= rgPoints[3].Y;
@@ -641,11 +641,11 @@ namespace TalroRix.VI
 						rgPoints[1].X	= rc.Right;
 						rgPoints[1].Y	= (rc.Top+rc.Bottom)/2-iPadding;
 
-						rgPoints[2].X	= rgPoints[1].X - iSegLesser;
-						rgPoints[2].Y	= rgPoints[1].Y - iSegLesser;
+						rgPoints[2].X	= rgPoints[1].X - segThickness;
+						rgPoints[2].Y	= rgPoints[1].Y - segThickness;
 
-						rgPoints[3].X	= rgPoints[1].X - iSegLesser;
-						rgPoints[3].Y	= rgPoints[0].Y + iSegLesser;
+						rgPoints[3].X	= rgPoints[1].X - segThickness;
+						rgPoints[3].Y	= rgPoints[0].Y + segThickness;
 
 						rgPoints[4].X	= rgPoints[3].X;
 						rgPoints[4].Y	= rgPoints[3].Y;
@@ -661,11 +661,11 @@ namespace TalroRix.VI
 						rgPoints[1].X	= rc.Right;
 						rgPoints[1].Y	= rc.Bottom-iPadding;
 
-						rgPoints[2].X	= rgPoints[1].X - iSegLesser;
-						rgPoints[2].Y	= rgPoints[1].Y - iSegLesser;
+						rgPoints[2].X	= rgPoints[1].X - segThickness;
+						rgPoints[2].Y	= rgPoints[1].Y - segThickness;
 
-						rgPoints[3].X	= rgPoints[1].X - iSegLesser;
-						rgPoints[3].Y	= rgPoints[0].Y + iSegLesser;
+						rgPoints[3].X	= rgPoints[1].X - segThickness;
+						rgPoints[3].Y	= rgPoints[0].Y + segThickness;
 
 						rgPoints[4].X	= rgPoints[3].X;
 						rgPoints[4].Y	= rgPoints[3].Y;
@@ -681,11 +681,11 @@ namespace TalroRix.VI
 						rgPoints[1].X	= rc.Left+iPadding;
 						rgPoints[1].Y	= rc.Bottom;
 
-						rgPoints[2].X	= rgPoints[1].X + iSegLesser;
-						rgPoints[2].Y	= rgPoints[1].Y - iSegLesser;
+						rgPoints[2].X	= rgPoints[1].X + segThickness;
+						rgPoints[2].Y	= rgPoints[1].Y - segThickness;
 
-						rgPoints[3].X	= rgPoints[0].X - iSegLesser;
-						rgPoints[3].Y	= rgPoints[1].Y - iSegLesser;
+						rgPoints[3].X	= rgPoints[0].X - segThickness;
+						rgPoints[3].Y	= rgPoints[1].Y - segThickness;
 
 						rgPoints[4].X	= rgPoints[3].X;
 						rgPoints[4].Y	= rgPoints[3].Y;
@@ -701,11 +701,11 @@ namespace TalroRix.VI
 						rgPoints[1].X	= rc.Left;
 						rgPoints[1].Y	= (rc.Top+rc.Bottom)/2+iPadding;
 
-						rgPoints[2].X	= rgPoints[1].X + iSegLesser;
-						rgPoints[2].Y	= rgPoints[1].Y + iSegLesser;
+						rgPoints[2].X	= rgPoints[1].X + segThickness;
+						rgPoints[2].Y	= rgPoints[1].Y + segThickness;
 
-						rgPoints[3].X	= rgPoints[1].X + iSegLesser;
-						rgPoints[3].Y	= rgPoints[0].Y - iSegLesser;
+						rgPoints[3].X	= rgPoints[1].X + segThickness;
+						rgPoints[3].Y	= rgPoints[0].Y - segThickness;
 
 						rgPoints[4].X	= rgPoints[3].X;
 						rgPoints[4].Y	= rgPoints[3].Y;
@@ -721,11 +721,11 @@ namespace TalroRix.VI
 						rgPoints[1].X	= rc.Left;
 						rgPoints[1].Y	= rc.Top+iPadding;
 
-						rgPoints[2].X	= rgPoints[1].X + iSegLesser;
-						rgPoints[2].Y	= rgPoints[1].Y + iSegLesser;
+						rgPoints[2].X	= rgPoints[1].X + segThickness;
+						rgPoints[2].Y	= rgPoints[1].Y + segThickness;
 
-						rgPoints[3].X	= rgPoints[1].X + iSegLesser;
-						rgPoints[3].Y	= rgPoints[0].Y - iSegLesser;
+						rgPoints[3].X	= rgPoints[1].X + segThickness;
+						rgPoints[3].Y	= rgPoints[0].Y - segThickness;
 
 						rgPoints[4].X	= rgPoints[3].X;
 						rgPoints[4].Y	= rgPoints[3].Y;
@@ -738,22 +738,22 @@ namespace TalroRix.VI
 					// centered on the midline, with pointed ends half a thickness beyond its
 					// straight part.
 					case SEG_SEVEN.SEG_G:
-						rgPoints[0].X	= rc.Left+iSegLesser;
-						rgPoints[0].Y	= (rc.Top+rc.Bottom)/2-iSegLesser/2;
+						rgPoints[0].X	= rc.Left+segThickness;
+						rgPoints[0].Y	= (rc.Top+rc.Bottom)/2-segThickness/2;
 
-						rgPoints[1].X	= rc.Right-iSegLesser;
-						rgPoints[1].Y	= (rc.Top+rc.Bottom)/2-iSegLesser/2;
+						rgPoints[1].X	= rc.Right-segThickness;
+						rgPoints[1].Y	= (rc.Top+rc.Bottom)/2-segThickness/2;
 
-						rgPoints[2].X	= rgPoints[1].X + iSegLesser/2;
+						rgPoints[2].X	= rgPoints[1].X + segThickness/2;
 						rgPoints[2].Y	= (rc.Top+rc.Bottom)/2;
 
-						rgPoints[3].X	= rc.Right-iSegLesser;
-						rgPoints[3].Y	= (rc.Top+rc.Bottom)/2+iSegLesser/2;
+						rgPoints[3].X	= rc.Right-segThickness;
+						rgPoints[3].Y	= (rc.Top+rc.Bottom)/2+segThickness/2;
 
-						rgPoints[4].X	= rc.Left+iSegLesser;
-						rgPoints[4].Y	= (rc.Top+rc.Bottom)/2+iSegLesser/2;
+						rgPoints[4].X	= rc.Left+segThickness;
+						rgPoints[4].Y	= (rc.Top+rc.Bottom)/2+segThickness/2;
 
-						rgPoints[5].X	= rgPoints[4].X - iSegLesser/2;
+						rgPoints[5].X	= rgPoints[4].X - segThickness/2;
 						rgPoints[5].Y	= (rc.Top+rc.Bottom)/2;
 						break;
 
@@ -762,10 +762,10 @@ namespace TalroRix.VI
 					// previous digit.
 					case SEG_SEVEN.SEG_POINT:
 						rgPoints[0].X	= rc.Left-6;
-						rgPoints[0].Y	= rc.Bottom-iSegLesser;
+						rgPoints[0].Y	= rc.Bottom-segThickness;
 
-						rgPoints[1].X	= rgPoints[0].X + iSegLesser;
-						rgPoints[1].Y	= rc.Bottom-iSegLesser;
+						rgPoints[1].X	= rgPoints[0].X + segThickness;
+						rgPoints[1].Y	= rc.Bottom-segThickness;
 
 						rgPoints[2].X	= rgPoints[1].X;
 						rgPoints[2].Y	= rc.Bottom;
@@ -878,12 +878,12 @@ namespace TalroRix.VI
 						if( iRank == 1 )
 						{
 							int		iLength		= arr.Length;
-							float	fAverage	= 0;
+							float	sum			= 0;
 							for( int iLoop=0; iLoop<iLength; iLoop++ )
 							{
 								try
 								{
-									fAverage	+= (float)Convert.ChangeType( arr.GetValue( iLoop ), TypeCode.Single );
+									sum	+= (float)Convert.ChangeType( arr.GetValue( iLoop ), TypeCode.Single );
 								}
 								catch( Exception e )
 								{
@@ -891,7 +891,7 @@ namespace TalroRix.VI
 									break;
 								}
 							}
-							m_value		= (decimal)fAverage/(decimal)iLength;
+							m_value		= (decimal)sum/(decimal)iLength;
 						}
 						else
 						{

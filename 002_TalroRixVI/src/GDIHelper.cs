@@ -227,7 +227,7 @@ namespace TalroRix.VI
 
 		static private Color GetLightedColor	(double dAngle, Color crBright, Color crDark)
 		{
-			const double	dPI = 6.283185307179586;
+			const double	dTwoPI = 6.283185307179586;
 			const double	dStartLightAngle = - 2.356; 
 
 			double		dAngleBetween;
@@ -239,11 +239,11 @@ namespace TalroRix.VI
 			
 			if (dAngleBetween < - Math.PI)
 			{
-				dAngleBetween = dPI + dAngleBetween;
+				dAngleBetween = dTwoPI + dAngleBetween;
 			}
 			else if (dAngleBetween > - Math.PI)
 			{
-				dAngleBetween = dPI - dAngleBetween;
+				dAngleBetween = dTwoPI - dAngleBetween;
 			}
 
 			double		dRatio;
@@ -262,7 +262,7 @@ namespace TalroRix.VI
 
 		static private Color GetLightedColorInverted (double dAngle, Color crBright, Color crDark)
 		{
-			const double	dPI = 6.283185307179586;
+			const double	dTwoPI = 6.283185307179586;
 			const double	dStartLightAngle = - 2.356; 
 
 			double		dAngleBetween;
@@ -271,11 +271,11 @@ namespace TalroRix.VI
 			
 			if (dAngleBetween < - Math.PI)
 			{
-				dAngleBetween = dPI + dAngleBetween;
+				dAngleBetween = dTwoPI + dAngleBetween;
 			}
 			else if (dAngleBetween > - Math.PI)
 			{
-				dAngleBetween = dPI - dAngleBetween;
+				dAngleBetween = dTwoPI - dAngleBetween;
 			}
 
 			double		dRatio;

@@ -826,20 +826,20 @@ namespace TalroRix.VI
 			// point exactly at the center gives 0.
 			int dx = mousePoint.X - m_centerPoint.X;
 			int dy = mousePoint.Y - m_centerPoint.Y;
-			float charAngle = 0f;
+			float mouseAngle = 0f;
 			
 			if (dx != 0 && dy != 0)
-				charAngle = (float)Math.Atan2 ((double)dy, (double)dx);
+				mouseAngle = (float)Math.Atan2 ((double)dy, (double)dx);
 			else if (dx == 0 && dy == 0)
-				charAngle = 0f;
+				mouseAngle = 0f;
 			else if (dx == 0)
-				charAngle = (dy > 0) ? m_scale.DegreesToRadians(90) : 
+				mouseAngle = (dy > 0) ? m_scale.DegreesToRadians(90) : 
 					m_scale.DegreesToRadians(270);
 			else
-				charAngle = (dx > 0) ? 0 : 
+				mouseAngle = (dx > 0) ? 0 : 
 					m_scale.DegreesToRadians(180);
 			
-			return charAngle;
+			return mouseAngle;
 		}
 
 		/// <summary>
@@ -855,9 +855,9 @@ namespace TalroRix.VI
 			// equals MinValue.
 			decimal dnumerator = value - m_scale.minValue;
 			decimal ddenominator = m_scale.maxValue - m_scale.minValue;
-			decimal mouseAngle = (dnumerator / ddenominator);
-			float fPerfectAngle = (float)mouseAngle * m_scale.Range + m_scale.MinAngle;
-			return m_scale.DegreesToRadians (fPerfectAngle);
+			decimal fraction = (dnumerator / ddenominator);
+			float degrees = (float)fraction * m_scale.Range + m_scale.MinAngle;
+			return m_scale.DegreesToRadians (degrees);
 		}
 
 		/// <summary>

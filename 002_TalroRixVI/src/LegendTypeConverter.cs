@@ -62,8 +62,8 @@ namespace TalroRix.VI
                 // The legend supplies its display order through a non-public instance method named
                 // GetNames, so the method must be found and invoked by reflection on the runtime
                 // type.
-                MethodInfo getChannelNamesMethod = t.GetMethod("GetNames", BindingFlags.Instance | BindingFlags.NonPublic);
-                object answer = getChannelNamesMethod.Invoke(value, null);
+                MethodInfo getNamesMethod = t.GetMethod("GetNames", BindingFlags.Instance | BindingFlags.NonPublic);
+                object answer = getNamesMethod.Invoke(value, null);
                 String[] names = (String[])answer;
                 int nameCount = 0;
                 // The names set the order. For names Visible, Font and descriptors in the order

@@ -443,7 +443,7 @@ namespace TalroRix.VI
             //
             // Find out width of tick area given the font size
             //
-            int   lableHeight = +m_font.Height;
+            int   labelHeight = +m_font.Height;
             float maxLblWidth = GetMaxLabelSize(g);
             //
             // Find out the spacing between minor ticks
@@ -457,7 +457,7 @@ namespace TalroRix.VI
             // drawing of tick labels
             //
             float startX = rc.Right;
-            float endX   = startX - lableHeight/2 + 1;
+            float endX   = startX - labelHeight/2 + 1;
 
             Pen minorPen = new Pen(m_minorTickColor,1);
             // One slot per drawn tick, totalTicks + 1 in all, so both end ticks are recorded;
@@ -492,7 +492,7 @@ namespace TalroRix.VI
             // position of tick labels
             //
             startX = rc.Right;
-            endX   = startX - (float) lableHeight + 2;
+            endX   = startX - (float) labelHeight + 2;
 
             Pen majorPen = new Pen(m_majorTickColor,1);
             m_majorTickYValues = new float[majTickCount+1];
@@ -523,7 +523,7 @@ namespace TalroRix.VI
                 // Labels start at the bottom with the first entry, the minimum, and move up one
                 // major step at a time, so values grow upward. Subtracting half the font height
                 // centres each label row on its tick.
-                position = (float) rc.Bottom - lableHeight/2;
+                position = (float) rc.Bottom - labelHeight/2;
                 // Label boxes start at the left edge and are as wide as the widest label. Far
                 // alignment pushes every label against the tick side.
                 startX   = rc.Left;
@@ -536,7 +536,7 @@ namespace TalroRix.VI
                     TickLabel tick   = (TickLabel) m_labels[ctr];
                     string    str    = tick.Label;
                     Rectangle rcText = new Rectangle(
-                        (int) startX,(int)position, (int) maxLblWidth, lableHeight);
+                        (int) startX,(int)position, (int) maxLblWidth, labelHeight);
 
  
                     // The text is drawn once in WhiteSmoke, shifted one pixel right and down, then
@@ -576,7 +576,7 @@ namespace TalroRix.VI
             //
             // Find out width of tick area given the font size
             //
-            int   lableHeight  = (int) +m_font.Height;
+            int   labelHeight  = (int) +m_font.Height;
             float maxLblWidth  = GetMaxLabelSize(g);
 
             //
@@ -590,7 +590,7 @@ namespace TalroRix.VI
             // Find start and end of minor tick marks
             //
             float startY = rc.Bottom;
-            float endY   = startY - lableHeight/2 + 1;
+            float endY   = startY - labelHeight/2 + 1;
 
             Pen minorPen = new Pen(m_minorTickColor,1);
             // Index 0 is the tick at rc.Left and the last index is the tick at rc.Right.
@@ -623,7 +623,7 @@ namespace TalroRix.VI
             startY = rc.Bottom;
             // Major ticks are longer than minor ones: for font height 14 they rise 12 pixels,
             // against 6 for minor ticks.
-            endY   = startY - (float) lableHeight + 2;
+            endY   = startY - (float) labelHeight + 2;
 
             Pen majorPen = new Pen(m_majorTickColor,1);
             m_majorTickXValues = new float[majTickCount+1];
@@ -663,7 +663,7 @@ namespace TalroRix.VI
                     TickLabel tick   = (TickLabel) m_labels[ctr];
                     string    str    = tick.Label;
                     Rectangle rcText = new Rectangle(
-                        (int) position,(int)startY, (int) maxLblWidth, lableHeight);
+                        (int) position,(int)startY, (int) maxLblWidth, labelHeight);
 
  
                     rcText.Offset(1,1);
@@ -696,15 +696,15 @@ namespace TalroRix.VI
             int minTickCount   = m_minorTickCount+1;
             int totalTicks     = minTickCount * majTickCount;
 
-            int lableHeight  = +LabelFont.Height;
+            int labelHeight  = +LabelFont.Height;
             float maxLblWidth  = GetMaxLabelSize(g);
 
             float  tickSpace = (float) (rc.Right - rc.Left) / (float) totalTicks;
             float position   = rc.X;
             // Minor ticks run from the baseline up half a font height. The major ticks below run
             // from the baseline up to one pixel under rc.Top.
-            float start      = (float)rc.Y + (float) lableHeight;
-            float end        = start - lableHeight/2f;
+            float start      = (float)rc.Y + (float) labelHeight;
+            float end        = start - labelHeight/2f;
 
             m_minorTickXValues = new float[totalTicks+1];
 
@@ -724,7 +724,7 @@ namespace TalroRix.VI
             }
 
             position = rc.X;
-            start    = (float)rc.Y +(float) lableHeight;
+            start    = (float)rc.Y +(float) labelHeight;
             end      =  rc.Y + 1;   
             tickSpace  = (float) (rc.Right - rc.Left) / (float) majTickCount;
             m_majorTickXValues = new float[majTickCount+1];
@@ -746,11 +746,11 @@ namespace TalroRix.VI
 
             // Draw a colored line under each group of ticks
             g.DrawLine(Pens.WhiteSmoke,
-                rc.Left,rc.Top+lableHeight+1, rc.Right,rc.Top+lableHeight+1); 
+                rc.Left,rc.Top+labelHeight+1, rc.Right,rc.Top+labelHeight+1); 
             // Together with the WhiteSmoke line one pixel below it, this baseline gets the same
             // light edge as the ticks.
             g.DrawLine(new Pen(m_minorTickColor,1), 
-                rc.Left,rc.Top+lableHeight, rc.Right,rc.Top+lableHeight); 
+                rc.Left,rc.Top+labelHeight, rc.Right,rc.Top+labelHeight); 
 
 
             if (m_bShowLabels)
@@ -758,7 +758,7 @@ namespace TalroRix.VI
                 StringFormat format = new StringFormat();
                 // Labels occupy the bottom font-height strip of rc and are centred on each major
                 // tick, as in DrawTop.
-                start    = (float)rc.Bottom - (float) lableHeight;
+                start    = (float)rc.Bottom - (float) labelHeight;
                 position = rc.X - maxLblWidth/2;
               
                 for (int ctr=0; ctr<=majTickCount; ctr++)
@@ -776,7 +776,7 @@ namespace TalroRix.VI
                     {   
                         string    str    = tick.Label;
                         Rectangle rcText = new Rectangle(
-                            (int) position,(int)start, (int) maxLblWidth, lableHeight);
+                            (int) position,(int)start, (int) maxLblWidth, labelHeight);
                         
                         // A box that crosses the left or right edge of rc is shifted 2 pixels
                         // inward.

@@ -122,23 +122,23 @@ namespace TalroRix.VI
 			// Example: 4 major ticks and 1 minor tick give 5 major intervals, with 2 minor
 			// intervals in each. That makes 10 minor intervals, so 11 minor ticks are spaced
 			// width/10 apart.
-			int iMajorTickOverhang = m_majorTickCount + 1;
-			int iMinorTickTotalOverhang = m_minorTickCount + 1;
-			int iMaxMinorTickTotalOverhang = iMinorTickTotalOverhang * iMajorTickOverhang;
+			int majorIntervals = m_majorTickCount + 1;
+			int minorPerMajor = m_minorTickCount + 1;
+			int minorIntervals = minorPerMajor * majorIntervals;
 			int iFontHeight = LabelFont.Height;
 			double dbMaxHorzStrSize = this.GetMaxLabelSize(g);
-			double dbFreqStep = (float)(rc.Right - rc.Left)/(float)iMaxMinorTickTotalOverhang;
+			double tickSpacing = (float)(rc.Right - rc.Left)/(float)minorIntervals;
 			float xt = rc.X;
 			float yt = rc.Y;
 			// Minor ticks are half the font height tall, and major ticks are the full height.
 			float yb = yt + iFontHeight/2f;
 			string str;
 			// There is one more slot than intervals, because both ends of the axis get a tick.
-			m_minorTickXValues = new float[iMaxMinorTickTotalOverhang + 1];
+			m_minorTickXValues = new float[minorIntervals + 1];
 			//
 			// draw the minor ticks
 			//
-			for(i = 0; i <= iMaxMinorTickTotalOverhang; i++)
+			for(i = 0; i <= minorIntervals; i++)
 			{
 				PointF pt1 = new PointF(xt, yt);
 				PointF pt2 = new PointF(xt, yb);
@@ -147,7 +147,7 @@ namespace TalroRix.VI
 				PointF pt3 = new PointF(xt+1, yt);
 				PointF pt4 = new PointF(xt+1, yb);
 				g.DrawLine(Pens.WhiteSmoke, pt3, pt4);
-				xt += (float)dbFreqStep;
+				xt += (float)tickSpacing;
 			}
 			//
 			// draw the major ticks
@@ -155,9 +155,9 @@ namespace TalroRix.VI
 			xt = rc.X;
 			yt = rc.Y;
 			yb = yt + iFontHeight;
-			dbFreqStep = (float)(rc.Right - rc.Left)/(float)iMajorTickOverhang;
-			m_majorTickXValues = new float[iMajorTickOverhang + 1];
-			for(i = 0; i <= iMajorTickOverhang; i++)
+			tickSpacing = (float)(rc.Right - rc.Left)/(float)majorIntervals;
+			m_majorTickXValues = new float[majorIntervals + 1];
+			for(i = 0; i <= majorIntervals; i++)
 			{
 				PointF pt1 = new PointF(xt, yt);
 				PointF pt2 = new PointF(xt, yb);
@@ -166,7 +166,7 @@ namespace TalroRix.VI
 				PointF pt3 = new PointF(xt+1, yt);
 				PointF pt4 = new PointF(xt+1, yb);
 				g.DrawLine(Pens.WhiteSmoke, pt3, pt4);
-				xt += (float)dbFreqStep;
+				xt += (float)tickSpacing;
 			}
 
 			//
@@ -182,10 +182,10 @@ namespace TalroRix.VI
 				// Starting half a label width to the left centres each label box on its major
 				// tick.
 				xt = rc.X -(float)(dbMaxHorzStrSize/2);
-				for (i = 0; i <= iMajorTickOverhang; i++)
+				for (i = 0; i <= majorIntervals; i++)
 				{
 					sf.Alignment = StringAlignment.Center;
-					// m_labels must hold at least iMajorTickOverhang + 1 entries, in tick order.
+					// m_labels must hold at least majorIntervals + 1 entries, in tick order.
 					TickLabel tl = (TickLabel)m_labels[i];
 					double val = tl.Value;
 					// Displays the 0 value
@@ -211,7 +211,7 @@ namespace TalroRix.VI
 						rcStr.Offset(-1,-1);
 						g.DrawString(str, m_font, new SolidBrush(m_tickLabelColor), rcStr, sf);
 					}
-					xt += (float)dbFreqStep;
+					xt += (float)tickSpacing;
 				}
 			}
 			this.DrawUnitsBottom(g, rc);

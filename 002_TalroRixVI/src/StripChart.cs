@@ -2664,18 +2664,18 @@ namespace TalroRix.VI
 				// becomes ticks counted from the window's start time.
 				if(m_DateTimeMode)
 				{
-					long smpdt;
+					long markerTicks;
 					if(m_bHistoryMode)
 					{
-						smpdt = m_dataStartTime.Ticks;
+						markerTicks = m_dataStartTime.Ticks;
 					}
 					else
 					{
-						smpdt = m_displayStartTime.Ticks;
+						markerTicks = m_displayStartTime.Ticks;
 					}
 					double sampleCount = values[0];
-					smpdt += (long)(sampleCount * 10000000);
-					values[0] = smpdt;
+					markerTicks += (long)(sampleCount * 10000000);
+					values[0] = markerTicks;
 				}
 			}
 			catch

@@ -265,16 +265,16 @@ namespace TalroRix.VI
 						if(rank == 1)
 						{
 							// calculate average for single dim array
-							int nResoultLen = arr.Length;
+							int length = arr.Length;
 							// Items are converted to float and summed. For {10, 20, 30} the sum is
 							// 60 and the value becomes 20. The average is not clamped to the
 							// scale.
-							float fAVG = 0.0f;
-							for(int i = 0; i<nResoultLen; i++)
+							float sum = 0.0f;
+							for(int i = 0; i<length; i++)
 							{
 								try
 								{
-									fAVG += (float)Convert.ChangeType(arr.GetValue(i), TypeCode.Single);
+									sum += (float)Convert.ChangeType(arr.GetValue(i), TypeCode.Single);
 								}
 								catch(Exception ex)
 								{
@@ -285,7 +285,7 @@ namespace TalroRix.VI
 									break;
 								}
 							}
-							m_value = (decimal)fAVG / nResoultLen;
+							m_value = (decimal)sum / length;
 						}
 						else
 						{
