@@ -111,8 +111,7 @@ namespace TalroRix.VI
 										placement, lowAlarmEnable, highAlarmEnable,
 										lowAlarmValue, highAlarmValue, lowAlarmColor, highAlarmColor};
 
-				InstanceDescriptor id = new InstanceDescriptor(ci,  args);
-				return id;
+				return new InstanceDescriptor(ci,  args);
 			}
 #pragma warning restore 618
 			return base.ConvertTo(context, cInfo, value, destinationType);

@@ -85,8 +85,7 @@ namespace TalroRix.VI
 			}
 			catch { }
 
-			PropertyDescriptorCollection pdc = new PropertyDescriptorCollection(p);
-			return pdc;
+			return new PropertyDescriptorCollection(p);
 		}
 
 		public override bool GetCreateInstanceSupported(ITypeDescriptorContext context)
@@ -186,8 +185,7 @@ namespace TalroRix.VI
 
 					// The args order must match argTypes, because the designer emits them as
 					// positional constructor arguments.
-					InstanceDescriptor id = new InstanceDescriptor(ci,  args);
-					return id;
+					return new InstanceDescriptor(ci,  args);
 				}
 				catch (Exception ex) { MessageBox.Show(ex.Message); }
 			}

@@ -62,8 +62,7 @@ namespace TalroRix.VI
             catch { }
             // If GetNames is absent or throws, the caught exception leaves only the descriptors
             // placed before it in the result.
-            PropertyDescriptorCollection var = new PropertyDescriptorCollection(list);
-            return var;
+            return new PropertyDescriptorCollection(list);
         }
 
         // Code added to make sure VS serializes the scale properly on design    

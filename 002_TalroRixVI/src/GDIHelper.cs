@@ -54,18 +54,16 @@ namespace TalroRix.VI
 		/// </summary>
 		static public Color DarkenBy (Color color, int darkenby)
 		{
-			Color hot_color = Color.FromArgb (255, Math.Max (color.R - darkenby, 0), 
-												   Math.Max (color.G - darkenby, 0),
-												   Math.Max (color.B - darkenby, 0));
-			return	hot_color;
+			return Color.FromArgb (255, Math.Max (color.R - darkenby, 0), 
+										Math.Max (color.G - darkenby, 0),
+										Math.Max (color.B - darkenby, 0));
 		}
 
 		static public Color LightenBy (Color color, int lightenby)
 		{
-			Color hot_color = Color.FromArgb (255, Math.Min (color.R + lightenby, 255), 
-												   Math.Min (color.G + lightenby, 255),
-												   Math.Min (color.B + lightenby, 255));
-			return	hot_color;
+			return Color.FromArgb (255, Math.Min (color.R + lightenby, 255), 
+										Math.Min (color.G + lightenby, 255),
+										Math.Min (color.B + lightenby, 255));
 		}
 
 		/// <summary>

@@ -65,8 +65,7 @@ namespace TalroRix.VI
 				}
 			}
 			
-			PropertyDescriptorCollection propsMod = new PropertyDescriptorCollection (sorted);
-			return propsMod;
+			return new PropertyDescriptorCollection (sorted);
 		}
 		/// <summary>
 		/// Returning true makes the property grid build a new Grid through CreateInstance whenever
@@ -82,8 +81,7 @@ namespace TalroRix.VI
 		public override object CreateInstance(ITypeDescriptorContext context,IDictionary propertyValues) 
 		{ 
 			// Each key must be present with the right type, or the unboxing cast throws.
-			object value = new Grid((bool) propertyValues["Visible"], (System.Drawing.Color)propertyValues["Color"], (DashStyle) propertyValues["Style"]);
-			return value;
+			return new Grid((bool) propertyValues["Visible"], (System.Drawing.Color)propertyValues["Color"], (DashStyle) propertyValues["Style"]);
 		}
 
 

@@ -87,8 +87,7 @@ namespace TalroRix.VI
 
             // If GetNames is absent or throws, the exception is caught and only the descriptors
             // placed before that point are kept.
-            PropertyDescriptorCollection var = new PropertyDescriptorCollection(list);
-            return var;
+            return new PropertyDescriptorCollection(list);
         }
 
         public override bool GetCreateInstanceSupported(ITypeDescriptorContext context)

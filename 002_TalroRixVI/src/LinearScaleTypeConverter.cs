@@ -101,9 +101,7 @@ namespace TalroRix.VI
 
 			// Built from arrPropDesc whether or not ordering succeeded; if GetNames is missing or
 			// throws, the catch above keeps what was placed so far.
-			PropertyDescriptorCollection retPropDescColl = new PropertyDescriptorCollection(arrPropDesc);
-
-			return retPropDescColl;
+			return new PropertyDescriptorCollection(arrPropDesc);
 		}
 
 		// *********************************************************************

@@ -24,8 +24,7 @@ namespace TalroRix.VI
 		{
 			// Returns the object's own properties filtered by the given attributes, which is what
 			// lets the grid expand it.
-			PropertyDescriptorCollection collection =TypeDescriptor.GetProperties(value, attributes);
-			return collection;
+			return TypeDescriptor.GetProperties(value, attributes);
 		}
 
 		public override bool CanConvertTo(System.ComponentModel.ITypeDescriptorContext context, Type destinationType)

@@ -89,8 +89,7 @@ namespace TalroRix.VI
 										labelPrecision, units, placement};
 
 				// No catch here, so a failed property read throws out of ConvertTo.
-				InstanceDescriptor id = new InstanceDescriptor(ci,  args);
-				return id;
+				return new InstanceDescriptor(ci,  args);
 			}
 #pragma warning restore 618
 			return base.ConvertTo(context, cInfo, value, destinationType);

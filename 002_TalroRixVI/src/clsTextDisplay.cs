@@ -94,8 +94,7 @@ namespace TalroRix.VI
 					}
 				}
 
-			PropertyDescriptorCollection collection = new PropertyDescriptorCollection(sortedDescriptors);
-			return collection;
+			return new PropertyDescriptorCollection(sortedDescriptors);
 		}
           
 
@@ -216,8 +215,7 @@ namespace TalroRix.VI
 					}
 				}
 
-			PropertyDescriptorCollection collection = new PropertyDescriptorCollection(sortedDescriptors);
-			return collection;
+			return new PropertyDescriptorCollection(sortedDescriptors);
 		}
 
 
@@ -313,8 +311,7 @@ namespace TalroRix.VI
 					}
 				}
 
-			PropertyDescriptorCollection collection = new PropertyDescriptorCollection(sortedDescriptors);
-			return collection;
+			return new PropertyDescriptorCollection(sortedDescriptors);
 		}
 
 
