@@ -429,7 +429,8 @@ Partial Public Class Form1
             FAKT.axf.Col = 0
             FAKT.axf.Row = 1
             varadi = lstvar.Items.Item(i)
-            deger = Val(varindegeri(varadi))
+            deger = varindegeri(varadi)
+            If deger <> "" Then deger = Val(deger)
             If deger <> "" And lstaxd.Items.Item(i) = "ANALOG" Then
                 ' Every recovered entry for this variable is removed before satiranalogtarama
                 ' runs.

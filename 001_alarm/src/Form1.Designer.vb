@@ -519,7 +519,7 @@ Partial Public Class Form1
 
         ' The entry dialog opens only while form4's box lacks the access code. The code stays
         ' there until Timer1 clears it, so repeat clicks within that time skip the dialog.
-        If form4.TextBox1.Text <> "041971" Then
+        If Not String.Equals(form4.TextBox1.Text, form4.erisimkodu) Then
             form4.ShowDialog()
         Else
 

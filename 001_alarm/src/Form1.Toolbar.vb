@@ -64,7 +64,7 @@ Partial Public Class Form1
             Case 10
                 ' Until form4.TextBox1 holds the expected text, only the modal form4 dialog is
                 ' shown. The alrmac check below still runs after it closes.
-                If form4.TextBox1.Text <> "041971" Then
+                If Not String.Equals(form4.TextBox1.Text, form4.erisimkodu) Then
                     form4.ShowDialog()
                 Else
 
@@ -499,9 +499,8 @@ Partial Public Class Form1
             eskialmkaydet()
 
         End If
-        ' The same fixed text is compared in ToolBar1_ButtonClick case 10. Both checks must change
-        ' together, or editing access and the alarm-settings screen will disagree.
-        If form4.TextBox1.Text = "041971" Then
+        ' The same access code opens the alarm settings in ToolBar1_ButtonClick case 10.
+        If String.Equals(form4.TextBox1.Text, form4.erisimkodu) Then
             FTNKDETAY.GroupBox11.Show()
             FTNKDETAY.TextBox1.Enabled = True
             FTNKDETAY.TextBox2.Enabled = True

@@ -6,12 +6,15 @@ Public Class Form4
     ''' </summary>
     Public alrmac As Boolean = False
 
+    ''' <summary>The access code: the "AccessCode" entry of the program's settings (alarm.exe.config).</summary>
+    Public ReadOnly erisimkodu As String = ConfigurationManager.AppSettings("AccessCode")
+
     ''' <summary>
     ''' An accepted code stays in TextBox1 after the dialog closes: Form1's timers read it there to
     ''' unlock the engineering fields and clear it to lock them again.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If TextBox1.Text = "041971" Then alrmac = True
+        If String.Equals(TextBox1.Text, erisimkodu) Then alrmac = True
         Me.Close()
     End Sub
 

@@ -458,6 +458,10 @@ Public Class ProgramTests
             ' before the PLC's first line.
             Gonder(plc, "0;1;45;" & vbLf)
             Assert.True(Bekle(Function() Hucre(FAKT.Axfaktif, 1, 1) = "B2 pompa arıza"))
+            ' An empty value is no reading: B3 stays active.
+            Gonder(plc, "0;1;;" & vbLf)
+            Bekle(1000)
+            Assert.Equal("B3 sıcaklık yüksek", Hucre(FAKT.Axfaktif, 2, 1))
             f.Close()
             f = Baslat()
             f.Timer4.Interval = 100
