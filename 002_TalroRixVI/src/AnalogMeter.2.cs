@@ -157,8 +157,11 @@ namespace TalroRix.VI
 							}
 
 							// Unlike a single value, the average is not clamped to the scale
-							// range.
-							m_value = (decimal)dTmp/(decimal)len;
+							// range. An empty array leaves m_value unchanged.
+							if (len > 0)
+							{
+								m_value = (decimal)dTmp/(decimal)len;
+							}
 						}
 						else
 						{

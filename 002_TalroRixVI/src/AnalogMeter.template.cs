@@ -250,7 +250,8 @@ namespace TalroRix.VI
 								break;
 							}
 						}
-						m_value = (decimal)fValue / (decimal)iValuesToAverage;
+						// An empty array leaves m_value unchanged.
+						if (iValuesToAverage > 0) m_value = (decimal)fValue / (decimal)iValuesToAverage;
 					}
 					else
 					{

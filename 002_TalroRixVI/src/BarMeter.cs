@@ -321,7 +321,11 @@ namespace TalroRix.VI
 									break;
 								}
 							}
-							m_value = (decimal)fValue/nSize;
+							// An empty array leaves m_value unchanged.
+							if(nSize > 0)
+							{
+								m_value = (decimal)fValue/nSize;
+							}
 						}
 						else
 						{

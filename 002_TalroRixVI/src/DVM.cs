@@ -891,7 +891,9 @@ namespace TalroRix.VI
 									break;
 								}
 							}
-							m_value		= (decimal)sum/(decimal)iLength;
+							// An empty array leaves m_value unchanged.
+							if( iLength > 0 )
+								m_value		= (decimal)sum/(decimal)iLength;
 						}
 						else
 						{

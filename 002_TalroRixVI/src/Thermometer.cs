@@ -285,7 +285,9 @@ namespace TalroRix.VI
 									break;
 								}
 							}
-							m_value = (decimal)sum / length;
+							// An empty array leaves m_value unchanged.
+							if(length > 0)
+								m_value = (decimal)sum / length;
 						}
 						else
 						{

@@ -211,8 +211,10 @@ namespace TalroRix.VI.Tests
 			Assert.Throws<InvalidArrayDimensionException>(() => display.Value = new double[2, 2]);
 			Assert.Equal(4m, display.Shown);
 
-			// A one-dimensional array shows its mean.
+			// A one-dimensional array shows its mean; an empty one keeps the value.
 			display.Value = new double[] { 1, 2, 6 };
+			Assert.Equal(3m, display.Shown);
+			display.Value = new double[0];
 			Assert.Equal(3m, display.Shown);
 			Close((Control)display);
 		}
