@@ -231,10 +231,9 @@ namespace TalroRix.VI
 				{
 					drawingRectangle.Inflate(-12, -6);
 				}
-				// The bar direction is chosen from the shape of the rectangle left after the
-				// caption and value text, whereas CalculateBarPosition reads m_orientation as set
-				// by OnResize.
-				if(drawingRectangle.Height > drawingRectangle.Width)
+				// The bar direction follows m_orientation as set by OnResize, which the margins
+				// above and CalculateBarPosition read as well.
+				if(m_orientation == Orientation.Veritcal)
 				{
 					DrawVerticalBar(g, drawingRectangle);
 				}

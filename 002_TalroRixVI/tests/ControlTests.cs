@@ -227,14 +227,17 @@ namespace TalroRix.VI.Tests
 		{
 			TestAnalogMeter meter = OnForm(new TestAnalogMeter());
 			TestBarMeter bar = OnForm(new TestBarMeter());
+			// Taller than wide, but wider than tall once the value text and margins are taken off.
+			TestBarMeter squareBar = OnForm(new TestBarMeter());
+			squareBar.Size = new Size(100, 110);
 			TestDVM dvm = OnForm(new TestDVM());
 			TestKnob knob = OnForm(new TestKnob());
 			TestSlider slider = OnForm(new TestSlider());
 			TestToggleSwitch toggle = OnForm(new TestToggleSwitch());
 			Action<decimal>[] setters = {
-				v => meter.Value = v, v => bar.Value = v, v => dvm.Value = v,
+				v => meter.Value = v, v => bar.Value = v, v => squareBar.Value = v, v => dvm.Value = v,
 				v => knob.InputValue = v, v => slider.InputValue = v, v => toggle.InputValue = v > 5 };
-			Control[] controls = { meter, bar, dvm, knob, slider, toggle };
+			Control[] controls = { meter, bar, squareBar, dvm, knob, slider, toggle };
 
 			for (int i = 0; i < controls.Length; i++)
 			{
