@@ -467,8 +467,8 @@ namespace TalroRix.VI
 
 					}
 
-					// The display is rebuilt only when the whole write succeeded. The write index
-					// still advances below.
+					// The display is rebuilt, and the write index advanced below, only when the
+					// whole write succeeded.
 					if (!m_exceptionNotification.Flag)
 					{
 						UpdateDisplayBuffer();
@@ -478,7 +478,8 @@ namespace TalroRix.VI
 					PropertySet("Value");	// this line must come after the UpdateDisplayBuffer() so that we have the most current screen
 					// The write index moves past the samples just stored. In date-time mode it is
 					// left unwrapped here and wrapped on the next call before the gap is measured.
-					m_startIndex += m_sampleCount;
+					if (!m_exceptionNotification.Flag)
+						m_startIndex += m_sampleCount;
 					m_dateStartIndex = m_startIndex;
 					if (!bDateTimeFlag && m_startIndex >= m_bufferSize)
 						m_startIndex -=m_bufferSize;

@@ -1263,9 +1263,13 @@ namespace TalroRix.VI
 						UpdateDisplayBuffer();
 					}
 					PropertySet ("Value");
-					// The next call writes after the slots filled here. The timestamped paths skip
-					// this wrap, and their next call wraps m_startIndex before writing.
-					m_startIndex += m_sampleCount;
+					// The next call writes after the slots filled here, if the data was taken. The
+					// timestamped paths skip this wrap, and their next call wraps m_startIndex
+					// before writing.
+					if(!m_exceptionNotification.Flag)
+					{
+						m_startIndex += m_sampleCount;
+					}
 					m_dateStartIndex = m_startIndex;
 					if(!bTimeStamped && m_startIndex >= m_bufferSize)
 					{

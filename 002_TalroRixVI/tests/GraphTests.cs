@@ -106,6 +106,14 @@ namespace TalroRix.VI.Tests
 			Assert.InRange(chart.YAxis.MinValue, 149 - last - 10, 149 - last);
 			// The sample under the fixed marker moves on with the data.
 			Assert.InRange(chart.Marker1Values[1] - before, 45, 55);
+
+			// A value it cannot take while history is shown leaves the next in line with the window.
+			chart.HistoryMode = true;
+			chart.Value = new object[] { "x" };
+			chart.Value = new double[] { 150 };
+			chart.HistoryMode = false;
+			shown = chart.DisplayDataBuffer;
+			Assert.Equal(150, shown[0, shown.GetLength(1) - 1]);
 			ControlTests.Close(chart);
 		}
 
