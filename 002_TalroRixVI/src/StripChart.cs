@@ -692,7 +692,7 @@ namespace TalroRix.VI
 											// three values and m_stepSize 2, the offsets are -1 s,
 											// -0.5 s and 0.
 											m_liveDateBuffer[index] = DateTime.Now.Ticks + 
-												(long)((rows1 - cols1 + 1) * 10000000 / m_stepSize);
+												(long)((rows1 - cols1 + 1) * 10000000L / m_stepSize);
 										}
 										catch(Exception ex)
 										{
@@ -712,7 +712,7 @@ namespace TalroRix.VI
 									{
 										m_startTime = new System.DateTime(
 											System.DateTime.Now.Ticks -
-											(long)((cols1-1) * 10000000 / m_stepSize));
+											(long)((cols1-1) * 10000000L / m_stepSize));
 										m_endTime = System.DateTime.Now;
 										m_displayStartTime = m_startTime;
 										m_dataStartTime = m_startTime;
@@ -840,7 +840,7 @@ namespace TalroRix.VI
 													m_liveBuffer[plot1][index] =
 														(double)Convert.ChangeType(input1.GetValue(plot1, rows1), TypeCode.Double);
 													m_liveDateBuffer[index] = DateTime.Now.Ticks + 
-														(long)((rows1 - cols1 + 1) * 10000000 / m_stepSize);
+														(long)((rows1 - cols1 + 1) * 10000000L / m_stepSize);
 												}
 												catch(Exception ex)
 												{
@@ -991,7 +991,7 @@ namespace TalroRix.VI
 												for(int i = 0; i < (endBufferIndex - 1); i++)
 												{
 													m_liveDateBuffer[startBufferIndex] =
-													    preDate + (long)((i+1) * 10000000 / m_stepSize);
+													    preDate + (long)((i+1) * 10000000L / m_stepSize);
 													startBufferIndex++;
 													if(startBufferIndex >= m_bufferSize)
 													{
@@ -1087,7 +1087,7 @@ namespace TalroRix.VI
 							{
 								m_startTime = new System.DateTime(
 									System.DateTime.Now.Ticks -
-									(long)((cols1-1) * 10000000 / m_stepSize));
+									(long)((cols1-1) * 10000000L / m_stepSize));
 								m_endTime = System.DateTime.Now;
 								m_displayStartTime = m_startTime;
 								m_dataStartTime = m_startTime;
@@ -1194,7 +1194,7 @@ namespace TalroRix.VI
 										{
 											m_liveBuffer[0][startBufferIndex] = preValue;
 											m_liveDateBuffer[startBufferIndex] =
-												preDate + (long)((i+1) * 10000000 / m_stepSize);
+												preDate + (long)((i+1) * 10000000L / m_stepSize);
 											startBufferIndex++;
 											if(startBufferIndex >= m_bufferSize)
 											{

@@ -114,6 +114,13 @@ namespace TalroRix.VI.Tests
 			chart.HistoryMode = false;
 			shown = chart.DisplayDataBuffer;
 			Assert.Equal(150, shown[0, shown.GetLength(1) - 1]);
+
+			// The samples of a block are stamped one step (a second) apart.
+			chart.DisplaySize = 400;
+			chart.Value = new double[300];
+			long[] stamps = chart.DisplayDateBuffer;
+			long span = stamps[stamps.Length - 1] - stamps[stamps.Length - 300];
+			Assert.InRange(span, 299 * TimeSpan.TicksPerSecond, 300 * TimeSpan.TicksPerSecond);
 			ControlTests.Close(chart);
 		}
 
