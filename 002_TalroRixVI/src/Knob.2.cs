@@ -85,7 +85,10 @@ namespace TalroRix.VI
 				m_internalValue = AdjustInputValue(m_internalValue);
 				m_previousValue = m_internalValue;
 				m_mouseAngle = CalculateMouseAngle(m_internalValue);
-				Point p = CalculatePointOnKnob(m_radius, m_scale.RadiansToDegrees(m_mouseAngle));
+				// The knob's radius and centre are still zero before the first paint, so the point
+				// is taken far out on the pointer's line, where the angle MoveMouse reads back from
+				// it, and so the value, is the value's own.
+				Point p = CalculatePointOnKnob(1000000, m_scale.RadiansToDegrees(m_mouseAngle));
 				MoveMouse(p);
 				m_previousValue = m_internalValue;
 			}

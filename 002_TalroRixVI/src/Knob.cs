@@ -165,7 +165,10 @@ namespace TalroRix.VI
 				m_previousValue = m_internalValue;
 
 				m_mouseAngle = CalculateMouseAngle (m_internalValue);
-				Point p = CalculatePointOnKnob (m_radius, m_scale.RadiansToDegrees (m_mouseAngle));
+				// The knob's radius and centre are only provisional before the first paint, so
+				// the point is taken far out on the pointer's line, where the angle MoveMouse reads
+				// back from it, and so the value, is the value's own.
+				Point p = CalculatePointOnKnob (1000000, m_scale.RadiansToDegrees (m_mouseAngle));
 				// Runs the value through the normal move path so the pointer position, direction
 				// state and output values all agree before the first drag.
 				this.MoveMouse (p);

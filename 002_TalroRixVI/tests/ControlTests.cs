@@ -273,6 +273,14 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(4, readies);
 			Close(knob);
 			Close(slider);
+
+			// A value set before the knob is first shown stays as set.
+			TestKnob loaded = new TestKnob();
+			loaded.MaxValue = 100;
+			loaded.InputValue = 8;
+			OnForm(loaded);
+			Assert.Equal(8m, loaded.OutputValue);
+			Close(loaded);
 		}
 
 		/// <summary>
