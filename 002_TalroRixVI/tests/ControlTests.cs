@@ -211,8 +211,10 @@ namespace TalroRix.VI.Tests
 			Assert.Throws<InvalidArrayDimensionException>(() => display.Value = new double[2, 2]);
 			Assert.Equal(4m, display.Shown);
 
-			// A one-dimensional array shows its mean.
+			// A one-dimensional array shows its mean; an empty one keeps the value.
 			display.Value = new double[] { 1, 2, 6 };
+			Assert.Equal(3m, display.Shown);
+			display.Value = new double[0];
 			Assert.Equal(3m, display.Shown);
 			Close((Control)display);
 		}
@@ -225,14 +227,17 @@ namespace TalroRix.VI.Tests
 		{
 			TestAnalogMeter meter = OnForm(new TestAnalogMeter());
 			TestBarMeter bar = OnForm(new TestBarMeter());
+			// Taller than wide, but wider than tall once the value text and margins are taken off.
+			TestBarMeter squareBar = OnForm(new TestBarMeter());
+			squareBar.Size = new Size(100, 110);
 			TestDVM dvm = OnForm(new TestDVM());
 			TestKnob knob = OnForm(new TestKnob());
 			TestSlider slider = OnForm(new TestSlider());
 			TestToggleSwitch toggle = OnForm(new TestToggleSwitch());
 			Action<decimal>[] setters = {
-				v => meter.Value = v, v => bar.Value = v, v => dvm.Value = v,
+				v => meter.Value = v, v => bar.Value = v, v => squareBar.Value = v, v => dvm.Value = v,
 				v => knob.InputValue = v, v => slider.InputValue = v, v => toggle.InputValue = v > 5 };
-			Control[] controls = { meter, bar, dvm, knob, slider, toggle };
+			Control[] controls = { meter, bar, squareBar, dvm, knob, slider, toggle };
 
 			for (int i = 0; i < controls.Length; i++)
 			{
@@ -268,6 +273,14 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(4, readies);
 			Close(knob);
 			Close(slider);
+
+			// A value set before the knob is first shown stays as set.
+			TestKnob loaded = new TestKnob();
+			loaded.MaxValue = 100;
+			loaded.InputValue = 8;
+			OnForm(loaded);
+			Assert.Equal(8m, loaded.OutputValue);
+			Close(loaded);
 		}
 
 		/// <summary>
