@@ -344,7 +344,7 @@ namespace TalroRix.VI
 
 		/// <summary>
 		/// Returns only Visible, Text, Color, Font and Style, in that order, so the designer shows
-		/// them consistently. Unused slots in the array stay null when the value has more
+		/// them consistently. The array is cut to the matches when the value has more
 		/// properties than these five.
 		/// </summary>
 		public override PropertyDescriptorCollection GetProperties(ITypeDescriptorContext context, object value, Attribute[] attributes)
@@ -368,6 +368,7 @@ namespace TalroRix.VI
 				}
 			}
 
+			Array.Resize(ref properties, index);
 			PropertyDescriptorCollection collection2 = 
 				new PropertyDescriptorCollection(properties);
 			return collection2;	

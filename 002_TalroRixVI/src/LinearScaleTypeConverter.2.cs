@@ -49,7 +49,7 @@ namespace TalroRix.VI
 
 			int names = pdc.Count;
 			// Sized to every descriptor, but only as many slots as GetNames matches are filled;
-			// the rest stay null.
+			// the array is cut to those below.
 			PropertyDescriptor[] ordered = new PropertyDescriptor[names];
 			LinearScale scale = (LinearScale) value;
 
@@ -65,13 +65,14 @@ namespace TalroRix.VI
 					if(descriptor.Name == propName)
 					{
 						// Only names that match a descriptor advance the counter, so an unmatched
-						// name leaves a null slot at the end of the array.
+						// name leaves a spare slot at the end of the array.
 						ordered[counter++] = descriptor;
 						break;
 					}				
 				}
 			}
 
+			Array.Resize(ref ordered, counter);
 			return new PropertyDescriptorCollection(ordered);
 		}
 

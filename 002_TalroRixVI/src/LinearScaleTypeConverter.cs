@@ -81,8 +81,7 @@ namespace TalroRix.VI
 				foreach(string strName in arrNames)
 				{
 					// Each name is matched against every descriptor. Names without a matching
-					// descriptor are skipped, and the array keeps its full size, so slots after
-					// the last match stay null.
+					// descriptor are skipped; the array is cut to the matches after the loop.
 					for(int i = 0; i < nNumProps; i ++)
 					{
 						PropertyDescriptor propDesc = propDescColl[i];
@@ -94,6 +93,7 @@ namespace TalroRix.VI
 						}
 					}
 				}
+				Array.Resize(ref arrPropDesc, index);
 			}
 			catch
 			{

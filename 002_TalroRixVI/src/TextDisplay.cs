@@ -36,9 +36,8 @@ namespace TalroRix.VI
                     }
                 }
             }
-            // Slots after the last match stay null, because the array was sized to the full
-            // property count. For example, 20 properties with all six names found leaves 14 null
-            // entries.
+            // The array was sized to the full property count, so it is cut to the matches.
+            Array.Resize(ref descriptors, i);
             PropertyDescriptorCollection pdcollection = new PropertyDescriptorCollection(descriptors);
             return pdcollection;
         }
@@ -132,6 +131,7 @@ namespace TalroRix.VI
                     }
                 }
             }
+            Array.Resize(ref descriptors, i);
             PropertyDescriptorCollection pdcollection = new PropertyDescriptorCollection(descriptors);
             return pdcollection;
         }

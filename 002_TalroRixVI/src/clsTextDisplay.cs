@@ -94,6 +94,7 @@ namespace TalroRix.VI
 					}
 				}
 
+			Array.Resize(ref sortedDescriptors, idx);
 			return new PropertyDescriptorCollection(sortedDescriptors);
 		}
           
@@ -215,6 +216,7 @@ namespace TalroRix.VI
 					}
 				}
 
+			Array.Resize(ref sortedDescriptors, idx);
 			return new PropertyDescriptorCollection(sortedDescriptors);
 		}
 
@@ -311,6 +313,7 @@ namespace TalroRix.VI
 					}
 				}
 
+			Array.Resize(ref sortedDescriptors, idx);
 			return new PropertyDescriptorCollection(sortedDescriptors);
 		}
 

@@ -282,6 +282,10 @@ namespace TalroRix.VI.Tests
 					Assert.Equal(edited[property.Name], property.GetValue(rebuilt));
 			}
 
+			// Asked for every property, hidden ones included, a display or scale shows just those its converter lists.
+			foreach (object value in new object[] { new TextDisplay(), new Caption(), new ReadOnlyDisplay(), new LinearScale(), new AlarmedLinearScale() })
+				Assert.DoesNotContain(null, TypeDescriptor.GetConverter(value).GetProperties(null, value, null).Cast<PropertyDescriptor>());
+
 			// A display's Value is shown and entered as a number or as numbers separated by ";".
 			TypeConverter valueConverter = TypeDescriptor.GetProperties(meter)["Value"].Converter;
 			meter.Value = valueConverter.ConvertFromString("1; 2; 6");
