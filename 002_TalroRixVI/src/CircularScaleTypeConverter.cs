@@ -152,8 +152,8 @@ namespace TalroRix.VI
                 int minor = (int)type.GetProperty("MinorTickCount").GetValue(value, null);
                 System.Drawing.Font lf = (System.Drawing.Font)type.GetProperty("LabelFont").GetValue(value, null);
                 int prec = (int)type.GetProperty("LabelPrecision").GetValue(value, null);
-                Position startPos = (Position)type.GetProperty("StartPosition").GetValue(value, null);
-                Position stopPos = (Position)type.GetProperty("StopPosition").GetValue(value, null);
+                Position startPos = (Position)type.GetProperty("StartPosition", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(value, null);
+                Position stopPos = (Position)type.GetProperty("StopPosition", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(value, null);
                 System.Drawing.Color majorCol = (System.Drawing.Color)type.GetProperty("MajorTickColor").GetValue(value, null);
                 System.Drawing.Color minorCol = (System.Drawing.Color)type.GetProperty("MinorTickColor").GetValue(value, null);
                 bool lowEna = (bool)type.GetProperty("LowAlarmEnable").GetValue(value, null);
@@ -165,7 +165,7 @@ namespace TalroRix.VI
 
                 // The array pairs with argTypes slot by slot. For example, lowEna and highEna fill
                 // the two bool slots, and lowVal and highVal fill the last two decimal slots.
-                args = new Object[] { min, max, major, minor, lf, prec, startPos, stopPos, 
+                args = new Object[] { min, max, major, minor, lf, prec, (int)startPos, (int)stopPos, 
                     majorCol, minorCol, lowEna, highEna, lowVal, highVal, lowCol, highCol };
 
                 return new InstanceDescriptor(ctor, args);

@@ -7,6 +7,7 @@
 using System;
 using System.Collections;
 using System.ComponentModel;
+using System.ComponentModel.Design.Serialization;
 using System.Drawing;
 using System.Linq;
 using System.Reflection;
@@ -267,6 +268,12 @@ namespace TalroRix.VI.Tests
 				Assert.True(converter.GetPropertiesSupported(context));
 				Assert.NotEmpty(shown);
 				Assert.DoesNotContain(null, shown.Cast<PropertyDescriptor>());
+				if (converter.CanConvertTo(context, typeof(InstanceDescriptor)))
+				{
+					// Designer code calls the constructor with these arguments, so each must have its parameter's type.
+					InstanceDescriptor code = (InstanceDescriptor)converter.ConvertTo(context, null, values[i], typeof(InstanceDescriptor));
+					Assert.Equal(((ConstructorInfo)code.MemberInfo).GetParameters().Select(p => p.ParameterType), code.Arguments.Cast<object>().Select(a => a.GetType()));
+				}
 				if (!converter.GetCreateInstanceSupported(context))
 					continue;
 
