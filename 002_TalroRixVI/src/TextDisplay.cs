@@ -641,12 +641,12 @@ namespace TalroRix.VI
 
                     // The order here must match the type array: range, ticks, font, precision,
                     // positions, tick colors, alarm flags, alarm values, alarm colors.
-                    arguments = new object[] { min, max, major, minor, font, precision,  start, stop, majorColor, minorColor,
+                    arguments = new object[] { min, max, major, minor, font, precision,  (int)start, (int)stop, majorColor, minorColor,
                         lowAlarmEnable, highAlarmEnable, lowAlarmValue, highAlarmValue, lowAlarmColor, highAlarmColor };
                 }
                 else
                 {
-                    arguments = new object[] { w.MinValue, w.MaxValue, w.MajorTickCount, w.MinorTickCount, w.LabelFont, w.LabelPrecision, w.StartPosition, w.StopPosition, w.MajorTickColor,
+                    arguments = new object[] { w.MinValue, w.MaxValue, w.MajorTickCount, w.MinorTickCount, w.LabelFont, w.LabelPrecision, (int)w.StartPosition, (int)w.StopPosition, w.MajorTickColor,
                         w.MinorTickColor, w.LowAlarmEnable, w.HighAlarmEnable, w.LowAlarmValue, w.HighAlarmValue, w.LowAlarmColor, w.HighAlarmColor };
                 }
                 return new InstanceDescriptor(ci, arguments);
