@@ -178,6 +178,9 @@ namespace TalroRix.VI
 			m_minorTickCount = minorTickCount;
 			m_startPosition = (int)Position.SevenOClock;
 			m_stopPosition = (int)Position.FiveOClock;
+			m_minAngle = 30.0f * m_startPosition - 90.0f;
+			m_maxAngle = 30.0f * m_stopPosition - 90.0f;
+			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
 			m_font = labelFont;
 			m_labelPrecision = precision;
 			m_defaultLabels = new System.Collections.ArrayList(m_majorTickCount);
@@ -185,6 +188,7 @@ namespace TalroRix.VI
 			// The given format is kept, but UpdateLabels builds labels only when it is
 			// LabelFormat.Default.
 			m_labelFormat = labelFormat;
+			UpdateLabels();
 		}
 		#endregion
 

@@ -120,12 +120,16 @@ public class CircularScale
         m_minorTickCount    =   minorTickCount;
         m_startPosition     =   7;
         m_stopPosition      =   5;
+        m_minAngle          =   30 * m_startPosition - 90;
+        m_maxAngle          =   30 * m_stopPosition - 90;
+        m_range             =   360 - Math.Abs(m_minAngle - m_maxAngle);
 
         m_font              =   labelFont;
         m_labelPrecision    =   precision;
         m_defaultLabels     =   new ArrayList(m_majorTickCount);
         m_customLabels      =   new ArrayList(m_majorTickCount);
         m_labelFormat       =   labelFormat;
+        UpdateLabels();
     }   
 
 

@@ -7,6 +7,7 @@
 using System;
 using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using TalroRix.VI;
@@ -153,10 +154,23 @@ namespace TalroRix.VI.Tests
 		/// </summary>
 		static string Picture(Control control)
 		{
-			using (Bitmap bitmap = new Bitmap(control.Width, control.Height))
+			return Picture(control.Width, control.Height, g => Raise(control, "OnPaint", new PaintEventArgs(g, control.ClientRectangle)));
+		}
+
+		/// <summary>
+		/// What a circular scale draws at radius 50 in a 200-pixel square, as a string of its pixels.
+		/// </summary>
+		static string Picture(CircularScale scale)
+		{
+			return Picture(200, 200, g => scale.Draw(g, 50, new Rectangle(0, 0, 200, 200), Color.Gray));
+		}
+
+		static string Picture(int width, int height, Action<Graphics> draw)
+		{
+			using (Bitmap bitmap = new Bitmap(width, height))
 			{
 				using (Graphics g = Graphics.FromImage(bitmap))
-					Raise(control, "OnPaint", new PaintEventArgs(g, control.ClientRectangle));
+					draw(g);
 				System.Text.StringBuilder pixels = new System.Text.StringBuilder();
 				for (int y = 0; y < bitmap.Height; y++)
 					for (int x = 0; x < bitmap.Width; x++)
@@ -246,6 +260,14 @@ namespace TalroRix.VI.Tests
 				Assert.Equal(low, Picture(controls[i]));
 				Close(controls[i]);
 			}
+		}
+
+		[Fact]
+		public void ScalesDrawTheirTicksAndLabels()
+		{
+			// A circular scale made with a label format draws as one made without.
+			Font font = new Font("Arial", 8);
+			Assert.Equal(Picture(new CircularScale(0, 10, 9, 0, font, 0)), Picture(new CircularScale(0, 10, 9, 0, font, 0, LabelFormat.Default)));
 		}
 
 		[Fact]
