@@ -747,9 +747,9 @@ namespace TalroRix.VI
 
 		protected void UpdateLabels()
 		{
-			// Labels are rebuilt only for the default format and a positive span; otherwise the
-			// old list stays.
-			if (m_labelFormat == LabelFormat.Default && m_maxValue > m_minValue)
+			// Labels are rebuilt only for the default format and a positive span or a changed tick
+			// count; otherwise the old list stays.
+			if (m_labelFormat == LabelFormat.Default && (m_maxValue > m_minValue || m_defaultLabels.Count != m_majorTickCount))
 			{
 				string label;
 				// Builds a composite format such as "{0:f1}" for precision 1.

@@ -436,8 +436,8 @@ namespace TalroRix.VI
 			
 				for (i = 0; i <= majorTicks; i++)
 				{
-					// Assumes m_labels has majorTicks+1 entries, which UpdateLabels ensures only
-					// when max is above min.
+					// Assumes m_labels has majorTicks+1 entries, which UpdateLabels ensures when
+					// max is above min or the count has changed.
 					TickLabel lbl = (TickLabel)m_labels[i];
 					// Get the label string
 					string str = lbl.Label;
@@ -664,9 +664,9 @@ namespace TalroRix.VI
 
 		protected void UpdateLabels()
 		{
-			// Labels are rebuilt only for the Normal format and a non-empty range; otherwise the
-			// old list is kept.
-			if (m_labelFormat == LabelFormat.Normal && m_maxValue > m_minValue)
+			// Labels are rebuilt only for the Normal format and a non-empty range or a changed tick
+			// count; otherwise the old list is kept.
+			if (m_labelFormat == LabelFormat.Normal && (m_maxValue > m_minValue || m_labels.Count != m_majorTickCount + 2))
 			{
 				string str;
 				// Builds a composite format such as "{0:f2}" for precision 2.

@@ -532,7 +532,7 @@ namespace TalroRix.VI
                 for (ctr=0; ctr<=majTickCount; ctr++)
                 {
                     // This needs m_labels to hold at least majTickCount + 1 entries, which
-                    // UpdateLabels provides whenever max is above min.
+                    // UpdateLabels provides whenever max is above min or the count has changed.
                     TickLabel tick   = (TickLabel) m_labels[ctr];
                     string    str    = tick.Label;
                     Rectangle rcText = new Rectangle(
@@ -835,8 +835,8 @@ namespace TalroRix.VI
             {
                 case LabelFormat.Default:
                     // If max is not above min, nothing is rebuilt and the previous labels stay,
-                    // possibly from an older range or tick count.
-                    if (m_maxValue > m_minValue)
+                    // possibly from an older range, unless the tick count no longer matches them.
+                    if (m_maxValue > m_minValue || m_labels.Count != m_majorTickCount + 2)
                     {
                         // Builds a composite format such as "{0:f1}" for fixed-point text with
                         // m_labelPrecision decimals. String.Format uses the current culture, so

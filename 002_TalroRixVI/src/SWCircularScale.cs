@@ -157,8 +157,8 @@ public class CircularScale
             {
                 m_minValue = value;
             }
-            // Labels are rebuilt only while max > min. Otherwise the previous labels stay as they
-            // are.
+            // Labels are rebuilt only while max > min or when the tick count has changed. Otherwise
+            // the previous labels stay as they are.
             UpdateLabels();
         }
     }
@@ -600,7 +600,8 @@ public class CircularScale
 
     protected  virtual void DrawLabels(Graphics g,int radius,Point centerPoint, Rectangle rc)
     {
-        // Nothing is drawn until UpdateLabels has filled the list, which needs max > min.
+        // Nothing is drawn until UpdateLabels has filled the list, which needs max > min or a
+        // changed tick count.
         if (m_defaultLabels.Count > 0)
         {
             // Labels sit outside the tick ring at 70% of the radius (at least 10 px) beyond it.
@@ -693,7 +694,7 @@ public class CircularScale
     protected void  UpdateLabels()
     {
     
-        if ((m_labelFormat == LabelFormat.Default) && (m_maxValue > m_minValue) )
+        if ((m_labelFormat == LabelFormat.Default) && (m_maxValue > m_minValue || m_defaultLabels.Count != m_majorTickCount) )
         {
             // Builds a format like "{0:f2}" for precision 2: fixed-point with that many decimals.
             string      specifier       =   string.Format("0:f{0}",m_labelPrecision);

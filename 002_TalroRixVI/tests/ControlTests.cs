@@ -268,6 +268,17 @@ namespace TalroRix.VI.Tests
 			// A circular scale made with a label format draws as one made without.
 			Font font = new Font("Arial", 8);
 			Assert.Equal(Picture(new CircularScale(0, 10, 9, 0, font, 0)), Picture(new CircularScale(0, 10, 9, 0, font, 0, LabelFormat.Default)));
+
+			// A minimum set above the maximum, then more ticks: the labels follow the tick count.
+			CircularScale circular = new CircularScale();
+			circular.MinValue = 20;
+			circular.MajorTickCount = 12;
+			Picture(circular);
+			TestBarMeter bar = OnForm(new TestBarMeter());
+			bar.MinValue = 20;
+			bar.MajorTickCount = 8;
+			Assert.True(Picture(bar).TrimEnd(',').Split(',').Distinct().Count() > 2, "the bar meter drew only the outline of a failed paint");
+			Close(bar);
 		}
 
 		[Fact]
