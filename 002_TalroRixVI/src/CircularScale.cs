@@ -178,6 +178,9 @@ namespace TalroRix.VI
 			m_minorTickCount = minorTickCount;
 			m_startPosition = (int)Position.SevenOClock;
 			m_stopPosition = (int)Position.FiveOClock;
+			m_minAngle = 30.0f * m_startPosition - 90.0f;
+			m_maxAngle = 30.0f * m_stopPosition - 90.0f;
+			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
 			m_font = labelFont;
 			m_labelPrecision = precision;
 			m_defaultLabels = new System.Collections.ArrayList(m_majorTickCount);
@@ -185,6 +188,7 @@ namespace TalroRix.VI
 			// The given format is kept, but UpdateLabels builds labels only when it is
 			// LabelFormat.Default.
 			m_labelFormat = labelFormat;
+			UpdateLabels();
 		}
 		#endregion
 
@@ -743,9 +747,9 @@ namespace TalroRix.VI
 
 		protected void UpdateLabels()
 		{
-			// Labels are rebuilt only for the default format and a positive span; otherwise the
-			// old list stays.
-			if (m_labelFormat == LabelFormat.Default && m_maxValue > m_minValue)
+			// Labels are rebuilt only for the default format and a positive span or a changed tick
+			// count; otherwise the old list stays.
+			if (m_labelFormat == LabelFormat.Default && (m_maxValue > m_minValue || m_defaultLabels.Count != m_majorTickCount))
 			{
 				string label;
 				// Builds a composite format such as "{0:f1}" for precision 1.

@@ -36,9 +36,8 @@ namespace TalroRix.VI
                     }
                 }
             }
-            // Slots after the last match stay null, because the array was sized to the full
-            // property count. For example, 20 properties with all six names found leaves 14 null
-            // entries.
+            // The array was sized to the full property count, so it is cut to the matches.
+            Array.Resize(ref descriptors, i);
             PropertyDescriptorCollection pdcollection = new PropertyDescriptorCollection(descriptors);
             return pdcollection;
         }
@@ -132,6 +131,7 @@ namespace TalroRix.VI
                     }
                 }
             }
+            Array.Resize(ref descriptors, i);
             PropertyDescriptorCollection pdcollection = new PropertyDescriptorCollection(descriptors);
             return pdcollection;
         }
@@ -641,12 +641,12 @@ namespace TalroRix.VI
 
                     // The order here must match the type array: range, ticks, font, precision,
                     // positions, tick colors, alarm flags, alarm values, alarm colors.
-                    arguments = new object[] { min, max, major, minor, font, precision,  start, stop, majorColor, minorColor,
+                    arguments = new object[] { min, max, major, minor, font, precision,  (int)start, (int)stop, majorColor, minorColor,
                         lowAlarmEnable, highAlarmEnable, lowAlarmValue, highAlarmValue, lowAlarmColor, highAlarmColor };
                 }
                 else
                 {
-                    arguments = new object[] { w.MinValue, w.MaxValue, w.MajorTickCount, w.MinorTickCount, w.LabelFont, w.LabelPrecision, w.StartPosition, w.StopPosition, w.MajorTickColor,
+                    arguments = new object[] { w.MinValue, w.MaxValue, w.MajorTickCount, w.MinorTickCount, w.LabelFont, w.LabelPrecision, (int)w.StartPosition, (int)w.StopPosition, w.MajorTickColor,
                         w.MinorTickColor, w.LowAlarmEnable, w.HighAlarmEnable, w.LowAlarmValue, w.HighAlarmValue, w.LowAlarmColor, w.HighAlarmColor };
                 }
                 return new InstanceDescriptor(ci, arguments);

@@ -7,6 +7,7 @@
 using System;
 using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using TalroRix.VI;
@@ -153,10 +154,23 @@ namespace TalroRix.VI.Tests
 		/// </summary>
 		static string Picture(Control control)
 		{
-			using (Bitmap bitmap = new Bitmap(control.Width, control.Height))
+			return Picture(control.Width, control.Height, g => Raise(control, "OnPaint", new PaintEventArgs(g, control.ClientRectangle)));
+		}
+
+		/// <summary>
+		/// What a circular scale draws at radius 50 in a 200-pixel square, as a string of its pixels.
+		/// </summary>
+		static string Picture(CircularScale scale)
+		{
+			return Picture(200, 200, g => scale.Draw(g, 50, new Rectangle(0, 0, 200, 200), Color.Gray));
+		}
+
+		static string Picture(int width, int height, Action<Graphics> draw)
+		{
+			using (Bitmap bitmap = new Bitmap(width, height))
 			{
 				using (Graphics g = Graphics.FromImage(bitmap))
-					Raise(control, "OnPaint", new PaintEventArgs(g, control.ClientRectangle));
+					draw(g);
 				System.Text.StringBuilder pixels = new System.Text.StringBuilder();
 				for (int y = 0; y < bitmap.Height; y++)
 					for (int x = 0; x < bitmap.Width; x++)
@@ -251,6 +265,25 @@ namespace TalroRix.VI.Tests
 				Assert.Equal(low, Picture(controls[i]));
 				Close(controls[i]);
 			}
+		}
+
+		[Fact]
+		public void ScalesDrawTheirTicksAndLabels()
+		{
+			// A circular scale made with a label format draws as one made without.
+			Font font = new Font("Arial", 8);
+			Assert.Equal(Picture(new CircularScale(0, 10, 9, 0, font, 0)), Picture(new CircularScale(0, 10, 9, 0, font, 0, LabelFormat.Default)));
+
+			// A minimum set above the maximum, then more ticks: the labels follow the tick count.
+			CircularScale circular = new CircularScale();
+			circular.MinValue = 20;
+			circular.MajorTickCount = 12;
+			Picture(circular);
+			TestBarMeter bar = OnForm(new TestBarMeter());
+			bar.MinValue = 20;
+			bar.MajorTickCount = 8;
+			Assert.True(Picture(bar).TrimEnd(',').Split(',').Distinct().Count() > 2, "the bar meter drew only the outline of a failed paint");
+			Close(bar);
 		}
 
 		[Fact]
