@@ -691,7 +691,10 @@ namespace TalroRix.VI
 				//if its already double
 				m_yValues = (double[,])value;
 				if(m_yValues!=null)
+				{
 					m_plotCount = m_yValues.GetLength(0);
+					m_binCount = m_yValues.GetLength(1);
+				}
 			}
 			else if(value != null)
 			{
@@ -727,7 +730,7 @@ namespace TalroRix.VI
 							}
 						}
 							//we have a multi bin bar plot.
-						else if(rank == 2 && m_plotCount > 0)
+						else if(rank == 2 && pArray.GetLength(0) > 0)
 						{
 							m_plotCount = pArray.GetLength(0);
 							m_binCount = pArray.GetLength(1);
@@ -755,7 +758,7 @@ namespace TalroRix.VI
 						{
 							m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "Value", rank, 2);
 						}
-						else if(m_plotCount < 1)
+						else if(pArray.GetLength(0) < 1)
 						{
 							m_exceptionNotification.Exception = new System.ArgumentException(
 								"Invalid number or columns in the array.", "Value");

@@ -82,6 +82,12 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(new double[] { 1, 4, 2 }[(int)chart.Marker1Values[0]], chart.Marker1Values[1]);
 			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
 			Assert.Equal("second", legend[1]);
+
+			// New series of another bin count are painted in full: each paint that ends renews Image.
+			Image shown = chart.Image;
+			chart.YValues = new double[,] { { 6.0, 3.0 } };
+			chart.Refresh();
+			Assert.NotSame(shown, chart.Image);
 			ControlTests.Close(chart);
 		}
 
@@ -167,6 +173,7 @@ namespace TalroRix.VI.Tests
 			Assert.Throws<TalroRixException>(() => bars.Value = new double[3, 2]);
 			Assert.Throws<NonNumericValueExeption>(() => bars.Value = new object[,] { { 1, 2 }, { "x", 3 } });
 			bars.Value = new double[2, 2];
+			analyzer.YValues = new int[,] { { 1, 2 } };
 			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.Values = new double[] { 1, 2 });
 			Assert.Throws<NonNumericValueExeption>(() => analyzer.Values = new object[,] { { "a" }, { "x" } });
 			Assert.Throws<NonNumericValueExeption>(() => strip.Value = new object[] { "x" });
