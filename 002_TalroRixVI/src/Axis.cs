@@ -1203,11 +1203,11 @@ namespace TalroRix.VI
 					// Set min value to '10' to the power of a whole # less than max value exp
 					if(m_minValue > 0 && m_minValue < m_maxValue) // if a valid min log max values then
 					{
-						// The exponent is rounded to as many decimals as its whole part has, then
-						// floored: 0.02 gives -1.699, which rounds to -1.7 and floors to -2, so
-						// the minimum becomes 0.01.
+						// The exponent is rounded to ten decimals, then floored: 0.02 gives
+						// -1.699, which floors to -2, so the minimum becomes 0.01, and 0.5 gives
+						// -0.301, so 0.1.
 						min = Math.Log10(m_minValue);
-						temp = Math.Floor(Math.Round(min, (int)Math.Abs(min)));
+						temp = Math.Floor(Math.Round(min, 10));
 						if(min != temp) // is min value 10 to the power of some whole?
 							m_minValue = Math.Pow(10, temp); // then make it so
 						else

@@ -133,6 +133,13 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(nearest * nearest, graph.Marker1Values[1]);
 			Assert.Equal((5 - nearest) * (5 - nearest), graph.Marker1Values[2]);
 			Assert.Equal(Format(graph, graph.YAxis, 1), legend[1]);
+
+			// A log axis widens to whole decades that hold its range.
+			graph.AutoScale = AutoScale.None;
+			graph.YAxis.MinValue = 0.5;
+			graph.YAxis.Logarithmic = true;
+			Assert.Equal(0.1, graph.YAxis.MinValue, 12);
+			Assert.Equal(100, graph.YAxis.MaxValue);
 			ControlTests.Close(graph);
 		}
 
