@@ -605,8 +605,8 @@ namespace TalroRix.VI
 		/// </summary>
 		protected void ConfigureXAxis()
 		{
-			// When the arrays exist, at least one bin is required, because element 0 is read.
-			if( m_xValues!=null && m_yValues!=null )
+			// Element 0 is read, so with no bins the axis keeps its range.
+			if( m_xValues!=null && m_yValues!=null && m_binCount>0 )
 			{
 				// Even spacing is assumed from the first two x values; for example, x values 0, 2
 				// and 4 give a spacing of 2 and an axis from 0 to 6.

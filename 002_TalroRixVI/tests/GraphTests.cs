@@ -65,6 +65,10 @@ namespace TalroRix.VI.Tests
 			// The marker reads the bar it stands on.
 			Assert.Equal(heights[(int)chart.Marker1Values[0] - 1], chart.Marker1Values[1]);
 			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
+
+			// Empty rows clear the bars, and the axis keeps its range.
+			chart.Value = new double[2, 0];
+			Assert.Equal(6, chart.XAxis.MaxValue);
 			ControlTests.Close(chart);
 		}
 
