@@ -1427,9 +1427,9 @@ namespace TalroRix.VI
 		// Configures the XAxis. Call these after any plotting resource changes are made by the user.
 		protected void ConfigureXAxis()
 		{
-			// Both arrays must be present; otherwise only the flag is cleared and the axis keeps
-			// its range.
-			if(m_xValues!=null && m_yValues!=null)
+			// Both arrays must be present with at least one bin; otherwise only the flag is
+			// cleared and the axis keeps its range.
+			if(m_xValues!=null && m_yValues!=null && m_binCount>0)
 			{
 				//Configure the x axis for the x data set
 				if(m_binCount>1)

@@ -92,6 +92,10 @@ namespace TalroRix.VI.Tests
 			chart.YValues = new double[,] { { 6.0, 3.0 } };
 			chart.Refresh();
 			Assert.NotSame(shown, chart.Image);
+			// Empty series clear the bars, and the axis keeps its range.
+			double xMax = chart.XAxis.MaxValue;
+			chart.XYValues = new double[2, 0];
+			Assert.Equal(xMax, chart.XAxis.MaxValue);
 			ControlTests.Close(chart);
 		}
 
