@@ -865,14 +865,15 @@ namespace TalroRix.VI
 
         /// <summary>
         /// Index must be a plot index from 0 to 7, otherwise the array access throws. The hook is
-        /// called only when the stored offset actually changes.
+        /// called only when the stored offset actually changes, with the change, before the new
+        /// offset is stored.
         /// </summary>
         public void SetVerticalOffset(int index, double value)
         {
             if(value != m_verticalOffset[index])
             {
-                m_verticalOffset[index] = value;
                 ChangeVerticalOffset(index, value - m_verticalOffset[index]);
+                m_verticalOffset[index] = value;
             }
         }
 

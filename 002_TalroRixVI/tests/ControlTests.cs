@@ -103,6 +103,8 @@ namespace TalroRix.VI.Tests
 		public Rectangle PlotArea { get { return m_plotRectangle; } }
 		public Rectangle YAxisArea { get { return m_yAxisRectangle; } }
 		public Rectangle Marker1Handle { get { return m_rectMarker[0]; } }
+		public double OffsetChange;
+		protected override void ChangeVerticalOffset(int index, double value) { OffsetChange = value; base.ChangeVerticalOffset(index, value); }
 	}
 
 	/// <summary>

@@ -148,6 +148,11 @@ namespace TalroRix.VI.Tests
 			graph.YAxis.Logarithmic = true;
 			Assert.Equal(0.1, graph.YAxis.MinValue, 12);
 			Assert.Equal(100, graph.YAxis.MaxValue);
+
+			// A graph hears by how much a series' offset changes.
+			graph.SetVerticalOffset(1, 5);
+			graph.SetVerticalOffset(1, 2);
+			Assert.Equal(-3, graph.OffsetChange);
 			ControlTests.Close(graph);
 		}
 
