@@ -108,7 +108,7 @@ namespace TalroRix.VI {
 		[Browsable(false)]
 		public int YAxisIndex {
 			set {
-				m_yIndex = 0;
+				m_yIndex = value;
 			}
 			get {
 				return m_yIndex;

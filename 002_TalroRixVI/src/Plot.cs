@@ -190,7 +190,7 @@ namespace TalroRix.VI
 			}
 			set
 			{
-				m_yIndex = 0;
+				m_yIndex = value;
 			}
 		}
 
