@@ -644,19 +644,19 @@ namespace TalroRix.VI
 						m_yAxis.MaxValue = 1;
 					}
 				}
-				else if (maximum + 0.1 * maximum> m_yAxis.MinValue)
+				else if (maximum + Math.Abs(0.1 * maximum)> m_yAxis.MinValue)
 				{
 					if (m_autoScale == AutoScale.Max || m_autoScale == AutoScale.Both)
-						m_yAxis.MaxValue = maximum + 0.1 * maximum;
+						m_yAxis.MaxValue = maximum + Math.Abs(0.1 * maximum);
 					if (m_autoScale == AutoScale.Min || m_autoScale == AutoScale.Both)
-						m_yAxis.MinValue = minimum - 0.1 * minimum;
+						m_yAxis.MinValue = minimum - Math.Abs(0.1 * minimum);
 				}
 				else
 				{
 					if (m_autoScale == AutoScale.Min || m_autoScale == AutoScale.Both)
-						m_yAxis.MinValue = minimum - 0.1 * minimum;
+						m_yAxis.MinValue = minimum - Math.Abs(0.1 * minimum);
 					if (m_autoScale == AutoScale.Max || m_autoScale == AutoScale.Both)
-						m_yAxis.MaxValue = maximum + 0.1 * maximum;
+						m_yAxis.MaxValue = maximum + Math.Abs(0.1 * maximum);
 				}
 				m_bScaling = false;
 			}
@@ -711,19 +711,19 @@ namespace TalroRix.VI
 						m_xAxis.MaxValue = 1;
 					}
 				}
-				else if (maximum + 0.1 * maximum > m_xAxis.MinValue)
+				else if (maximum + Math.Abs(0.1 * maximum) > m_xAxis.MinValue)
 				{
 					if (m_autoScale == AutoScale.Max || m_autoScale == AutoScale.Both)
-						m_xAxis.MaxValue = maximum + 0.1 * maximum;
+						m_xAxis.MaxValue = maximum + Math.Abs(0.1 * maximum);
 					if (m_autoScale == AutoScale.Min || m_autoScale == AutoScale.Both)
-						m_xAxis.MinValue = minimum - 0.1 * minimum;
+						m_xAxis.MinValue = minimum - Math.Abs(0.1 * minimum);
 				}
 				else
 				{
 					if (m_autoScale == AutoScale.Min || m_autoScale == AutoScale.Both)
-						m_xAxis.MinValue = minimum - 0.1 * minimum;
+						m_xAxis.MinValue = minimum - Math.Abs(0.1 * minimum);
 					if (m_autoScale == AutoScale.Max || m_autoScale == AutoScale.Both)
-						m_xAxis.MaxValue = maximum + 0.1 * maximum;
+						m_xAxis.MaxValue = maximum + Math.Abs(0.1 * maximum);
 				}
 				m_bScaling = false;
 			}

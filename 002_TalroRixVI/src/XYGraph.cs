@@ -905,26 +905,26 @@ namespace TalroRix.VI
 				}
 				else
 				{
-					if (dataMax + 0.1 * dataMax > m_yAxis.MinValue)
+					if (dataMax + Math.Abs(0.1 * dataMax) > m_yAxis.MinValue)
 					{
 						if (m_autoScale == AutoScale.Max || m_autoScale == AutoScale.Both)
 						{
-							m_yAxis.MaxValue = dataMax + 0.1 * dataMax;
+							m_yAxis.MaxValue = dataMax + Math.Abs(0.1 * dataMax);
 						}
 						if (m_autoScale == AutoScale.Min || m_autoScale == AutoScale.Both)
 						{
-							m_yAxis.MinValue = dataMin - 0.1 * dataMin;
+							m_yAxis.MinValue = dataMin - Math.Abs(0.1 * dataMin);
 						}
 					}
 					else
 					{
 						if (m_autoScale == AutoScale.Min || m_autoScale == AutoScale.Both)
 						{
-							m_yAxis.MinValue = dataMin  - 0.1 * dataMin;
+							m_yAxis.MinValue = dataMin  - Math.Abs(0.1 * dataMin);
 						}
 						if (m_autoScale == AutoScale.Max || m_autoScale == AutoScale.Both)
 						{
-							m_yAxis.MaxValue = dataMax + 0.1 * dataMax;
+							m_yAxis.MaxValue = dataMax + Math.Abs(0.1 * dataMax);
 						}
 					}
 				}
@@ -996,26 +996,26 @@ namespace TalroRix.VI
 				}
 				else
 				{
-					if (dataMax + 0.1 * dataMax > m_xAxis.MinValue)
+					if (dataMax + Math.Abs(0.1 * dataMax) > m_xAxis.MinValue)
 					{
 						if (m_xAutoScale == AutoScale.Max || m_xAutoScale == AutoScale.Both)
 						{
-							m_xAxis.MaxValue = dataMax + 0.1 * dataMax;
+							m_xAxis.MaxValue = dataMax + Math.Abs(0.1 * dataMax);
 						}
 						if (m_xAutoScale == AutoScale.Min || m_xAutoScale == AutoScale.Both)
 						{
-							m_xAxis.MinValue = dataMin - 0.1 * dataMin;
+							m_xAxis.MinValue = dataMin - Math.Abs(0.1 * dataMin);
 						}
 					}
 					else
 					{
 						if (m_xAutoScale == AutoScale.Min || m_xAutoScale == AutoScale.Both)
 						{
-							m_xAxis.MinValue = dataMin  - 0.1 * dataMin;
+							m_xAxis.MinValue = dataMin  - Math.Abs(0.1 * dataMin);
 						}
 						if (m_xAutoScale == AutoScale.Max || m_xAutoScale == AutoScale.Both)
 						{
-							m_xAxis.MaxValue = dataMax + 0.1 * dataMax;
+							m_xAxis.MaxValue = dataMax + Math.Abs(0.1 * dataMax);
 						}
 					}
 				}

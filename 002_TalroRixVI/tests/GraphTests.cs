@@ -142,6 +142,15 @@ namespace TalroRix.VI.Tests
 			Assert.Equal((5 - nearest) * (5 - nearest), graph.Marker1Values[2]);
 			Assert.Equal(Format(graph, graph.YAxis, 1), legend[1]);
 
+			// Equal values below zero get a tenth of their size on each side.
+			graph.XValues = new double[] { -2, -2 };
+			graph.YValues = new double[] { -5, -5 };
+			graph.Refresh();
+			Assert.Equal(-2.2, graph.XAxis.MinValue, 12);
+			Assert.Equal(-1.8, graph.XAxis.MaxValue, 12);
+			Assert.Equal(-5.5, graph.YAxis.MinValue, 12);
+			Assert.Equal(-4.5, graph.YAxis.MaxValue, 12);
+
 			// A log axis widens to whole decades that hold its range.
 			graph.AutoScale = AutoScale.None;
 			graph.YAxis.MinValue = 0.5;
