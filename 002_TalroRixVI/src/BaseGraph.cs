@@ -1666,8 +1666,9 @@ namespace TalroRix.VI
         }
 
         /// <summary>
-        /// Restores one zoom level. AutoScale is restored and ZoomOff fires only when the stack
-        /// becomes empty; the stack is then dropped so later code sees the not-zoomed state.
+        /// Restores one zoom level. AutoScale, and an XY graph's XAutoScale, are restored and
+        /// ZoomOff fires only when the stack becomes empty; the stack is then dropped so later code
+        /// sees the not-zoomed state.
         /// </summary>
         private void miZoomOut_Click(object sender, EventArgs e)
         {
@@ -1683,6 +1684,8 @@ namespace TalroRix.VI
                     if(m_ZoomStack.Count == 0)
                     {
                         this.AutoScale = m_NormallyAutoScaled;
+                        if(this is XYGraph)
+                            ((XYGraph)this).XAutoScale = m_NormallyXAutoScaled;
                         m_ZoomStack = null;
                         FireZoomOffEvent();
                     }
@@ -1711,6 +1714,8 @@ namespace TalroRix.VI
                     m_yAxis.MinValue = NormalZoom[2];
                     m_yAxis.MaxValue = NormalZoom[3];
                     this.AutoScale = m_NormallyAutoScaled;
+                    if(this is XYGraph)
+                        ((XYGraph)this).XAutoScale = m_NormallyXAutoScaled;
                     m_ZoomStack = null;
 
                     FireZoomOffEvent();
@@ -2166,7 +2171,8 @@ namespace TalroRix.VI
                     if(this is XYGraph)
                     {
                         XYGraph xyGraph = (XYGraph)this;
-                        m_NormallyXAutoScaled = xyGraph.XAutoScale;
+                        if(m_ZoomStack.Count == 1)
+                            m_NormallyXAutoScaled = xyGraph.XAutoScale;
                         xyGraph.XAutoScale = AutoScale.None;
                     }
                     // Worked X example: range 0 to 100, plot X 60 and width 200 gives 0.5 units

@@ -192,6 +192,46 @@ namespace TalroRix.VI.Tests
 			ControlTests.Close(graph);
 		}
 
+		/// <summary>
+		/// Zooming stops auto-scaling; zooming all the way back starts it again.
+		/// </summary>
+		[Fact]
+		public void ZoomingBackRestoresAutoScaling()
+		{
+			TestXYGraph graph = Shown(new TestXYGraph());
+			graph.ShowPlotMenu = true;
+			graph.XValues = new double[] { 0, 1, 2, 3, 4, 5 };
+			graph.YValues = new double[] { 0, 10, 20, 30, 40, 50 };
+			Application.DoEvents();
+			int x = graph.PlotArea.X + graph.PlotArea.Width / 2, y = graph.PlotArea.Y + graph.PlotArea.Height / 2;
+			Action zoomTwice = () =>
+			{
+				for (int i = 0; i < 2; i++)
+				{
+					ControlTests.Raise(graph, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, x - 30, y - 30, 0));
+					ControlTests.Raise(graph, "OnMouseMove", new MouseEventArgs(MouseButtons.Left, 0, x + 30, y + 30, 0));
+					ControlTests.Raise(graph, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, x + 30, y + 30, 0));
+				}
+				Assert.Equal(AutoScale.None, graph.XAutoScale);
+			};
+			Action<string> menu = text =>
+			{
+				ControlTests.Raise(graph, "OnMouseDown", new MouseEventArgs(MouseButtons.Right, 1, x, y, 0));
+				graph.ContextMenu.MenuItems.Cast<MenuItem>().First(i => i.Text == text).PerformClick();
+			};
+
+			zoomTwice();
+			menu("Zoom Out");
+			menu("Zoom Out");
+			Assert.Equal(AutoScale.Both, graph.AutoScale);
+			Assert.Equal(AutoScale.Both, graph.XAutoScale);
+			zoomTwice();
+			menu("Zoom Normal");
+			Assert.Equal(AutoScale.Both, graph.AutoScale);
+			Assert.Equal(AutoScale.Both, graph.XAutoScale);
+			ControlTests.Close(graph);
+		}
+
 		[Fact]
 		public void GraphsReportDataTheyCannotPlot()
 		{
