@@ -691,7 +691,10 @@ namespace TalroRix.VI
 				//if its already double
 				m_yValues = (double[,])value;
 				if(m_yValues!=null)
+				{
 					m_plotCount = m_yValues.GetLength(0);
+					m_binCount = m_yValues.GetLength(1);
+				}
 			}
 			else if(value != null)
 			{
@@ -727,7 +730,7 @@ namespace TalroRix.VI
 							}
 						}
 							//we have a multi bin bar plot.
-						else if(rank == 2 && m_plotCount > 0)
+						else if(rank == 2 && pArray.GetLength(0) > 0)
 						{
 							m_plotCount = pArray.GetLength(0);
 							m_binCount = pArray.GetLength(1);
@@ -755,7 +758,7 @@ namespace TalroRix.VI
 						{
 							m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "Value", rank, 2);
 						}
-						else if(m_plotCount < 1)
+						else if(pArray.GetLength(0) < 1)
 						{
 							m_exceptionNotification.Exception = new System.ArgumentException(
 								"Invalid number or columns in the array.", "Value");
@@ -1424,9 +1427,9 @@ namespace TalroRix.VI
 		// Configures the XAxis. Call these after any plotting resource changes are made by the user.
 		protected void ConfigureXAxis()
 		{
-			// Both arrays must be present; otherwise only the flag is cleared and the axis keeps
-			// its range.
-			if(m_xValues!=null && m_yValues!=null)
+			// Both arrays must be present with at least one bin; otherwise only the flag is
+			// cleared and the axis keeps its range.
+			if(m_xValues!=null && m_yValues!=null && m_binCount>0)
 			{
 				//Configure the x axis for the x data set
 				if(m_binCount>1)

@@ -65,6 +65,10 @@ namespace TalroRix.VI.Tests
 			// The marker reads the bar it stands on.
 			Assert.Equal(heights[(int)chart.Marker1Values[0] - 1], chart.Marker1Values[1]);
 			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
+
+			// Empty rows clear the bars, and the axis keeps its range.
+			chart.Value = new double[2, 0];
+			Assert.Equal(6, chart.XAxis.MaxValue);
 			ControlTests.Close(chart);
 		}
 
@@ -82,6 +86,16 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(new double[] { 1, 4, 2 }[(int)chart.Marker1Values[0]], chart.Marker1Values[1]);
 			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
 			Assert.Equal("second", legend[1]);
+
+			// New series of another bin count are painted in full: each paint that ends renews Image.
+			Image shown = chart.Image;
+			chart.YValues = new double[,] { { 6.0, 3.0 } };
+			chart.Refresh();
+			Assert.NotSame(shown, chart.Image);
+			// Empty series clear the bars, and the axis keeps its range.
+			double xMax = chart.XAxis.MaxValue;
+			chart.XYValues = new double[2, 0];
+			Assert.Equal(xMax, chart.XAxis.MaxValue);
 			ControlTests.Close(chart);
 		}
 
@@ -142,6 +156,29 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(nearest * nearest, graph.Marker1Values[1]);
 			Assert.Equal((5 - nearest) * (5 - nearest), graph.Marker1Values[2]);
 			Assert.Equal(Format(graph, graph.YAxis, 1), legend[1]);
+
+			// Equal values below zero get a tenth of their size on each side.
+			graph.XValues = new double[] { -2, -2 };
+			graph.YValues = new double[] { -5, -5 };
+			graph.Refresh();
+			Assert.Equal(-2.2, graph.XAxis.MinValue, 12);
+			Assert.Equal(-1.8, graph.XAxis.MaxValue, 12);
+			Assert.Equal(-5.5, graph.YAxis.MinValue, 12);
+			Assert.Equal(-4.5, graph.YAxis.MaxValue, 12);
+
+			// A log axis widens to whole decades that hold its range.
+			graph.AutoScale = AutoScale.None;
+			graph.YAxis.MinValue = 0.5;
+			graph.YAxis.Logarithmic = true;
+			Assert.Equal(0.1, graph.YAxis.MinValue, 12);
+			Assert.Equal(100, graph.YAxis.MaxValue);
+
+			// A graph hears by how much a series' offset changes.
+			graph.SetVerticalOffset(1, 5);
+			graph.SetVerticalOffset(1, 2);
+			Assert.Equal(-3, graph.OffsetChange);
+			graph.Graphs[1].YAxisIndex = 1;
+			Assert.Equal(1, graph.Graphs[1].YAxisIndex);
 			ControlTests.Close(graph);
 		}
 
@@ -170,6 +207,46 @@ namespace TalroRix.VI.Tests
 			ControlTests.Close(graph);
 		}
 
+		/// <summary>
+		/// Zooming stops auto-scaling; zooming all the way back starts it again.
+		/// </summary>
+		[Fact]
+		public void ZoomingBackRestoresAutoScaling()
+		{
+			TestXYGraph graph = Shown(new TestXYGraph());
+			graph.ShowPlotMenu = true;
+			graph.XValues = new double[] { 0, 1, 2, 3, 4, 5 };
+			graph.YValues = new double[] { 0, 10, 20, 30, 40, 50 };
+			Application.DoEvents();
+			int x = graph.PlotArea.X + graph.PlotArea.Width / 2, y = graph.PlotArea.Y + graph.PlotArea.Height / 2;
+			Action zoomTwice = () =>
+			{
+				for (int i = 0; i < 2; i++)
+				{
+					ControlTests.Raise(graph, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, x - 30, y - 30, 0));
+					ControlTests.Raise(graph, "OnMouseMove", new MouseEventArgs(MouseButtons.Left, 0, x + 30, y + 30, 0));
+					ControlTests.Raise(graph, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, x + 30, y + 30, 0));
+				}
+				Assert.Equal(AutoScale.None, graph.XAutoScale);
+			};
+			Action<string> menu = text =>
+			{
+				ControlTests.Raise(graph, "OnMouseDown", new MouseEventArgs(MouseButtons.Right, 1, x, y, 0));
+				graph.ContextMenu.MenuItems.Cast<MenuItem>().First(i => i.Text == text).PerformClick();
+			};
+
+			zoomTwice();
+			menu("Zoom Out");
+			menu("Zoom Out");
+			Assert.Equal(AutoScale.Both, graph.AutoScale);
+			Assert.Equal(AutoScale.Both, graph.XAutoScale);
+			zoomTwice();
+			menu("Zoom Normal");
+			Assert.Equal(AutoScale.Both, graph.AutoScale);
+			Assert.Equal(AutoScale.Both, graph.XAutoScale);
+			ControlTests.Close(graph);
+		}
+
 		[Fact]
 		public void GraphsReportDataTheyCannotPlot()
 		{
@@ -182,6 +259,7 @@ namespace TalroRix.VI.Tests
 			Assert.Throws<TalroRixException>(() => bars.Value = new double[3, 2]);
 			Assert.Throws<NonNumericValueExeption>(() => bars.Value = new object[,] { { 1, 2 }, { "x", 3 } });
 			bars.Value = new double[2, 2];
+			analyzer.YValues = new int[,] { { 1, 2 } };
 			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.Values = new double[] { 1, 2 });
 			Assert.Throws<NonNumericValueExeption>(() => analyzer.Values = new object[,] { { "a" }, { "x" } });
 			Assert.Throws<NonNumericValueExeption>(() => strip.Value = new object[] { "x" });
