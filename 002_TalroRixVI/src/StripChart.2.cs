@@ -1359,9 +1359,9 @@ namespace TalroRix.VI
 					else
 					{
 						if (m_autoScale == AutoScale.Max || m_autoScale == AutoScale.Both)
-							m_yAxis.MaxValue = upper + 0.1 * upper;
+							m_yAxis.MaxValue = upper + Math.Abs(0.1 * upper);
 						if (m_autoScale == AutoScale.Min || m_autoScale == AutoScale.Both)
-							m_yAxis.MinValue = lower - 0.1 * lower;
+							m_yAxis.MinValue = lower - Math.Abs(0.1 * lower);
 					}
 				}
 				m_bScaling = false;

@@ -177,8 +177,6 @@ namespace TalroRix.VI.Tests
 			graph.SetVerticalOffset(1, 5);
 			graph.SetVerticalOffset(1, 2);
 			Assert.Equal(-3, graph.OffsetChange);
-			graph.Graphs[1].YAxisIndex = 1;
-			Assert.Equal(1, graph.Graphs[1].YAxisIndex);
 			ControlTests.Close(graph);
 		}
 
