@@ -100,9 +100,9 @@ namespace TalroRix.VI
 			m_highAlarmColor = highAlarmColor;
 			m_minAngle = 30.0f * m_startPosition - 90.0f;
 			m_maxAngle = 30.0f * m_stopPosition - 90.0f;
-			// Range always uses the wrapping rule here: position values 9 and 3 give 180 and 0
-			// degrees and a range of 180.
-			m_range = 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
+			// The same range rule as the position setters: position values 9 and 3 give 180 and 0
+			// degrees and a range of 180; 9 and 12 give 180 and 270 and a range of 90.
+			m_range = (m_maxAngle > m_minAngle) ? m_maxAngle - m_minAngle : 360.0f - (float)Math.Abs(m_minAngle - m_maxAngle);
 			m_font = labelFont;
 			m_labelPrecision = precision;
 			m_defaultLabels = new System.Collections.ArrayList(m_majorTickCount);

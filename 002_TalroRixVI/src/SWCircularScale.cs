@@ -841,11 +841,11 @@ public class AlarmedCircularScale : CircularScale
         m_highAlarmValue    =   highAlarmValue;
         m_lowAlarmColor     =   lowAlarmColor;
         m_highAlarmColor    =   highAlarmColor;
-        // Angles come straight from the clock positions with no range check. Any position pair is
-        // treated as a wrap through 0 (see CircularScale defaults).
+        // Angles come straight from the clock positions with no range check. The range follows
+        // the position setters' rule.
         m_minAngle          =   30 * m_startPosition - 90;
         m_maxAngle          =   30 * m_stopPosition - 90;
-        m_range             =   360 - Math.Abs(m_minAngle - m_maxAngle);
+        m_range             =   (m_maxAngle > m_minAngle) ? m_maxAngle - m_minAngle : 360 - Math.Abs(m_minAngle - m_maxAngle);
         m_font              =   labelFont;
         m_labelPrecision    =   precision;
         m_defaultLabels     =   new ArrayList(m_majorTickCount);

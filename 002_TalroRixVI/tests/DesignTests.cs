@@ -289,6 +289,14 @@ namespace TalroRix.VI.Tests
 					Assert.Equal(edited[property.Name], property.GetValue(rebuilt));
 			}
 
+			// Designer code rebuilds an alarmed scale set from 9 to 12 o'clock with its quarter sweep.
+			AlarmedCircularScale quarter = new AlarmedCircularScale();
+			BindingFlags hidden = BindingFlags.Instance | BindingFlags.NonPublic;
+			typeof(CircularScale).GetProperty("StartPosition", hidden).SetValue(quarter, Position.NineOClock, null);
+			typeof(CircularScale).GetProperty("StopPosition", hidden).SetValue(quarter, Position.TwelveOClock, null);
+			object quarterRebuilt = ((InstanceDescriptor)TypeDescriptor.GetConverter(quarter).ConvertTo(quarter, typeof(InstanceDescriptor))).Invoke();
+			Assert.Equal(90f, typeof(CircularScale).GetProperty("Range", hidden).GetValue(quarterRebuilt, null));
+
 			// Asked for every property, hidden ones included, a display or scale shows just those its converter lists.
 			foreach (object value in new object[] { new TextDisplay(), new Caption(), new ReadOnlyDisplay(), new LinearScale(), new AlarmedLinearScale() })
 				Assert.DoesNotContain(null, TypeDescriptor.GetConverter(value).GetProperties(null, value, null).Cast<PropertyDescriptor>());
