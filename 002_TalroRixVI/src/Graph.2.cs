@@ -196,13 +196,13 @@ namespace TalroRix.VI {
 		}
 
 		/// <summary>
-		/// Graph reads its size from X but sets it by making a new Y, so the two can differ.
+		/// Graph sets its size by making a new Y and reads it back from Y.
 		/// </summary>
 		[Browsable(false)]
 		public override int Size {
 			get {
-				// Needs X to be set, as there is no null check here.
-				return m_x.Length;
+				// Needs Y to be set, as there is no null check here.
+				return m_y.Length;
 			}
 			set {
 				m_y = new double[value];

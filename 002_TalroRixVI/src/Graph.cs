@@ -132,11 +132,11 @@ namespace TalroRix.VI
 		{
 			get
 			{
-				// The reported size follows the X array, not the inherited Data buffer. With no X
-				// array it is zero even if Data or Y holds samples.
-				if ( m_x != null )
+				// The reported size follows the Y array that the setter makes, not the inherited
+				// Data buffer. With no Y array it is zero even if Data holds samples.
+				if ( m_y != null )
 				{
-					return m_x.Length;
+					return m_y.Length;
 				}
 				return 0;
 			}
