@@ -456,7 +456,7 @@ namespace TalroRix.VI
 			// +++++++++++++++++
 			Rectangle rcPlatform = GDIHelper.InflateRectangle(meterRectangle, -47, -47);
 			// The hub disk is drawn after the pointer so it hides the pointer's base; it is the
-			// gauge square shrunk by 47 pixels on each side.
+			// gauge square shrunk by 47 percent of its size on each side.
 			LinearGradientBrush brush = new LinearGradientBrush(rcPlatform, Color.FromArgb(255, Color.WhiteSmoke), Color.FromArgb(255, Color.Black), LinearGradientMode.BackwardDiagonal);
 			g.FillEllipse(brush, rcPlatform);
 			brush.Dispose();

@@ -409,14 +409,14 @@ namespace TalroRix.VI
 				for(int index = 0; index < m_binCount; index++)
 				{
 					x = rctPlot.X + barPlotWidth * index;
-					// Heights are measured up from the plot bottom, so negative or above-maximum
-					// values draw outside the plot and are cut by the clip region.
-					y = rctPlot.Bottom - ppy * (float)m_yValues[index];
+					// Heights are measured up from the axis minimum at the plot bottom, so values
+					// below it or above the maximum draw outside the plot and are cut by the clip region.
+					y = rctPlot.Bottom - ppy * (float)(m_yValues[index] - m_yAxis.MinValue);
 					// A bar within 2 pixels of the bottom is lifted so it stays visible above the
 					// clip edge, which was inset by 2 pixels.
 					if(rctPlot.Bottom - y <= 2)
 						y -= 2;
-					barHeight = ppy * (float)m_yValues[index];
+					barHeight = ppy * (float)(m_yValues[index] - m_yAxis.MinValue);
 					// A zero-height bar is drawn 1 pixel tall so an empty bin still shows a mark.
 					if(barHeight == 0)
 						barHeight = 1;

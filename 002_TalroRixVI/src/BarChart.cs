@@ -482,9 +482,8 @@ namespace TalroRix.VI
 				wBin = (float)(r.Right-r.Left)/(float)m_binCount;
 
 				double vDivisor		= m_yAxis.MaxValue - m_yAxis.MinValue;
-				// Pixels per y unit, measured from r.Bottom as zero without subtracting the axis
-				// minimum; for example, a height of 100 and an axis from 0 to 10 give 10 pixels
-				// per unit.
+				// Pixels per y unit, measured from r.Bottom as the axis minimum; for example, a
+				// height of 100 and an axis from 0 to 10 give 10 pixels per unit.
 				float  yDivisor		= (r.Bottom-r.Top)/(float)vDivisor;
 
 				Color darkBarColor	  = GDIHelper.DarkenBy(m_barColor, 100);
@@ -504,12 +503,12 @@ namespace TalroRix.VI
 					xBin = r.X + wBin*j;
 					// For example, a bottom of 150, a y of 3 and 10 pixels per unit give a top of
 					// 120.
-					yBin = r.Bottom - yDivisor*(float)m_yValues[j];
+					yBin = r.Bottom - yDivisor*(float)(m_yValues[j] - m_yAxis.MinValue);
                     // manage bar raised off of bottom
 					if (r.Bottom - yBin <= penWidth)
                         yBin -= penWidth;                        
 					
-					hBin = yDivisor*(float)m_yValues[j];
+					hBin = yDivisor*(float)(m_yValues[j] - m_yAxis.MinValue);
 					// A zero value still gets a 1-pixel bar so the bin stays visible.
 					if (hBin == 0.0)
 						hBin = 1.0f;

@@ -154,7 +154,7 @@ namespace TalroRix.VI.Tests
 		/// <summary>
 		/// What the control's OnPaint draws, as a string of its pixels.
 		/// </summary>
-		static string Picture(Control control)
+		internal static string Picture(Control control)
 		{
 			return Picture(control.Width, control.Height, g => Raise(control, "OnPaint", new PaintEventArgs(g, control.ClientRectangle)));
 		}

@@ -69,6 +69,17 @@ namespace TalroRix.VI.Tests
 			// Empty rows clear the bars, and the axis keeps its range.
 			chart.Value = new double[2, 0];
 			Assert.Equal(6, chart.XAxis.MaxValue);
+
+			// On a fixed axis from 5 to 10, bars of 7.5 stand lower than bars of 10.
+			chart.ShowMarker1 = false;
+			chart.Legend.Visible = false;
+			chart.AutoScale = false;
+			chart.YAxis.MinValue = 5;
+			chart.YAxis.MaxValue = 10;
+			chart.Value = new double[,] { { 1, 2 }, { 7.5, 7.5 } };
+			string lower = ControlTests.Picture(chart);
+			chart.Value = new double[,] { { 1, 2 }, { 10, 10 } };
+			Assert.NotEqual(lower, ControlTests.Picture(chart));
 			ControlTests.Close(chart);
 		}
 
