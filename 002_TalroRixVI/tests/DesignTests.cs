@@ -280,8 +280,10 @@ namespace TalroRix.VI.Tests
 				Hashtable edited = new Hashtable();
 				foreach (PropertyDescriptor property in shown)
 					edited[property.Name] = property.GetValue(values[i]);
-				PropertyDescriptor flipped = shown.Cast<PropertyDescriptor>().First(p => p.PropertyType == typeof(bool));
-				edited[flipped.Name] = !(bool)edited[flipped.Name];
+				// A scale lists no switch; its rebuilt copy still has to keep every value.
+				PropertyDescriptor flipped = shown.Cast<PropertyDescriptor>().FirstOrDefault(p => p.PropertyType == typeof(bool));
+				if (flipped != null)
+					edited[flipped.Name] = !(bool)edited[flipped.Name];
 				object rebuilt = converter.CreateInstance(context, edited);
 
 				Assert.IsType(values[i].GetType(), rebuilt);
