@@ -2698,8 +2698,9 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Truncates the position to a whole sample and replaces values[0] with that sample divided
-		/// by m_stepSize. It then reads each of the eight plots at the sample's slot modulo
+		/// Truncates the position to a whole sample and replaces values[0] with that sample times
+		/// m_stepSize, as the axis labels show it, or in date/time mode divided by m_stepSize,
+		/// which gives seconds. It then reads each of the eight plots at the sample's slot modulo
 		/// m_bufferSize, so 300.5 becomes sample 300 and slot 300. History mode reads the frozen
 		/// copy and live mode the rings; a plot that cannot be read keeps its previous entry.
 		/// </summary>
@@ -2707,7 +2708,7 @@ namespace TalroRix.VI
 		{
 			double t = values[0];
 			int pointNumber = (int)t;
-			values[0] = pointNumber / m_stepSize;
+			values[0] = m_DateTimeMode ? pointNumber / m_stepSize : pointNumber * m_stepSize;
 			pointNumber %= m_bufferSize;
 			for(int i = 0; i < MaxPlots; i++)
 			{

@@ -135,6 +135,13 @@ namespace TalroRix.VI.Tests
 			long[] stamps = chart.DisplayDateBuffer;
 			long span = stamps[stamps.Length - 1] - stamps[stamps.Length - 300];
 			Assert.InRange(span, 299 * TimeSpan.TicksPerSecond, 300 * TimeSpan.TicksPerSecond);
+
+			// The marker reads the sample number as the axis labels show it: divided by StepSize.
+			double sample = chart.Marker1Values[0];
+			chart.StepSize = 0.5;
+			chart.Value = new double[] { 0 };
+			Assert.InRange(chart.Marker1Values[0], 2 * sample, 2 * sample + 4);
+
 			ControlTests.Close(chart);
 		}
 
