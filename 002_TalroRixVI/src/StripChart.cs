@@ -650,9 +650,6 @@ namespace TalroRix.VI
 							{
 								int plot1 = 0;
 								cols1 = input1.Length;
-								// nDims1 is 1 here, so a one-dimensional array is one plot holding
-								// cols1 samples.
-								m_plotCount = nDims1;
 								m_LastDataMode = m_CurrentDataMode;
 								m_CurrentDataMode = DataMode.Live;
 								if(m_CurrentDataMode != m_LastDataMode)
@@ -661,6 +658,9 @@ namespace TalroRix.VI
 									// old rows and their timestamps do not mix with new samples.
 									Reset = true;
 								}
+								// nDims1 is 1 here, so a one-dimensional array is one plot holding
+								// cols1 samples. It is set after Reset, which zeroes the count.
+								m_plotCount = nDims1;
 								m_DateTimeFormat = DateLabelFormat.Time_HHMMSS;
 								// Assigned through the property after m_CurrentDataMode is set, so
 								// the Time_HHMMSS case picks the live format without the date.

@@ -142,6 +142,10 @@ namespace TalroRix.VI.Tests
 			chart.Value = new double[] { 0 };
 			Assert.InRange(chart.Marker1Values[0], 2 * sample, 2 * sample + 4);
 
+			// A one-row array after a table with a time column is plotted as one series.
+			chart.Value = new object[,] { { "10:00:00", "10:00:01", "10:00:02" }, { 1.0, 2.0, 3.0 } };
+			chart.Value = new double[] { 4, 5 };
+			Assert.Equal(1, chart.DisplayDataBuffer.GetLength(0));
 			ControlTests.Close(chart);
 		}
 
