@@ -241,6 +241,8 @@ namespace TalroRix.VI
 							m_exceptionNotification.Exception = new InvalidArrayDimensionException (ControlName, "XValues", rank, 1);
 						}
 					}
+					else
+						m_exceptionNotification.Exception = new InvalidArrayDimensionException (ControlName, "XValues", 0, 1);
 
 					// On an error the old X data are already replaced, but index generation stays
 					// on and the axis is not reconfigured.

@@ -462,6 +462,11 @@ namespace TalroRix.VI
 						m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "XValues", rank, 1);
 					}
 				}
+				else
+				{
+					// XValues must be passed as an array
+					m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "XValues", 0, 1);
+				}
 
 				if (!m_exceptionNotification.Flag)
 				{

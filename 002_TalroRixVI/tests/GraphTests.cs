@@ -275,6 +275,7 @@ namespace TalroRix.VI.Tests
 			Assert.Throws<TalroRixException>(() => strip.Value = new double[strip.BufferSize + 1]);
 			Assert.Throws<InvalidArrayDimensionException>(() => xy.YValues = new double[1, 1, 1]);
 			Assert.Throws<NonNumericValueExeption>(() => xy.XValues = new object[] { "x" });
+			Assert.Throws<InvalidArrayDimensionException>(() => xy.XValues = 3.0);
 			foreach (Control graph in new Control[] { bars, analyzer, strip, xy })
 				ControlTests.Close(graph);
 		}
