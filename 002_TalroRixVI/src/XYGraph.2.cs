@@ -277,7 +277,9 @@ namespace TalroRix.VI
 			get { return m_yValues; }
 			set 
 			{ 
-				m_exceptionNotification.Clear ();
+				// An X error of the same step is kept.
+				if (!ActionPending("XValues"))
+					m_exceptionNotification.Clear ();
 
 				if (value != null)
 				{

@@ -157,6 +157,9 @@ namespace TalroRix.VI
 		[Obfuscation(Exclude=false)]
 		protected override void RunBlock()
 		{
+			// An earlier run's error is cleared here, before the pins, so the Y pin keeps an X error
+			// of this run.
+			m_exceptionNotification.Clear();
 			// handle pins first.
 			if (m_XValuesChanged)
 			{
@@ -497,8 +500,6 @@ namespace TalroRix.VI
 			// is still cleared below.
 			if (!m_plotting)
 			{
-				m_exceptionNotification.Clear();
-
 				if (value != null)
 				{
 					Type dataType = value.GetType();

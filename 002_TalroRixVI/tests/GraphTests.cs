@@ -276,6 +276,9 @@ namespace TalroRix.VI.Tests
 			Assert.Throws<InvalidArrayDimensionException>(() => xy.YValues = new double[1, 1, 1]);
 			Assert.Throws<NonNumericValueExeption>(() => xy.XValues = new object[] { "x" });
 			Assert.Throws<InvalidArrayDimensionException>(() => xy.XValues = 3.0);
+			// Bad X values stand when Y values arrive in the same run.
+			xy.PreRunBlock += (sender, e) => xy.YValues = new double[] { 1 };
+			Assert.Throws<NonNumericValueExeption>(() => xy.XValues = new object[] { "x" });
 			foreach (Control graph in new Control[] { bars, analyzer, strip, xy })
 				ControlTests.Close(graph);
 		}
