@@ -389,9 +389,8 @@ namespace TalroRix.VI
 								m_plotCount = Math.Min(array.GetLength(0)-1, 8);
 								//	Get the number of data points in each column
 								m_numberOfPoints = array.Length/array.GetLength(0);
-								// The X array is replaced here, but m_bGenerateXValues is not
-								// cleared, so RunBlock still overwrites X with indices when
-								// generation is on.
+								// The X array is replaced here; once it is read without error,
+								// index generation is switched off below.
 								m_xValues = new  double[m_numberOfPoints];
 								for(int plot=0; plot<m_plotCount; plot++)
 								{
@@ -421,6 +420,10 @@ namespace TalroRix.VI
 								m_exceptionNotification.Exception = new InvalidArrayDimensionException (ControlName, "XYValues", rank, 2);
 							}
 						}
+						// From now on X comes from the caller, so RunBlock stops overwriting it
+						// with indices.
+						if (!m_exceptionNotification.Flag)
+							m_bGenerateXValues = false;
 					}
 					else
 					{
