@@ -650,9 +650,6 @@ namespace TalroRix.VI
 							{
 								int plot1 = 0;
 								cols1 = input1.Length;
-								// nDims1 is 1 here, so a one-dimensional array is one plot holding
-								// cols1 samples.
-								m_plotCount = nDims1;
 								m_LastDataMode = m_CurrentDataMode;
 								m_CurrentDataMode = DataMode.Live;
 								if(m_CurrentDataMode != m_LastDataMode)
@@ -661,6 +658,9 @@ namespace TalroRix.VI
 									// old rows and their timestamps do not mix with new samples.
 									Reset = true;
 								}
+								// nDims1 is 1 here, so a one-dimensional array is one plot holding
+								// cols1 samples. It is set after Reset, which zeroes the count.
+								m_plotCount = nDims1;
 								m_DateTimeFormat = DateLabelFormat.Time_HHMMSS;
 								// Assigned through the property after m_CurrentDataMode is set, so
 								// the Time_HHMMSS case picks the live format without the date.
@@ -2698,8 +2698,9 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Truncates the position to a whole sample and replaces values[0] with that sample divided
-		/// by m_stepSize. It then reads each of the eight plots at the sample's slot modulo
+		/// Truncates the position to a whole sample and replaces values[0] with that sample times
+		/// m_stepSize, as the axis labels show it, or in date/time mode divided by m_stepSize,
+		/// which gives seconds. It then reads each of the eight plots at the sample's slot modulo
 		/// m_bufferSize, so 300.5 becomes sample 300 and slot 300. History mode reads the frozen
 		/// copy and live mode the rings; a plot that cannot be read keeps its previous entry.
 		/// </summary>
@@ -2707,7 +2708,7 @@ namespace TalroRix.VI
 		{
 			double t = values[0];
 			int pointNumber = (int)t;
-			values[0] = pointNumber / m_stepSize;
+			values[0] = m_DateTimeMode ? pointNumber / m_stepSize : pointNumber * m_stepSize;
 			pointNumber %= m_bufferSize;
 			for(int i = 0; i < MaxPlots; i++)
 			{

@@ -157,6 +157,9 @@ namespace TalroRix.VI
 		[Obfuscation(Exclude=false)]
 		protected override void RunBlock()
 		{
+			// An earlier run's error is cleared here, before the pins, so the Y pin keeps an X error
+			// of this run.
+			m_exceptionNotification.Clear();
 			// handle pins first.
 			if (m_XValuesChanged)
 			{
@@ -462,6 +465,11 @@ namespace TalroRix.VI
 						m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "XValues", rank, 1);
 					}
 				}
+				else
+				{
+					// XValues must be passed as an array
+					m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "XValues", 0, 1);
+				}
 
 				if (!m_exceptionNotification.Flag)
 				{
@@ -492,8 +500,6 @@ namespace TalroRix.VI
 			// is still cleared below.
 			if (!m_plotting)
 			{
-				m_exceptionNotification.Clear();
-
 				if (value != null)
 				{
 					Type dataType = value.GetType();

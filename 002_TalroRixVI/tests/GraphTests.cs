@@ -146,6 +146,17 @@ namespace TalroRix.VI.Tests
 			long[] stamps = chart.DisplayDateBuffer;
 			long span = stamps[stamps.Length - 1] - stamps[stamps.Length - 300];
 			Assert.InRange(span, 299 * TimeSpan.TicksPerSecond, 300 * TimeSpan.TicksPerSecond);
+
+			// The marker reads the sample number as the axis labels show it: divided by StepSize.
+			double sample = chart.Marker1Values[0];
+			chart.StepSize = 0.5;
+			chart.Value = new double[] { 0 };
+			Assert.InRange(chart.Marker1Values[0], 2 * sample, 2 * sample + 4);
+
+			// A one-row array after a table with a time column is plotted as one series.
+			chart.Value = new object[,] { { "10:00:00", "10:00:01", "10:00:02" }, { 1.0, 2.0, 3.0 } };
+			chart.Value = new double[] { 4, 5 };
+			Assert.Equal(1, chart.DisplayDataBuffer.GetLength(0));
 			ControlTests.Close(chart);
 		}
 
@@ -274,6 +285,10 @@ namespace TalroRix.VI.Tests
 			Assert.Throws<NonNumericValueExeption>(() => strip.Value = new object[] { "x" });
 			Assert.Throws<TalroRixException>(() => strip.Value = new double[strip.BufferSize + 1]);
 			Assert.Throws<InvalidArrayDimensionException>(() => xy.YValues = new double[1, 1, 1]);
+			Assert.Throws<NonNumericValueExeption>(() => xy.XValues = new object[] { "x" });
+			Assert.Throws<InvalidArrayDimensionException>(() => xy.XValues = 3.0);
+			// Bad X values stand when Y values arrive in the same run.
+			xy.PreRunBlock += (sender, e) => xy.YValues = new double[] { 1 };
 			Assert.Throws<NonNumericValueExeption>(() => xy.XValues = new object[] { "x" });
 			foreach (Control graph in new Control[] { bars, analyzer, strip, xy })
 				ControlTests.Close(graph);
