@@ -1427,12 +1427,15 @@ namespace TalroRix.VI
 		// Configures the XAxis. Call these after any plotting resource changes are made by the user.
 		protected void ConfigureXAxis()
 		{
-			// Both arrays must be present with at least one bin; otherwise only the flag is
-			// cleared and the axis keeps its range.
-			if(m_xValues!=null && m_yValues!=null && m_binCount>0)
+			// Both arrays must be present with at least one bin that has an x value; otherwise
+			// only the flag is cleared and the axis keeps its range.
+			if(m_xValues!=null && m_yValues!=null && m_binCount>0 && m_xValues.Length>0)
 			{
+				// YValues processed after XValues may bring more bins than there are x values;
+				// the axis then spans the bins that have one.
+				int binCount = Math.Min(m_binCount, m_xValues.Length);
 				//Configure the x axis for the x data set
-				if(m_binCount>1)
+				if(binCount>1)
 					m_binSpacing = m_xValues[1] - m_xValues[0];
 				else
 					m_binSpacing = m_xValues[0];
@@ -1445,8 +1448,8 @@ namespace TalroRix.VI
 				m_xAxis.MinValue = m_xValues[0];
 				// Extends the axis one spacing past the last bin so the last bar has room. With x
 				// values 0 to 9 the axis runs 0 to 10 with a MajorTickCount of 9.
-				m_xAxis.MaxValue = m_xValues[m_binCount-1] + m_binSpacing;
-				m_xAxis.MajorTickCount = m_binCount-1;
+				m_xAxis.MaxValue = m_xValues[binCount-1] + m_binSpacing;
+				m_xAxis.MajorTickCount = binCount-1;
 				m_xAxis.EndInit();
 			}
 

@@ -92,6 +92,12 @@ namespace TalroRix.VI.Tests
 			chart.YValues = new double[,] { { 6.0, 3.0 } };
 			chart.Refresh();
 			Assert.NotSame(shown, chart.Image);
+			// X values set in the same step as more bins lay the axis out over the bins they cover.
+			EventHandler moreBins = (sender, e) => chart.YValues = new double[1, 12];
+			chart.PreRunBlock += moreBins;
+			chart.XValues = new double[] { 0, 1, 2, 3, 4, 5, 6, 7, 8, 9 };
+			chart.PreRunBlock -= moreBins;
+			Assert.Equal(10, chart.XAxis.MaxValue);
 			// Empty series clear the bars, and the axis keeps its range.
 			double xMax = chart.XAxis.MaxValue;
 			chart.XYValues = new double[2, 0];
