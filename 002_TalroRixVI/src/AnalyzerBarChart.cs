@@ -552,14 +552,16 @@ namespace TalroRix.VI
 
 					int rank = pArray.Rank;
 					// Computed before the rank check; a rank-1 array also has a length in
-					// dimension 0, so this line cannot fail for it.
-					m_plotCount = pArray.GetLength(0) - 1;		// number of plots
+					// dimension 0, so this line cannot fail for it. The series count is kept
+					// only once the array is accepted.
+					int plotCount = pArray.GetLength(0) - 1;		// number of plots
 					m_binSpacing = 0;
 
 					if(!m_exceptionNotification.Flag)
 					{
-						if(rank == 2 && m_plotCount > 0)
+						if(rank == 2 && plotCount > 0)
 						{
+							m_plotCount = plotCount;
 							m_binCount = pArray.GetLength(1);
 					
 							//allocate storage for the data
@@ -593,7 +595,7 @@ namespace TalroRix.VI
 						{
 							m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "Value", rank, 2);
 						}
-						else if(m_plotCount < 1)
+						else if(plotCount < 1)
 						{
 							m_exceptionNotification.Exception = new System.ArgumentException(
 								"Invalid number or columns in the array.", "Value");
@@ -792,13 +794,14 @@ namespace TalroRix.VI
 					System.Array pArray = value as System.Array;
 
 					int rank = pArray.Rank;
-					m_plotCount = pArray.GetLength(0) - 1;		// number of plots
+					int plotCount = pArray.GetLength(0) - 1;		// number of plots
 					m_binSpacing = 0;
 
 					if(!m_exceptionNotification.Flag)
 					{
-						if(rank == 2 && m_plotCount > 0)
+						if(rank == 2 && plotCount > 0)
 						{
+							m_plotCount = plotCount;
 							m_binCount = pArray.GetLength(1);
 					
 							//allocate storage for the data
@@ -834,7 +837,7 @@ namespace TalroRix.VI
 						{
 							m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "Value", rank, 2);
 						}
-						else if(m_plotCount < 1)
+						else if(plotCount < 1)
 						{
 							m_exceptionNotification.Exception = new System.ArgumentException(
 								"Invalid number or columns in the array.", "Value");

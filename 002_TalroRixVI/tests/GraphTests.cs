@@ -266,6 +266,15 @@ namespace TalroRix.VI.Tests
 			analyzer.YValues = new int[,] { { 1, 2 } };
 			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.Values = new double[] { 1, 2 });
 			Assert.Throws<NonNumericValueExeption>(() => analyzer.Values = new object[,] { { "a" }, { "x" } });
+			// Rejected data leaves the series as they were, and the next paint ends.
+			Image shown = analyzer.Image;
+			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.XYValues = new double[] { 1, 2, 3 });
+			analyzer.Refresh();
+			Assert.NotSame(shown, analyzer.Image);
+			shown = analyzer.Image;
+			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.Values = new double[] { 1, 2, 3 });
+			analyzer.Refresh();
+			Assert.NotSame(shown, analyzer.Image);
 			Assert.Throws<NonNumericValueExeption>(() => strip.Value = new object[] { "x" });
 			Assert.Throws<TalroRixException>(() => strip.Value = new double[strip.BufferSize + 1]);
 			Assert.Throws<InvalidArrayDimensionException>(() => xy.YValues = new double[1, 1, 1]);
