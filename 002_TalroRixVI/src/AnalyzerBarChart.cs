@@ -1130,10 +1130,10 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Draws only series 0 and 1, so m_yValues needs at least two rows and the colour array at
-		/// least two entries. Series 0 is the base bar. Series 1 is drawn both above it and, in the
-		/// error brush, mirrored below its top, which makes a band of plus or minus the series 1
-		/// value. Series visibility is not checked here.
+		/// Draws only series 0 and 1, so the colour array needs at least two entries; a single
+		/// series is drawn as its base bars alone. Series 0 is the base bar. Series 1 is drawn both
+		/// above it and, in the error brush, mirrored below its top, which makes a band of plus or
+		/// minus the series 1 value. Series visibility is not checked here.
 		/// </summary>
 		[System.Reflection.Obfuscation(Exclude=false)]
 		protected void DrawStackedWithError(Graphics g)
@@ -1238,7 +1238,7 @@ namespace TalroRix.VI
 				{
 					Y = rect.Bottom;
 
-					for(int i = 0; i< 2; i++)
+					for(int i = 0; i< 2 && i < m_plotCount; i++)
 					{
 						X = rect.X + barWidth * j + (j + 1) *4;
 						Y = Y - pixelsPerUnit *((float)m_yValues[i,j]);										

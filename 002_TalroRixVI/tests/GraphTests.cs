@@ -98,6 +98,11 @@ namespace TalroRix.VI.Tests
 			chart.XValues = new double[] { 0, 1, 2, 3, 4, 5, 6, 7, 8, 9 };
 			chart.PreRunBlock -= moreBins;
 			Assert.Equal(10, chart.XAxis.MaxValue);
+			// A single series with error bars is painted as its bars alone.
+			shown = chart.Image;
+			chart.YValues = new double[] { 6.0, 3.0 };
+			chart.BarChartMode = BarChartMode.StackedWithError;
+			Assert.NotSame(shown, chart.Image);
 			// Empty series clear the bars, and the axis keeps its range.
 			double xMax = chart.XAxis.MaxValue;
 			chart.XYValues = new double[2, 0];
