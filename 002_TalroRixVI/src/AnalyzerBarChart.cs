@@ -29,7 +29,8 @@ namespace TalroRix.VI
 	{
 		/// <summary>
 		/// Sizes the per-series label arrays in the constructor; m_SeriesVisible likewise holds
-		/// eight flags, one per possible series index.
+		/// eight flags, one per possible series index. Input with more series draws the first
+		/// eight.
 		/// </summary>
 		public const int BarChartMaxPlots = 8;
 
@@ -561,7 +562,7 @@ namespace TalroRix.VI
 					{
 						if(rank == 2 && plotCount > 0)
 						{
-							m_plotCount = plotCount;
+							m_plotCount = Math.Min(plotCount, BarChartMaxPlots);
 							m_binCount = pArray.GetLength(1);
 					
 							//allocate storage for the data
@@ -681,8 +682,8 @@ namespace TalroRix.VI
 
 		/// <summary>
 		/// A double[,] is stored by reference, with the series count taken from its first
-		/// dimension. A rank-1 array becomes a single series; for example, [4, 7, 1] gives one
-		/// series of three bins.
+		/// dimension, at most BarChartMaxPlots. A rank-1 array becomes a single series; for
+		/// example, [4, 7, 1] gives one series of three bins.
 		/// </summary>
 		[System.Reflection.Obfuscation(Exclude=false)]
 		protected void ProcessYValues(object value)
@@ -694,7 +695,7 @@ namespace TalroRix.VI
 				m_yValues = (double[,])value;
 				if(m_yValues!=null)
 				{
-					m_plotCount = m_yValues.GetLength(0);
+					m_plotCount = Math.Min(m_yValues.GetLength(0), BarChartMaxPlots);
 					m_binCount = m_yValues.GetLength(1);
 				}
 			}
@@ -734,7 +735,7 @@ namespace TalroRix.VI
 							//we have a multi bin bar plot.
 						else if(rank == 2 && pArray.GetLength(0) > 0)
 						{
-							m_plotCount = pArray.GetLength(0);
+							m_plotCount = Math.Min(pArray.GetLength(0), BarChartMaxPlots);
 							m_binCount = pArray.GetLength(1);
 							m_yValues = new double[m_plotCount, m_binCount];
 					
@@ -801,7 +802,7 @@ namespace TalroRix.VI
 					{
 						if(rank == 2 && plotCount > 0)
 						{
-							m_plotCount = plotCount;
+							m_plotCount = Math.Min(plotCount, BarChartMaxPlots);
 							m_binCount = pArray.GetLength(1);
 					
 							//allocate storage for the data

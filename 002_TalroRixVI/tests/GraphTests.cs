@@ -98,6 +98,11 @@ namespace TalroRix.VI.Tests
 			chart.XValues = new double[] { 0, 1, 2, 3, 4, 5, 6, 7, 8, 9 };
 			chart.PreRunBlock -= moreBins;
 			Assert.Equal(10, chart.XAxis.MaxValue);
+			// More than eight series are painted, the first eight of them.
+			shown = chart.Image;
+			chart.YValues = new double[9, 2];
+			chart.Refresh();
+			Assert.NotSame(shown, chart.Image);
 			// A single series with error bars is painted as its bars alone.
 			shown = chart.Image;
 			chart.YValues = new double[] { 6.0, 3.0 };
