@@ -29,7 +29,8 @@ namespace TalroRix.VI
 	{
 		/// <summary>
 		/// Sizes the per-series label arrays in the constructor; m_SeriesVisible likewise holds
-		/// eight flags, one per possible series index.
+		/// eight flags, one per possible series index. Input with more series draws the first
+		/// eight.
 		/// </summary>
 		public const int BarChartMaxPlots = 8;
 
@@ -552,14 +553,16 @@ namespace TalroRix.VI
 
 					int rank = pArray.Rank;
 					// Computed before the rank check; a rank-1 array also has a length in
-					// dimension 0, so this line cannot fail for it.
-					m_plotCount = pArray.GetLength(0) - 1;		// number of plots
+					// dimension 0, so this line cannot fail for it. The series count is kept
+					// only once the array is accepted.
+					int plotCount = pArray.GetLength(0) - 1;		// number of plots
 					m_binSpacing = 0;
 
 					if(!m_exceptionNotification.Flag)
 					{
-						if(rank == 2 && m_plotCount > 0)
+						if(rank == 2 && plotCount > 0)
 						{
+							m_plotCount = Math.Min(plotCount, BarChartMaxPlots);
 							m_binCount = pArray.GetLength(1);
 					
 							//allocate storage for the data
@@ -593,7 +596,7 @@ namespace TalroRix.VI
 						{
 							m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "Value", rank, 2);
 						}
-						else if(m_plotCount < 1)
+						else if(plotCount < 1)
 						{
 							m_exceptionNotification.Exception = new System.ArgumentException(
 								"Invalid number or columns in the array.", "Value");
@@ -679,8 +682,8 @@ namespace TalroRix.VI
 
 		/// <summary>
 		/// A double[,] is stored by reference, with the series count taken from its first
-		/// dimension. A rank-1 array becomes a single series; for example, [4, 7, 1] gives one
-		/// series of three bins.
+		/// dimension, at most BarChartMaxPlots. A rank-1 array becomes a single series; for
+		/// example, [4, 7, 1] gives one series of three bins.
 		/// </summary>
 		[System.Reflection.Obfuscation(Exclude=false)]
 		protected void ProcessYValues(object value)
@@ -692,7 +695,7 @@ namespace TalroRix.VI
 				m_yValues = (double[,])value;
 				if(m_yValues!=null)
 				{
-					m_plotCount = m_yValues.GetLength(0);
+					m_plotCount = Math.Min(m_yValues.GetLength(0), BarChartMaxPlots);
 					m_binCount = m_yValues.GetLength(1);
 				}
 			}
@@ -732,7 +735,7 @@ namespace TalroRix.VI
 							//we have a multi bin bar plot.
 						else if(rank == 2 && pArray.GetLength(0) > 0)
 						{
-							m_plotCount = pArray.GetLength(0);
+							m_plotCount = Math.Min(pArray.GetLength(0), BarChartMaxPlots);
 							m_binCount = pArray.GetLength(1);
 							m_yValues = new double[m_plotCount, m_binCount];
 					
@@ -792,13 +795,14 @@ namespace TalroRix.VI
 					System.Array pArray = value as System.Array;
 
 					int rank = pArray.Rank;
-					m_plotCount = pArray.GetLength(0) - 1;		// number of plots
+					int plotCount = pArray.GetLength(0) - 1;		// number of plots
 					m_binSpacing = 0;
 
 					if(!m_exceptionNotification.Flag)
 					{
-						if(rank == 2 && m_plotCount > 0)
+						if(rank == 2 && plotCount > 0)
 						{
+							m_plotCount = Math.Min(plotCount, BarChartMaxPlots);
 							m_binCount = pArray.GetLength(1);
 					
 							//allocate storage for the data
@@ -834,7 +838,7 @@ namespace TalroRix.VI
 						{
 							m_exceptionNotification.Exception = new InvalidArrayDimensionException(ControlName, "Value", rank, 2);
 						}
-						else if(m_plotCount < 1)
+						else if(plotCount < 1)
 						{
 							m_exceptionNotification.Exception = new System.ArgumentException(
 								"Invalid number or columns in the array.", "Value");
@@ -1127,10 +1131,10 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Draws only series 0 and 1, so m_yValues needs at least two rows and the colour array at
-		/// least two entries. Series 0 is the base bar. Series 1 is drawn both above it and, in the
-		/// error brush, mirrored below its top, which makes a band of plus or minus the series 1
-		/// value. Series visibility is not checked here.
+		/// Draws only series 0 and 1, so the colour array needs at least two entries; a single
+		/// series is drawn as its base bars alone. Series 0 is the base bar. Series 1 is drawn both
+		/// above it and, in the error brush, mirrored below its top, which makes a band of plus or
+		/// minus the series 1 value. Series visibility is not checked here.
 		/// </summary>
 		[System.Reflection.Obfuscation(Exclude=false)]
 		protected void DrawStackedWithError(Graphics g)
@@ -1235,7 +1239,7 @@ namespace TalroRix.VI
 				{
 					Y = rect.Bottom;
 
-					for(int i = 0; i< 2; i++)
+					for(int i = 0; i< 2 && i < m_plotCount; i++)
 					{
 						X = rect.X + barWidth * j + (j + 1) *4;
 						Y = Y - pixelsPerUnit *((float)m_yValues[i,j]);										
@@ -1427,12 +1431,15 @@ namespace TalroRix.VI
 		// Configures the XAxis. Call these after any plotting resource changes are made by the user.
 		protected void ConfigureXAxis()
 		{
-			// Both arrays must be present with at least one bin; otherwise only the flag is
-			// cleared and the axis keeps its range.
-			if(m_xValues!=null && m_yValues!=null && m_binCount>0)
+			// Both arrays must be present with at least one bin that has an x value; otherwise
+			// only the flag is cleared and the axis keeps its range.
+			if(m_xValues!=null && m_yValues!=null && m_binCount>0 && m_xValues.Length>0)
 			{
+				// YValues processed after XValues may bring more bins than there are x values;
+				// the axis then spans the bins that have one.
+				int binCount = Math.Min(m_binCount, m_xValues.Length);
 				//Configure the x axis for the x data set
-				if(m_binCount>1)
+				if(binCount>1)
 					m_binSpacing = m_xValues[1] - m_xValues[0];
 				else
 					m_binSpacing = m_xValues[0];
@@ -1445,8 +1452,8 @@ namespace TalroRix.VI
 				m_xAxis.MinValue = m_xValues[0];
 				// Extends the axis one spacing past the last bin so the last bar has room. With x
 				// values 0 to 9 the axis runs 0 to 10 with a MajorTickCount of 9.
-				m_xAxis.MaxValue = m_xValues[m_binCount-1] + m_binSpacing;
-				m_xAxis.MajorTickCount = m_binCount-1;
+				m_xAxis.MaxValue = m_xValues[binCount-1] + m_binSpacing;
+				m_xAxis.MajorTickCount = binCount-1;
 				m_xAxis.EndInit();
 			}
 

@@ -103,6 +103,22 @@ namespace TalroRix.VI.Tests
 			chart.YValues = new double[,] { { 6.0, 3.0 } };
 			chart.Refresh();
 			Assert.NotSame(shown, chart.Image);
+			// X values set in the same step as more bins lay the axis out over the bins they cover.
+			EventHandler moreBins = (sender, e) => chart.YValues = new double[1, 12];
+			chart.PreRunBlock += moreBins;
+			chart.XValues = new double[] { 0, 1, 2, 3, 4, 5, 6, 7, 8, 9 };
+			chart.PreRunBlock -= moreBins;
+			Assert.Equal(10, chart.XAxis.MaxValue);
+			// More than eight series are painted, the first eight of them.
+			shown = chart.Image;
+			chart.YValues = new double[9, 2];
+			chart.Refresh();
+			Assert.NotSame(shown, chart.Image);
+			// A single series with error bars is painted as its bars alone.
+			shown = chart.Image;
+			chart.YValues = new double[] { 6.0, 3.0 };
+			chart.BarChartMode = BarChartMode.StackedWithError;
+			Assert.NotSame(shown, chart.Image);
 			// Empty series clear the bars, and the axis keeps its range.
 			double xMax = chart.XAxis.MaxValue;
 			chart.XYValues = new double[2, 0];
@@ -282,6 +298,15 @@ namespace TalroRix.VI.Tests
 			analyzer.YValues = new int[,] { { 1, 2 } };
 			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.Values = new double[] { 1, 2 });
 			Assert.Throws<NonNumericValueExeption>(() => analyzer.Values = new object[,] { { "a" }, { "x" } });
+			// Rejected data leaves the series as they were, and the next paint ends.
+			Image shown = analyzer.Image;
+			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.XYValues = new double[] { 1, 2, 3 });
+			analyzer.Refresh();
+			Assert.NotSame(shown, analyzer.Image);
+			shown = analyzer.Image;
+			Assert.Throws<InvalidArrayDimensionException>(() => analyzer.Values = new double[] { 1, 2, 3 });
+			analyzer.Refresh();
+			Assert.NotSame(shown, analyzer.Image);
 			Assert.Throws<NonNumericValueExeption>(() => strip.Value = new object[] { "x" });
 			Assert.Throws<TalroRixException>(() => strip.Value = new double[strip.BufferSize + 1]);
 			Assert.Throws<InvalidArrayDimensionException>(() => xy.YValues = new double[1, 1, 1]);
