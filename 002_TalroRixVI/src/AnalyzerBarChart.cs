@@ -832,6 +832,7 @@ namespace TalroRix.VI
 							// conversion error, in which case the names that were not read are
 							// null.
 							XLabels = cTemp;
+							m_ConfigureXAxis = true;
 				 
 						}
 						else if(rank != 2)

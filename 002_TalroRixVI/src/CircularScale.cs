@@ -212,8 +212,8 @@ namespace TalroRix.VI
 				}				
 				else
 					m_minValue = value; 
-				// UpdateLabels does nothing unless MaxValue exceeds MinValue, so an inverted pair
-				// set at run time keeps the previous labels.
+				// UpdateLabels does nothing unless MaxValue exceeds MinValue or the tick count has
+				// changed, so an inverted pair set at run time keeps the previous labels.
 				UpdateLabels();
 			}
 		}

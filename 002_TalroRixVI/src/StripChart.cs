@@ -561,14 +561,12 @@ namespace TalroRix.VI
 		}
 
 		/// <summary>
-		/// Only string cells are parsed; an object of any other type reaches Convert.ToDateTime as
-		/// null.
+		/// String cells are parsed; date cells are taken as they are.
 		/// </summary>
 		private System.DateTime MakeDateTime(object timeObject)
 		{
 			System.DateTime dt;
-			string val = timeObject as string;
-			dt = Convert.ToDateTime(val);
+			dt = Convert.ToDateTime(timeObject);
 			return dt;
 		}
 
@@ -907,8 +905,12 @@ namespace TalroRix.VI
 												ob = input1.GetValue(f.timeCol, f.firstSampleRow + cols1 - 1);
 												System.DateTime endTime = MakeDateTime(ob);
 												TimeSpan timeSpan = endTime - m_startTime;
-												long ticks = timeSpan.Ticks / (cols1 - 1);
-												m_stepSize = 1.0 / (ticks/10000000.0);
+												// A single row has no span and keeps the step size.
+												if(cols1 > 1)
+												{
+													long ticks = timeSpan.Ticks / (cols1 - 1);
+													m_stepSize = 1.0 / (ticks/10000000.0);
+												}
 											}
 											else
 											{
@@ -1094,8 +1096,12 @@ namespace TalroRix.VI
 							}
 							else
 							{
-								m_endTime = m_startTime;
-								m_endTime = m_endTime.AddSeconds(cols1 / m_stepSize);
+								// A loaded table counts from its first row; a live block extends the
+								// end time, as a one-dimensional block has done above.
+								if(m_endTime == System.DateTime.MinValue)
+									m_endTime = m_startTime;
+								if(nDims1 == 2)
+									m_endTime = m_endTime.AddSeconds(cols1 / m_stepSize);
 							}
 							m_sampleCount = cols1;
 							m_endIndex = m_startIndex + m_sampleCount;
@@ -2196,6 +2202,7 @@ namespace TalroRix.VI
 				{
 					m_yAxis.MaxValue = max;
 					m_yAxis.MinValue = min;
+					m_bResetAutoScale = false;
 				}
 				if(Math.Abs(diff) > 0)
 				{

@@ -96,6 +96,7 @@ namespace TalroRix.VI.Tests
 	[LicenseProvider(typeof(TestLicenseProvider))]
 	public class TestStripChart : StripChart
 	{
+		public DateTime DisplayStartTime { get { return m_displayStartTime; } }
 	}
 
 	[LicenseProvider(typeof(TestLicenseProvider))]

@@ -97,6 +97,9 @@ namespace TalroRix.VI.Tests
 			Assert.Equal(new double[] { 1, 4, 2 }[(int)chart.Marker1Values[0]], chart.Marker1Values[1]);
 			Assert.Equal(Format(chart, chart.YAxis, 0), legend[0]);
 			Assert.Equal("second", legend[1]);
+			// Values of another category count lay the axis out over the new categories.
+			chart.Values = new object[,] { { "a", "b", "c", "d", "e" }, { 1.0, 4.0, 2.0, 0.0, 1.0 } };
+			Assert.Equal(5, chart.XAxis.MaxValue);
 
 			// New series of another bin count are painted in full: each paint that ends renews Image.
 			Image shown = chart.Image;
@@ -173,6 +176,31 @@ namespace TalroRix.VI.Tests
 			chart.Value = new object[,] { { "10:00:00", "10:00:01", "10:00:02" }, { 1.0, 2.0, 3.0 } };
 			chart.Value = new double[] { 4, 5 };
 			Assert.Equal(1, chart.DisplayDataBuffer.GetLength(0));
+			// A time column of dates gives the step between rows; a table of one row keeps it.
+			DateTime t0 = new DateTime(2026, 1, 1, 10, 0, 0);
+			chart.Value = new object[,] { { t0, t0.AddSeconds(2) }, { 1.0, 2.0 } };
+			Assert.Equal(2, chart.StepSize);
+			chart.Value = new object[,] { { "10:00:00" }, { 1.0 } };
+			Assert.Equal(2, chart.StepSize);
+
+			// In date/time mode each live block moves the end time on, and the left label with it
+			// once the ring is full.
+			chart.DisplaySize = 9;
+			chart.BufferSize = 10;
+			chart.StepSize = 1;
+			DateTime first = DateTime.Now;
+			for (int i = 0; i < 3; i++)
+				chart.Value = new double[1, 4];
+			Assert.InRange(chart.DisplayStartTime, first.AddSeconds(-3), DateTime.Now.AddSeconds(-1));
+
+			// Scaling the maximum alone leaves the minimum where it is set.
+			chart.AutoScale = AutoScale.Max;
+			chart.Value = new double[,] { { 1, 2, 3, 4 } };
+			chart.Refresh();
+			chart.YAxis.MinValue = -50;
+			chart.Value = new double[,] { { 1, 2, 3, 4 } };
+			chart.Refresh();
+			Assert.Equal(-50, chart.YAxis.MinValue);
 			ControlTests.Close(chart);
 		}
 
